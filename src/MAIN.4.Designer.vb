@@ -1,0 +1,53 @@
+Partial Class main
+    Inherits System.Windows.Forms.Form
+
+    Friend WithEvents M5ToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents M6ToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ToolStripMenuItem2 As System.Windows.Forms.ToolStripSeparator
+    Friend WithEvents M7ToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents print As System.Windows.Forms.PrintDialog
+    Friend WithEvents Toolbar2ToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents tarikhshamsi As System.Windows.Forms.ToolStripStatusLabel
+    Friend WithEvents ToolStripMenuItem14 As System.Windows.Forms.ToolStripSeparator
+    Friend WithEvents JhyToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents KjuToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ToolStripStatusLabel5 As System.Windows.Forms.ToolStripStatusLabel
+    Friend WithEvents ToolStripStatusLabel4 As System.Windows.Forms.ToolStripStatusLabel
+    Friend WithEvents ToolStripStatusLabel3 As System.Windows.Forms.ToolStripStatusLabel
+    Friend WithEvents ToolStripStatusLabel1 As System.Windows.Forms.ToolStripStatusLabel
+    Friend WithEvents ToolStripMenuItem15 As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents JkgToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents IutyToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents HdToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ToolStripMenuItem17 As System.Windows.Forms.ToolStripSeparator
+    Friend WithEvents ToolStripSeparator12 As System.Windows.Forms.ToolStripSeparator
+    Friend WithEvents ToolStripMenuItem16 As System.Windows.Forms.ToolStripSeparator
+    Friend WithEvents LanguageToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents EnglishToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ToolStripSeparator1 As System.Windows.Forms.ToolStripSeparator
+    Friend WithEvents ttt1 As System.Windows.Forms.TextBox
+    Friend WithEvents SdToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ToolStripMenuItem19 As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents recent1 As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents recent2 As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents recent3 As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents recent4 As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ToolStripSeparator13 As System.Windows.Forms.ToolStripSeparator
+    Friend WithEvents ToolStripSplitButton1 As System.Windows.Forms.ToolStripSplitButton
+    Friend WithEvents HToolStripMenuItem1 As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents HToolStripMenuItem2 As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents HToolStripMenuItem3 As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents HToolStripMenuItem4 As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents HToolStripMenuItem5 As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents HToolStripMenuItem7 As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents HToolStripMenuItem8 As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents HToolStripMenuItem9 As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents GToolStripMenuItem1 As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents HToolStripMenuItem6 As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents HToolStripMenuItem10 As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents DToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents DfToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents DToolStripMenuItem1 As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents KToolStripMenuItem1 As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents HToolStripMenuItem11 As System.Windows.Forms.ToolStripMenuItem
+End Class

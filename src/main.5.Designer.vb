@@ -1,0 +1,51 @@
+Partial Class main
+    Inherits System.Windows.Forms.Form
+
+    Friend WithEvents DToolStripMenuItem2 As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents GfToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents JToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents JhToolStripMenuItem2 As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents GToolStripMenuItem2 As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents GToolStripMenuItem3 As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ToolStripMenuItem18 As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents JToolStripMenuItem1 As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents JToolStripMenuItem2 As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents JToolStripMenuItem3 As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents JToolStripMenuItem4 As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents JToolStripMenuItem5 As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ToolStripMenuItem20 As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ErrorsToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents DToolStripMenuItem3 As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ToolStripMenuItem21 As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents KToolStripMenuItem2 As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ToolStripMenuItem22 As System.Windows.Forms.ToolStripSeparator
+    Friend WithEvents KToolStripMenuItem3 As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents KToolStripMenuItem4 As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ToolStripMenuItem23 As System.Windows.Forms.ToolStripSeparator
+    Friend WithEvents ToolStripMenuItem5541 As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents HToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents OToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents OToolStripMenuItem1 As System.Windows.Forms.ToolStripSeparator
+    Friend WithEvents KToolStripMenuItem5 As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents KToolStripMenuItem6 As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents KToolStripMenuItem7 As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents KkToolStripMenuItem As System.Windows.Forms.ToolStripSeparator
+    Friend WithEvents KToolStripMenuItem8 As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents KToolStripMenuItem9 As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents KToolStripMenuItem10 As System.Windows.Forms.ToolStripSeparator
+    Friend WithEvents k21ToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ToolStripMenuItem25 As System.Windows.Forms.ToolStripSeparator
+    Friend WithEvents ToolStripMenuItemlk12 As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ToolStripMenuItem24 As System.Windows.Forms.ToolStripSeparator
+    Friend WithEvents FToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents FToolStripMenuItem1 As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ToolStripMenuItem26 As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents KToolStripMenuItem13 As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ToolStripSeparator14 As System.Windows.Forms.ToolStripSeparator
+    Friend WithEvents KToolStripMenuItem14 As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents JToolStripMenuItem6 As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents JToolStripMenuItem7 As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents KToolStripMenuItem15 As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ToolStripSeparator15 As System.Windows.Forms.ToolStripSeparator
+    Friend WithEvents JToolStripMenuItem8 As System.Windows.Forms.ToolStripMenuItem
+End Class
