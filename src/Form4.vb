@@ -80,7 +80,6 @@ Option Explicit On
     Private t2 As Single
     Private del As Single
     Private del1 As Single
-    Private R2 As Single
     Private del2 As Single
     Private t1 As Single
     Private N As Single
@@ -94,11 +93,6 @@ Option Explicit On
     Private l1 As Object
     Private t11 As Object
     Private t22 As Single
-    Private m2 As String
-    Private m3 As String
-    Private m4 As String
-    Private m5 As String
-    Private m6 As String
     ''' <summary>
     ''' Single holds about 7 significant digits, so this value is already at the limit of the type,
     ''' and results built from it carry that rounding.

@@ -61,7 +61,7 @@ Public Class draw1
             ' polyline.
             KML_Entity = CadLayerGetFirstEntity(KML_Layer)
             KML_Vert = CadPlineGetNumVers(KML_Entity)
-            For i = 0 To (KML_Vert - 1) Step 1
+            For i As Integer = 0 To (KML_Vert - 1) Step 1
                 ' The coordinates are held as Integer, so fractional drawing values are rounded
                 ' before they reach the table.
                 KML_XKh = CadPlineGetX(KML_Entity, i)
@@ -102,7 +102,7 @@ Public Class draw1
             KML_Entity = CadLayerGetFirstEntity(KML_Layer)
             KML_Vert = CadPlineGetNumVers(KML_Entity)
 
-            For i = 0 To (KML_Vert - 1) Step 1
+            For i As Integer = 0 To (KML_Vert - 1) Step 1
                 KML_XKh = CadPlineGetX(KML_Entity, i)
                 KML_YKh = CadPlineGetY(KML_Entity, i)
                 KML_ZKh = CadPlineGetZ(KML_Entity, i)

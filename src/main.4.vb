@@ -285,7 +285,7 @@ Partial Public Class main
             If Now.Month = 12 Then month = "December"
             tarikhshamsi.Text = Now.Day & " - " & month & " - " & Now.Year
         Else
-            tarikhshamsi.Text = shamsi2.To_Hejri(Now, 3)
+            tarikhshamsi.Text = FarsiDate(DateAppearance.Shamsi, ReturnAppearance.Numerical)
         End If
 
         'denabl all buttonsa:
