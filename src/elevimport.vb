@@ -215,7 +215,7 @@ Public Class elevimport
         Dim s As String
 
 
-
+        coding.i = 0
         While Not x Is Nothing
 
 
@@ -226,7 +226,8 @@ Public Class elevimport
             End If
             For Each tn In Records
                 OK = True
-                ' coding.i counts tokens within the current line and is reset after each line.
+                ' coding.i counts tokens within the current line; it is reset before the first line
+                ' and after each line.
                 coding.i += 1
 
                 If Combosnew.Text = "[enter]" Then

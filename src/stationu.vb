@@ -30,9 +30,9 @@ Public Class stationu
         Dim a, b As Single
         Dim j As Integer
 
-        ' Whole spacings, rounded to nearest: 0 to 1000 at 300 gives 3.33, so 3 steps (0, 300,
-        ' 600, 900), and 1000 is appended below.
-        b = Math.Round((Val(tto.Text) - Val(tfrom.Text)) / Val(tdis.Text), 0)
+        ' Whole spacings, rounded down: 0 to 1000 at 350 gives 2.86, so 2 steps (0, 350, 700),
+        ' and 1000 is appended below.
+        b = Math.Floor((Val(tto.Text) - Val(tfrom.Text)) / Val(tdis.Text))
 
         ' Earlier rows, plus b+1 new stations, plus one trailing row.
         station.DG1.RowCount = txtfirst.Text - 1 + b + 2

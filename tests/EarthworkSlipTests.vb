@@ -1,0 +1,110 @@
+''' <summary>
+''' Slips on the station, section and volume jobs (issue 9). Each body runs in a child process,
+''' because the forms show main, on a small project in a temp folder.
+''' </summary>
+Public Class EarthworkSlipTests
+
+    ''' <summary>Shows main, then makes a project of the given (suffix, text) part files.</summary>
+    Private Shared Function NewProject(ByVal ParamArray parts() As String) As String
+        Ui.Forms.main.Show()
+        Dim p As String = Path.Combine(Path.GetTempPath(), Path.GetRandomFileName(), "p")
+        Directory.CreateDirectory(Path.GetDirectoryName(p))
+        For k As Integer = 0 To parts.Length - 1 Step 2
+            File.WriteAllText(p & parts(k), parts(k + 1))
+        Next
+        Ui.Forms.masirs.masir1.Text = p
+        Return p
+    End Function
+
+    ''' <summary>A _vol2.dat record: name, type, 3 blanks, mode, then the grid values padded to 200.</summary>
+    Private Shared Function Vol2(ByVal name As String, ByVal type As String, ByVal ParamArray v() As String) As String
+        Dim f As New List(Of String)(v)
+        Do While f.Count < 200 : f.Add("") : Loop
+        Return """" & name & """,""" & type & ""","""","""","""",0," & String.Join(",", f.Select(Function(s) """" & s & """")) & vbCrLf
+    End Function
+
+    ''' <summary>
+    ''' Answers the next file dialog with a path (Ui.Answer looks for "FileDialogForm"; Mono here
+    ''' shows a CommonDialog+DialogForm whose owner field is typed CommonDialog).
+    ''' </summary>
+    Private Shared Sub AnswerFile(ByVal file As String)
+        Dim tm As New System.Windows.Forms.Timer With {.Interval = 50}
+        AddHandler tm.Tick, Sub()
+                                Dim fl = Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance
+                                For Each fo In Application.OpenForms.Cast(Of Form)().Where(Function(x) x.Modal AndAlso x.GetType().Name = "DialogForm").ToList()
+                                    tm.Stop()
+                                    Dim owner = fo.GetType().GetField("owner", fl).GetValue(fo)
+                                    CType(GetType(FileDialog).GetField("fileNameComboBox", fl).GetValue(owner), Control).Text = file
+                                    CType(GetType(FileDialog).GetField("openSaveButton", fl).GetValue(owner), Button).PerformClick()
+                                Next
+                            End Sub
+        tm.Start()
+    End Sub
+
+    ''' <summary>All fields of a part file, in order.</summary>
+    Private Shared Function Fields(ByVal file As String) As List(Of String)
+        Dim all As New List(Of String)
+        Using r As New FileIO.TextFieldParser(file)
+            r.SetDelimiters(",")
+            Do Until r.EndOfData
+                all.AddRange(r.ReadFields())
+            Loop
+        End Using
+        Return all
+    End Function
+
+    ' 1. Auto stations stop at the last one not beyond the end.
+    <Fact>
+    Public Sub AutoStationsStopAtTheEnd()
+        Child.Run("EarthworkSlipTests.AutoStations")
+    End Sub
+
+    Public Shared Sub AutoStations()
+        NewProject()
+        Dim st = Ui.Forms.station
+        st.Show()
+        AddHandler Ui.Forms.stationu.Shown, Sub(o, e)
+                                                Dim u = Ui.Forms.stationu
+                                                u.tfrom.Text = "0" : u.tto.Text = "1000" : u.tdis.Text = "350"
+                                                u.Button1.PerformClick()
+                                            End Sub
+        st.Button1.PerformClick()
+        Dim ch = Enumerable.Range(0, st.DG1.RowCount - 1).Select(Function(r) CStr(st.DG1.Rows(r).Cells(1).Value))
+        Assert.Equal({"0", "350", "700", "1000"}, ch)
+    End Sub
+
+    ' 2. The first line of an imported file is matched although start-up left coding.i at 201.
+    <Fact>
+    Public Sub ElevationImportKeepsTheFirstLine()
+        Child.Run("EarthworkSlipTests.ElevationImport")
+    End Sub
+
+    Public Shared Sub ElevationImport()
+        Dim p = NewProject("_vol1.dat", """S1"",0,0,0" & vbCrLf & """S2"",20,0,0" & vbCrLf, ".txt", "S1,4,101,5,102" & vbCrLf & "S2,3,99,6,98" & vbCrLf)
+        Dim f = Ui.Forms.elevimport
+        f.Show()
+        AnswerFile(p & ".txt")
+        f.Button5.PerformClick()
+        f.Button3.PerformClick()
+        Ui.Answer("Yes")
+        f.Button1.PerformClick()
+        Dim v = Fields(p & "_vol2.dat")
+        Assert.Equal({"S1", "", "", "", "", "", "4", "101", "5", "102", ""}, v.Take(11))
+        Assert.Equal({"S2", "", "", "", "", "", "3", "99", "6", "98", ""}, v.Skip(206).Take(11))
+    End Sub
+
+    ' 3. Chainage shown as km + metres within the km (bridg on load and on Add).
+    <Fact>
+    Public Sub StructureListShowsMetresWithinTheKilometre()
+        Child.Run("EarthworkSlipTests.StructureList")
+    End Sub
+
+    Public Shared Sub StructureList()
+        NewProject("_vol1.dat", """S1"",12345,0,0" & vbCrLf & """S2"",12400,0,0" & vbCrLf, "_Bridg.dat", "12345,12400,""Bridge"",""b""" & vbCrLf)
+        Dim b = Ui.Forms.Bridg
+        b.Show()
+        b.Button1.PerformClick()
+        Assert.Equal({"12+345", "12+400"}, {b.DG1.Rows(0).Cells(0).Value, b.DG1.Rows(0).Cells(1).Value})
+        Assert.Equal({"12+345", "12+345"}, {b.DG1.Rows(1).Cells(0).Value, b.DG1.Rows(1).Cells(1).Value})
+    End Sub
+End Class
