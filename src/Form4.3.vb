@@ -15,11 +15,11 @@ Partial Friend Class Form4
 		formlist.List1.Items.Clear()
 
 
-		' Unchecked fills an 8-row grid. Checked uses 12 rows and also shows L1, L2, t1 and t2.
+		' Unchecked fills a 9-row grid. Checked uses 13 rows and also shows L1, L2, t1 and t2.
 		If chk1.CheckState = System.Windows.Forms.CheckState.Unchecked Then
 			With formlist.msf1
 				.Cols = 2
-				.Rows = 8
+				.Rows = 9
 				.Clear()
 
 				.Row = 0 : .Col = 0 : .Text = "Name"
@@ -36,10 +36,10 @@ Partial Friend Class Form4
 				.Row = 5 : .Col = 1 : .Text = CStr(del1)
 				.Row = 6 : .Col = 0 : .Text = "Delta2"
 				.Row = 6 : .Col = 1 : .Text = CStr(del2)
-				.Row = 6 : .Col = 0 : .Text = "T1"
-				.Row = 6 : .Col = 1 : .Text = CStr(t1)
-				.Row = 7 : .Col = 0 : .Text = "T2"
-				.Row = 7 : .Col = 1 : .Text = CStr(t2)
+				.Row = 7 : .Col = 0 : .Text = "T1"
+				.Row = 7 : .Col = 1 : .Text = CStr(t1)
+				.Row = 8 : .Col = 0 : .Text = "T2"
+				.Row = 8 : .Col = 1 : .Text = CStr(t2)
 
 			End With
 
@@ -60,7 +60,7 @@ Partial Friend Class Form4
 		Else
 
 			With formlist.msf1
-				.Cols = 2 : .Rows = 12
+				.Cols = 2 : .Rows = 13
 				.Clear()
 
 				.Row = 0 : .Col = 0 : .Text = "Name"
@@ -77,19 +77,19 @@ Partial Friend Class Form4
 				.Row = 5 : .Col = 1 : .Text = CStr(del1)
 				.Row = 6 : .Col = 0 : .Text = "Delta2"
 				.Row = 6 : .Col = 1 : .Text = CStr(del2)
-				.Row = 6 : .Col = 0 : .Text = "T1"
-				.Row = 6 : .Col = 1 : .Text = CStr(t1)
-				.Row = 7 : .Col = 0 : .Text = "T2"
-				.Row = 7 : .Col = 1 : .Text = CStr(t2)
+				.Row = 7 : .Col = 0 : .Text = "T1"
+				.Row = 7 : .Col = 1 : .Text = CStr(t1)
+				.Row = 8 : .Col = 0 : .Text = "T2"
+				.Row = 8 : .Col = 1 : .Text = CStr(t2)
 
-				.Row = 8 : .Col = 0 : .Text = "L1"
-				.Row = 8 : .Col = 1 : .Text = CStr(l1)
-				.Row = 9 : .Col = 0 : .Text = "L2"
-				.Row = 9 : .Col = 1 : .Text = CStr(l2)
-				.Row = 10 : .Col = 0 : .Text = "t1"
-				.Row = 10 : .Col = 1 : .Text = CStr(t11)
-				.Row = 11 : .Col = 0 : .Text = "t2"
-				.Row = 11 : .Col = 1 : .Text = CStr(t22)
+				.Row = 9 : .Col = 0 : .Text = "L1"
+				.Row = 9 : .Col = 1 : .Text = CStr(l1)
+				.Row = 10 : .Col = 0 : .Text = "L2"
+				.Row = 10 : .Col = 1 : .Text = CStr(l2)
+				.Row = 11 : .Col = 0 : .Text = "t1"
+				.Row = 11 : .Col = 1 : .Text = CStr(t11)
+				.Row = 12 : .Col = 0 : .Text = "t2"
+				.Row = 12 : .Col = 1 : .Text = CStr(t22)
 
 			End With
 
@@ -201,7 +201,7 @@ L2:
 		With formlist.msf1
 			.Clear()
 			.Cols = 2
-			.Rows = 8
+			.Rows = 9
 			.Clear()
 			.Row = 0 : .Col = 0 : .Text = "Name"
 			.Row = 0 : .Col = 1 : .Text = txt35.Text
@@ -217,10 +217,10 @@ L2:
 			.Row = 5 : .Col = 1 : .Text = CStr(teta)
 			.Row = 6 : .Col = 0 : .Text = "Delta2"
 			.Row = 6 : .Col = 1 : .Text = CStr(delta2)
-			.Row = 6 : .Col = 0 : .Text = "T1"
-			.Row = 6 : .Col = 1 : .Text = CStr(t4)
-			.Row = 7 : .Col = 0 : .Text = "T2"
-			.Row = 7 : .Col = 1 : .Text = CStr(t3)
+			.Row = 7 : .Col = 0 : .Text = "T1"
+			.Row = 7 : .Col = 1 : .Text = CStr(t4)
+			.Row = 8 : .Col = 0 : .Text = "T2"
+			.Row = 8 : .Col = 1 : .Text = CStr(t3)
 
 		End With
 
@@ -318,7 +318,7 @@ L1:
 		With formlist.msf1
 			.Clear()
 			.Cols = 2
-			.Rows = 8
+			.Rows = 9
 			.Clear()
 			.Row = 0 : .Col = 0 : .Text = "Name"
 			.Row = 0 : .Col = 1 : .Text = txt25.Text
@@ -334,10 +334,10 @@ L1:
 			.Row = 5 : .Col = 1 : .Text = CStr(del01)
 			.Row = 6 : .Col = 0 : .Text = "Delta2"
 			.Row = 6 : .Col = 1 : .Text = CStr(del02)
-			.Row = 6 : .Col = 0 : .Text = "T1"
-			.Row = 6 : .Col = 1 : .Text = CStr(del1A)
-			.Row = 7 : .Col = 0 : .Text = "T2"
-			.Row = 7 : .Col = 1 : .Text = CStr(del2A)
+			.Row = 7 : .Col = 0 : .Text = "T1"
+			.Row = 7 : .Col = 1 : .Text = CStr(del1A)
+			.Row = 8 : .Col = 0 : .Text = "T2"
+			.Row = 8 : .Col = 1 : .Text = CStr(del2A)
 
 		End With
 

@@ -261,21 +261,18 @@ Partial Friend Class Form4
         Dim xt, yt, xn, yn, xm1, ym1 As Single
         xm = 0
         ym = 0
-        del1 = del1 * (Math.PI / 180)
-        x1 = Math.Cos(del1) * t1
-        y1 = Math.Sin(del1) * t1
+        x1 = Math.Cos(del1 * (Math.PI / 180)) * t1
+        y1 = Math.Sin(del1 * (Math.PI / 180)) * t1
         xt = -x1
         yt = -y1
-        del2 = del2 * (Math.PI / 180)
-        x1 = Math.Cos(del2) * t2
-        y1 = Math.Sin(del2) * t2
+        x1 = Math.Cos(del2 * (Math.PI / 180)) * t2
+        y1 = Math.Sin(del2 * (Math.PI / 180)) * t2
         xn = x1
         yn = -y1
         mdavaran.davaran_amud(xt, yt, xm, ym, R1)
         ' Read back before the next mdavaran call, which writes to the same text boxes.
         xm1 = rasmeghos1.tx.Text
         ym1 = rasmeghos1.ty.Text
-        del1 = del1 * (180 / Math.PI)
         mdavaran.davaran_1(xm1, ym1, xt, yt, del1, 0)
         x2 = rasmeghos1.tx.Text
         y2 = rasmeghos1.ty.Text

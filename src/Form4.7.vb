@@ -17,18 +17,14 @@ Partial Class Form4
 
         x1 = 0 : y1 = 0
 
-        ' del1 is turned into radians in place for Cos and Sin and is converted back to degrees
-        ' before davaran_1, so the field ends in degrees again.
-        del1 = del1 * 0.017453292519943295
         ' The tangent intersection is the origin. The first tangent point lies t1 back along angle
         ' del1: del1 = 30 and t1 = 100 give x3 ≈ -86.6 and y3 = -50.
-        x2 = Cos(del1) * t1
-        y2 = Sin(del1) * t1
+        x2 = Cos(del1 * 0.017453292519943295) * t1
+        y2 = Sin(del1 * 0.017453292519943295) * t1
         x3 = -x2 : y3 = -y2
 
-        del2 = del2 * 0.017453292519943295
-        x2 = Cos(del2) * t2
-        y2 = Sin(del2) * t2
+        x2 = Cos(del2 * 0.017453292519943295) * t2
+        y2 = Sin(del2 * 0.017453292519943295) * t2
         ' The second tangent point is mirrored below the x axis: del2 = 30 and t2 = 100 give x4 ≈
         ' 86.6 and y4 = -50.
         x4 = x2
@@ -43,7 +39,6 @@ Partial Class Form4
         xd = rasmeghos1.tx.Text
         yd = rasmeghos1.ty.Text
 
-        del1 = del1 * 57.29577951308232
         davaran_1(xd, yd, x3, y3, del1, False)
 
         x5 = rasmeghos1.tx.Text
@@ -194,14 +189,12 @@ Partial Class Form4
 
         x1 = 0 : y1 = 0
 
-        del1 = del1 * 0.017453292519943295
-        x2 = Cos(del1) * t1
-        y2 = Sin(del1) * t1
+        x2 = Cos(del1 * 0.017453292519943295) * t1
+        y2 = Sin(del1 * 0.017453292519943295) * t1
         x3 = -x2 : y3 = -y2
 
-        del2 = del2 * 0.017453292519943295
-        x2 = Cos(del2) * t2
-        y2 = Sin(del2) * t2
+        x2 = Cos(del2 * 0.017453292519943295) * t2
+        y2 = Sin(del2 * 0.017453292519943295) * t2
         x4 = x2
         y4 = -y2
 
@@ -210,7 +203,6 @@ Partial Class Form4
         xd = rasmeghos1.tx.Text
         yd = rasmeghos1.ty.Text
 
-        del1 = del1 * 57.29577951308232
         davaran_1(xd, yd, x3, y3, del1, False)
 
         x5 = rasmeghos1.tx.Text

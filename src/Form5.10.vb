@@ -18,10 +18,7 @@ Partial Class Form5
         'محاسبه گوشۀ B
         G1x = -t1 : G1y = 0
         'محاسبۀ نقطۀC
-        del = del * (PI / 180)
-        ' From here on the field del holds radians, and every later reader of del sees the
-        ' converted value.
-        P3x = Cos(del) * t2 : P3y = Sin(del) * t2
+        P3x = Cos(del * (PI / 180)) * t2 : P3y = Sin(del * (PI / 180)) * t2
         ' The second tangent ends at G2, which is P3 mirrored below the x axis, t2 from the
         ' origin. The last arc ends there.
         G2x = P3x : G2y = -P3y ' این نقطه برای درج کمان نیاز است 
@@ -149,8 +146,7 @@ Partial Class Form5
         'محاسبه گوشۀ B
         G1x = -t1 : G1y = 0
         'محاسبۀ نقطۀC
-        del = del * (PI / 180)
-        P3x = Cos(del) * t2 : P3y = Sin(del) * t2
+        P3x = Cos(del * (PI / 180)) * t2 : P3y = Sin(del * (PI / 180)) * t2
         G2x = P3x : G2y = -P3y ' این نقطه برای درج کمان نیاز است 
         'محاسبۀ نقطۀ O
         P2x = G1x : P2y = G1y - R1

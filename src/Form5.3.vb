@@ -204,9 +204,9 @@ Partial Friend Class Form5
 
             If Val(t2x) >= Val(t2) - 10 And Val(t2x) <= Val(t2) + 10 Then
                 GoTo 6
-            ElseIf N < 500 Then
+            ElseIf m < 500 Then
                 GoTo 3
-            ElseIf N >= 500 Then
+            ElseIf m >= 500 Then
                 GoTo 6
             End If
 3:      Loop
@@ -216,7 +216,7 @@ Partial Friend Class Form5
         R1 = (p1 / (1 - Cos(del1r))) + R2
         R3 = (p2 / (1 - Cos(del3r))) + R2
         l1 = R1 * del1r
-        l2 = R2 * del2r
+        l2 = R2 * (delr - (del1r + del3r))
         l3 = R3 * del3r
         L = l1 + l2 + l3
         ' Radians back to degrees (180 / pi).

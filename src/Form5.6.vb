@@ -62,9 +62,9 @@ pp1:
 			
 			t2x = (p1 + R2 - p2 * Math.Cos(delr) / (1 - Math.Cos(del3r)) - R2 * Math.Cos(delr) + p2 * Math.Cos(delr - del3r) / (1 - Math.Cos(del3r))) / Math.Sin(delr)
 			If Val(t2x) >= Val(t2) - 1 And Val(t2x) <= Val(t2) + 1 Then GoTo pp2
-			If N < 500 Then Continue Do
+			If m < 500 Then Continue Do
 			
-			If N >= 500 Then GoTo pp2
+			If m >= 500 Then GoTo pp2
 		Loop 
 		GoTo Err2
 		
@@ -76,7 +76,7 @@ pp2:
 		R3 = p2 / ((1 - Math.Cos(del3r))) + R2
 		
 		l1 = R1 * del1r
-		l2 = R2 * del2r
+		l2 = R2 * (delr - (del1r + del3r))
 		
 		l3 = R3 * del3r
 		L = l1 + l2 + l3

@@ -206,11 +206,11 @@ Partial Friend Class Form5
 				txt27.Text = m1
 				txt21.Text = m2
 				txt22.Text = m3
-				txt24.Text = m6
+				txt24.Text = m5
 				txt23.Text = m4
 				' Setting txt24 and txt23 just above copied them into txt25 and txt26. These two
 				' lines must stay after those so the stored values replace the copies.
-				txt25.Text = m5
+				txt25.Text = m6
 				txt26.Text = m7
 				Text2.Text = m8
 			End If 
@@ -302,8 +302,8 @@ Partial Friend Class Form5
 				txt36.Text = m7
 				' txt37 is set after txt36 so the stored value replaces the copy made by
 				' txt36_TextChanged.
-				txt37.Text = m7
-				Text2.Text = m8
+				txt37.Text = m8
+				Text2.Text = m9
 			End If 
 		Loop 
 		FileClose()
@@ -365,7 +365,7 @@ Partial Friend Class Form5
 				txt43.Text = m4
 				txt44.Text = m5
 				txt45.Text = m6
-				Text2.Text = m8
+				Text2.Text = m7
 			End If 
 		Loop 
 		FileClose()

@@ -20,11 +20,10 @@ Partial Friend Class Form5
         ' first tangent point is t1 to the left of the vertex.
         x1 = -t1
         y1 = 0
-        del = del * (PI / 180)
         ' The second tangent point lies t2 along a line turned del below the positive x-axis. For
         ' example, del of 30 degrees and t2 of 100 give (86.60, -50.00).
-        dx = Cos(del) * t2
-        dy = Sin(del) * t2
+        dx = Cos(del * (PI / 180)) * t2
+        dy = Sin(del * (PI / 180)) * t2
         x2 = dx
         y2 = -dy
         cx1 = x1
@@ -172,9 +171,8 @@ Partial Friend Class Form5
 
         x1 = -t1
         y1 = 0
-        del = del * (PI / 180)
-        dx = Cos(del) * t2
-        dy = Sin(del) * t2
+        dx = Cos(del * (PI / 180)) * t2
+        dy = Sin(del * (PI / 180)) * t2
         x2 = dx
         y2 = -dy
         cx1 = x1
