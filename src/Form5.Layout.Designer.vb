@@ -441,7 +441,7 @@ Partial Class Form5
         '
         Me.Label33.AutoSize = True
         Me.Label33.BackColor = System.Drawing.Color.White
-        Me.Label33.Location = New System.Drawing.Point(158, 254)
+        Me.Label33.Location = New System.Drawing.Point(120, 264)
         Me.Label33.Name = "Label33"
         Me.Label33.TabIndex = 4
         Me.Label33.Text = "∆2"
@@ -450,7 +450,7 @@ Partial Class Form5
         '
         Me.Label34.AutoSize = True
         Me.Label34.BackColor = System.Drawing.Color.White
-        Me.Label34.Location = New System.Drawing.Point(52, 212)
+        Me.Label34.Location = New System.Drawing.Point(172, 254)
         Me.Label34.Name = "Label34"
         Me.Label34.TabIndex = 5
         Me.Label34.Text = "∆3"
@@ -459,7 +459,7 @@ Partial Class Form5
         '
         Me.Label35.AutoSize = True
         Me.Label35.BackColor = System.Drawing.Color.White
-        Me.Label35.Location = New System.Drawing.Point(188, 212)
+        Me.Label35.Location = New System.Drawing.Point(52, 212)
         Me.Label35.Name = "Label35"
         Me.Label35.TabIndex = 6
         Me.Label35.Text = "R1"
@@ -468,7 +468,7 @@ Partial Class Form5
         '
         Me.Label36.AutoSize = True
         Me.Label36.BackColor = System.Drawing.Color.White
-        Me.Label36.Location = New System.Drawing.Point(28, 236)
+        Me.Label36.Location = New System.Drawing.Point(120, 228)
         Me.Label36.Name = "Label36"
         Me.Label36.TabIndex = 7
         Me.Label36.Text = "R2"
@@ -477,7 +477,7 @@ Partial Class Form5
         '
         Me.Label37.AutoSize = True
         Me.Label37.BackColor = System.Drawing.Color.White
-        Me.Label37.Location = New System.Drawing.Point(222, 236)
+        Me.Label37.Location = New System.Drawing.Point(188, 212)
         Me.Label37.Name = "Label37"
         Me.Label37.TabIndex = 8
         Me.Label37.Text = "R3"
@@ -817,7 +817,7 @@ Partial Class Form5
         '
         Me.Label42.AutoSize = True
         Me.Label42.BackColor = System.Drawing.Color.White
-        Me.Label42.Location = New System.Drawing.Point(158, 254)
+        Me.Label42.Location = New System.Drawing.Point(120, 264)
         Me.Label42.Name = "Label42"
         Me.Label42.TabIndex = 4
         Me.Label42.Text = "∆2"
@@ -826,7 +826,7 @@ Partial Class Form5
         '
         Me.Label43.AutoSize = True
         Me.Label43.BackColor = System.Drawing.Color.White
-        Me.Label43.Location = New System.Drawing.Point(52, 212)
+        Me.Label43.Location = New System.Drawing.Point(172, 254)
         Me.Label43.Name = "Label43"
         Me.Label43.TabIndex = 5
         Me.Label43.Text = "∆3"
@@ -835,7 +835,7 @@ Partial Class Form5
         '
         Me.Label44.AutoSize = True
         Me.Label44.BackColor = System.Drawing.Color.White
-        Me.Label44.Location = New System.Drawing.Point(188, 212)
+        Me.Label44.Location = New System.Drawing.Point(52, 212)
         Me.Label44.Name = "Label44"
         Me.Label44.TabIndex = 6
         Me.Label44.Text = "R1"
@@ -844,7 +844,7 @@ Partial Class Form5
         '
         Me.Label45.AutoSize = True
         Me.Label45.BackColor = System.Drawing.Color.White
-        Me.Label45.Location = New System.Drawing.Point(28, 236)
+        Me.Label45.Location = New System.Drawing.Point(120, 228)
         Me.Label45.Name = "Label45"
         Me.Label45.TabIndex = 7
         Me.Label45.Text = "R2"
@@ -853,7 +853,7 @@ Partial Class Form5
         '
         Me.Label46.AutoSize = True
         Me.Label46.BackColor = System.Drawing.Color.White
-        Me.Label46.Location = New System.Drawing.Point(222, 236)
+        Me.Label46.Location = New System.Drawing.Point(188, 212)
         Me.Label46.Name = "Label46"
         Me.Label46.TabIndex = 8
         Me.Label46.Text = "R3"
@@ -1142,7 +1142,7 @@ Partial Class Form5
         '
         Me.Label51.AutoSize = True
         Me.Label51.BackColor = System.Drawing.Color.White
-        Me.Label51.Location = New System.Drawing.Point(158, 254)
+        Me.Label51.Location = New System.Drawing.Point(120, 264)
         Me.Label51.Name = "Label51"
         Me.Label51.TabIndex = 4
         Me.Label51.Text = "∆2"
@@ -1151,7 +1151,7 @@ Partial Class Form5
         '
         Me.Label52.AutoSize = True
         Me.Label52.BackColor = System.Drawing.Color.White
-        Me.Label52.Location = New System.Drawing.Point(52, 212)
+        Me.Label52.Location = New System.Drawing.Point(172, 254)
         Me.Label52.Name = "Label52"
         Me.Label52.TabIndex = 5
         Me.Label52.Text = "∆3"
@@ -1160,7 +1160,7 @@ Partial Class Form5
         '
         Me.Label53.AutoSize = True
         Me.Label53.BackColor = System.Drawing.Color.White
-        Me.Label53.Location = New System.Drawing.Point(188, 212)
+        Me.Label53.Location = New System.Drawing.Point(52, 212)
         Me.Label53.Name = "Label53"
         Me.Label53.TabIndex = 6
         Me.Label53.Text = "R1"
@@ -1169,7 +1169,7 @@ Partial Class Form5
         '
         Me.Label54.AutoSize = True
         Me.Label54.BackColor = System.Drawing.Color.White
-        Me.Label54.Location = New System.Drawing.Point(28, 236)
+        Me.Label54.Location = New System.Drawing.Point(120, 228)
         Me.Label54.Name = "Label54"
         Me.Label54.TabIndex = 7
         Me.Label54.Text = "R2"
@@ -1178,7 +1178,7 @@ Partial Class Form5
         '
         Me.Label55.AutoSize = True
         Me.Label55.BackColor = System.Drawing.Color.White
-        Me.Label55.Location = New System.Drawing.Point(222, 236)
+        Me.Label55.Location = New System.Drawing.Point(188, 212)
         Me.Label55.Name = "Label55"
         Me.Label55.TabIndex = 8
         Me.Label55.Text = "R3"
@@ -1493,7 +1493,7 @@ Partial Class Form5
         '
         Me.Label60.AutoSize = True
         Me.Label60.BackColor = System.Drawing.Color.White
-        Me.Label60.Location = New System.Drawing.Point(158, 254)
+        Me.Label60.Location = New System.Drawing.Point(120, 264)
         Me.Label60.Name = "Label60"
         Me.Label60.TabIndex = 4
         Me.Label60.Text = "∆2"
@@ -1502,7 +1502,7 @@ Partial Class Form5
         '
         Me.Label61.AutoSize = True
         Me.Label61.BackColor = System.Drawing.Color.White
-        Me.Label61.Location = New System.Drawing.Point(52, 212)
+        Me.Label61.Location = New System.Drawing.Point(172, 254)
         Me.Label61.Name = "Label61"
         Me.Label61.TabIndex = 5
         Me.Label61.Text = "∆3"
@@ -1511,7 +1511,7 @@ Partial Class Form5
         '
         Me.Label62.AutoSize = True
         Me.Label62.BackColor = System.Drawing.Color.White
-        Me.Label62.Location = New System.Drawing.Point(188, 212)
+        Me.Label62.Location = New System.Drawing.Point(52, 212)
         Me.Label62.Name = "Label62"
         Me.Label62.TabIndex = 6
         Me.Label62.Text = "R1"
@@ -1520,7 +1520,7 @@ Partial Class Form5
         '
         Me.Label63.AutoSize = True
         Me.Label63.BackColor = System.Drawing.Color.White
-        Me.Label63.Location = New System.Drawing.Point(28, 236)
+        Me.Label63.Location = New System.Drawing.Point(120, 228)
         Me.Label63.Name = "Label63"
         Me.Label63.TabIndex = 7
         Me.Label63.Text = "R2"
@@ -1529,7 +1529,7 @@ Partial Class Form5
         '
         Me.Label64.AutoSize = True
         Me.Label64.BackColor = System.Drawing.Color.White
-        Me.Label64.Location = New System.Drawing.Point(222, 236)
+        Me.Label64.Location = New System.Drawing.Point(188, 212)
         Me.Label64.Name = "Label64"
         Me.Label64.TabIndex = 8
         Me.Label64.Text = "R3"
