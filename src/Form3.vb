@@ -99,7 +99,6 @@ Friend Class Form3
 		Call zaban()
 		Command12.Enabled = False
 		Button1.Enabled = False
-		txt1.Text = Form2.lbl1.Text
 		' The data file path is built from the masir1 text plus a fixed suffix.
 		tmasir1.Text = masirs.masir1.Text & "_SCCurves.js"
 		Dim n As Short
@@ -110,6 +109,7 @@ Friend Class Form3
 		FileClose()
 		' Starts in save mode with empty fields before the list is filled.
 		Command22.PerformClick()
+		txt1.Text = Form2.lbl1.Text
 		Call activation()
 	End Sub
 
@@ -317,8 +317,8 @@ Friend Class Form3
 
 		Dim zerey As Single = 0
 
-		' From here on Delta holds radians until cmd2 recomputes it from txt2.
-		Delta = Delta * (Math.PI / 180)
+		' The local Delta holds radians; the field keeps degrees for Results and Button1.
+		Dim Delta As Single = Me.Delta * (Math.PI / 180)
 		Dim x1 As Single = Cos(Delta / 2) * T
 		Dim y1 As Single = Sin(Delta / 2) * T
 		Dim x2 As Single = -x1
