@@ -96,9 +96,8 @@ Partial Friend Class Form8
         '*********************  رسم پلاین ******************************
 
         CadClearVertices()
-        ' Every point is shifted by -T. The first segment runs level at height y1, from x=-T to
-        ' x1-T.
-        CadAddVertex(-T, y1, 0)
+        ' Every point is shifted by -T. The spiral starts on the tangent at (-T, 0).
+        CadAddVertex(-T, 0, 0)
         CadAddVertex(x1 - T, y1, 0)
         CadAddVertex(x2 - T, y2, 0)
         CadAddVertex(x3 - T, y3, 0)
@@ -118,7 +117,7 @@ Partial Friend Class Form8
         ' davaran returns its point through rasmeghos1.tx and ty, so each read must come straight
         ' after its call. It is given T - xk, the first curve's x reflected about x=0. Non-numeric
         ' text in those boxes raises a conversion error that L0 swallows.
-        Call davaran(T, y1, del, True)
+        Call davaran(T, 0, del, True)
         tx1 = rasmeghos1.tx.Text
         ty1 = rasmeghos1.ty.Text
 
@@ -292,7 +291,7 @@ L0:
         '*********************  رسم پلاین ******************************
 
         CadClearVertices()
-        CadAddVertex(-T, y1, 0)
+        CadAddVertex(-T, 0, 0)
         CadAddVertex(x1 - T, y1, 0)
         CadAddVertex(x2 - T, y2, 0)
         CadAddVertex(x3 - T, y3, 0)
@@ -311,7 +310,7 @@ L0:
 
         ' Each davaran result is read back from rasmeghos1.tx and ty right after its call. Its
         ' input T - xk mirrors the first curve about x=0.
-        Call davaran(T, y1, del, True)
+        Call davaran(T, 0, del, True)
         tx1 = rasmeghos1.tx.Text
         ty1 = rasmeghos1.ty.Text
 

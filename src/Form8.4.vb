@@ -148,7 +148,7 @@ Partial Friend Class Form8
 
         ''PolyLine
         CadClearVertices()
-        CadAddVertex(-T, y1, 0)
+        CadAddVertex(-T, 0, 0)
         CadAddVertex(x1 - T, y1, 0)
         CadAddVertex(o - T, x2, 0)
         CadAddVertex(p - T, x3, 0)
@@ -168,7 +168,7 @@ Partial Friend Class Form8
 
         ' Mirrored branch: each point is passed as T - x, and davaran's result is read back from
         ' the rasmeghos1 text boxes.
-        mdavaran.davaran(T, y1, del, True)
+        mdavaran.davaran(T, 0, del, True)
         ' Converts the text box string to Single. Text that cannot be parsed sends control to aha.
         c = rasmeghos1.tx.Text
         d = rasmeghos1.ty.Text

@@ -148,8 +148,8 @@ Partial Friend Class Form8
 
         List1.Items.Add("X0=  " & CStr(x0) & "     Y0=  " & CStr(y0))
         CadApi.CadClearVertices()
-        ' Every drawn x is shifted by -T. This first vertex uses y1 as its height.
-        CadApi.CadAddVertex(-T, y1, 0)
+        ' Every drawn x is shifted by -T. The first vertex is on the tangent, y = 0.
+        CadApi.CadAddVertex(-T, 0, 0)
         CadApi.CadAddVertex(x1 - T, y1, 0)
 
         CadApi.CadAddVertex(x2 - T, y2, 0)
@@ -170,7 +170,7 @@ Partial Friend Class Form8
         CadApi.CadClearVertices()
         ' davaran hands back its result through rasmeghos1.tx and ty as text. Each pair has to be
         ' read before the next call overwrites it.
-        mdavaran.davaran(T, y1, del, True)
+        mdavaran.davaran(T, 0, del, True)
         c = rasmeghos1.tx.Text
         d = rasmeghos1.ty.Text
         CadApi.CadAddVertex(c, d, 0)

@@ -136,7 +136,7 @@ Partial Friend Class Form8
 
 		' Points are shifted by -T, which puts the start of the first spiral at x = -T.
 		Call CadApi.CadClearVertices()
-		Call CadApi.CadAddVertex(-T, y1, 0)
+		Call CadApi.CadAddVertex(-T, 0, 0)
 		Call CadApi.CadAddVertex(x1 - T, y1, 0)
 		Call CadApi.CadAddVertex(xii - T, y2, 0)
 		Call CadApi.CadAddVertex(xiii - T, y3, 0)
@@ -159,7 +159,7 @@ Partial Friend Class Form8
 
 		' davaran's result is read back from rasmeghos1.tx and ty, so each read must follow its
 		' own call.
-		Call mdavaran.davaran(T, y1, del, True)
+		Call mdavaran.davaran(T, 0, del, True)
 		x = CSng(rasmeghos1.tx.Text)
 		y = CSng(rasmeghos1.ty.Text)
 		CadApi.CadAddVertex(x, y, 0)
@@ -380,7 +380,7 @@ L2:
 		y0 = Round(y0, 3)
 		List1.Items.Add("X0=  " & x0 & "     Y0=  " & y0)
 		Call CadApi.CadClearVertices()
-		Call CadApi.CadAddVertex(-T, y1, 0)
+		Call CadApi.CadAddVertex(-T, 0, 0)
 		Call CadApi.CadAddVertex(x1 - T, y1, 0)
 		Call CadApi.CadAddVertex(xii - T, y2, 0)
 		Call CadApi.CadAddVertex(xiii - T, y3, 0)
@@ -388,7 +388,7 @@ L2:
 		hent = CadApi.CadAddPolyline(draw2.hDwg, 0, 0)
 		CadApi.CadClearVertices()
 
-		Call mdavaran.davaran(T, y1, del, True)
+		Call mdavaran.davaran(T, 0, del, True)
 		x = CSng(rasmeghos1.tx.Text)
 		y = CSng(rasmeghos1.ty.Text)
 		CadApi.CadAddVertex(x, y, 0)

@@ -70,14 +70,14 @@ Partial Friend Class Form8
         Call CadApi.CadClearVertices()
         ' The first spiral is drawn shifted left by T. The second one passes T - x to davaran,
         ' mirroring the x offsets about zero.
-        Call CadApi.CadAddVertex(-T, y1, 0.0#)
+        Call CadApi.CadAddVertex(-T, 0, 0.0#)
         Call CadApi.CadAddVertex(x1 - T, y1, 0.0#)
         Call CadApi.CadAddVertex(x2 - T, y22, 0.0#)
         Call CadApi.CadAddVertex(x3 - T, y33, 0.0#)
         Call CadApi.CadAddVertex(x4 - T, y44, 0.0#)
         v = CadApi.CadAddPolyline(My.Forms.draw2.hDwg, 0, 0)
         Call CadApi.CadClearVertices()
-        Call mdavaran.davaran(T, y1, del, True)
+        Call mdavaran.davaran(T, 0, del, True)
         ' The davaran result is read back as text from rasmeghos1.tx and ty, so each read must
         ' directly follow its own call. Text that does not convert to Single raises an error,
         ' which ends the handler.
@@ -187,7 +187,7 @@ err_Renamed:
         y0 = Round(y0, 3)
         List1.Items.Add("X0=  " & CStr(x0) & "     Y0=  " & CStr(y0))
         Call CadApi.CadClearVertices()
-        Call CadApi.CadAddVertex(-T, y1, 0.0#)
+        Call CadApi.CadAddVertex(-T, 0, 0.0#)
         Call CadApi.CadAddVertex(x1 - T, y1, 0.0#)
         Call CadApi.CadAddVertex(x2 - T, y22, 0.0#)
         Call CadApi.CadAddVertex(x3 - T, y33, 0.0#)
@@ -195,7 +195,7 @@ err_Renamed:
         Call CadApi.CadAddVertex(x5 - T, y55, 0.0#)
         v = CadApi.CadAddPolyline(My.Forms.draw2.hDwg, 0, 0)
         Call CadApi.CadClearVertices()
-        Call mdavaran.davaran(T, y1, del, True)
+        Call mdavaran.davaran(T, 0, del, True)
         z = rasmeghos1.tx.Text
         s = rasmeghos1.ty.Text
         Call CadApi.CadAddVertex(z, s, 0.0#)
@@ -317,7 +317,7 @@ err_Renamed:
         y0 = Round(y0, 3)
         List1.Items.Add("X0=  " & CStr(x0) & "     Y0=  " & CStr(y0))
         Call CadApi.CadClearVertices()
-        Call CadApi.CadAddVertex(-T, y1, 0.0#)
+        Call CadApi.CadAddVertex(-T, 0, 0.0#)
         Call CadApi.CadAddVertex(x1 - T, y1, 0.0#)
         Call CadApi.CadAddVertex(x2 - T, y22, 0.0#)
         Call CadApi.CadAddVertex(x3 - T, y33, 0.0#)
@@ -326,7 +326,7 @@ err_Renamed:
         Call CadApi.CadAddVertex(x6 - T, y66, 0.0#)
         v = CadApi.CadAddPolyline(My.Forms.draw2.hDwg, 0, 0)
         Call CadApi.CadClearVertices()
-        Call mdavaran.davaran(T, y1, del, True)
+        Call mdavaran.davaran(T, 0, del, True)
         z = rasmeghos1.tx.Text
         s = rasmeghos1.ty.Text
         Call CadApi.CadAddVertex(z, s, 0.0#)

@@ -93,7 +93,7 @@ Partial Friend Class Form8
         '------------------------------------------------------------------
         CadApi.CadClearVertices()
         'رسم خط در طرف چپ
-        CadApi.CadAddVertex(-T, y1, 0.0#)
+        CadApi.CadAddVertex(-T, 0, 0.0#)
         ' The left branch is shifted by −T, so its x runs from −T toward x7 − T.
         CadApi.CadAddVertex(x1 - T, y1, 0.0#)
         CadApi.CadAddVertex(x2 - T, y2, 0.0#)
@@ -109,7 +109,7 @@ Partial Friend Class Form8
         CadApi.CadClearVertices()
 
         '*********************************************
-        davaran(T, y1, del, True)
+        davaran(T, 0, del, True)
         ' davaran returns its result through the text boxes of rasmeghos1, so each read must
         ' follow its own call. Option Strict Off converts the text to Single, and non-numeric text
         ' raises an error and jumps to finish.
@@ -257,7 +257,7 @@ finish:
         '------------------------------------------------------------------
         CadApi.CadClearVertices()
         'رسم خط در طرف چپ
-        CadApi.CadAddVertex(-T, y1, 0.0#)
+        CadApi.CadAddVertex(-T, 0, 0.0#)
         CadApi.CadAddVertex(x1 - T, y1, 0.0#)
         CadApi.CadAddVertex(x2 - T, y2, 0.0#)
         CadApi.CadAddVertex(x3 - T, y3, 0.0#)
@@ -270,7 +270,7 @@ finish:
         pline = CadApi.CadAddPolyline(draw2.hDwg, 0, 0)
         CadApi.CadClearVertices()
         '*********************************************
-        davaran(T, y1, del, True)
+        davaran(T, 0, del, True)
         xcc = rasmeghos1.tx.Text
         ycc = rasmeghos1.ty.Text
         CadApi.CadAddVertex(xcc, ycc, 0.0#)

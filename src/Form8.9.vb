@@ -112,7 +112,7 @@ Partial Friend Class Form8
 		' Every x is shifted by −T, the same shift used for the radius lines and the arc centre
 		' further down.
 		CadApi.CadClearVertices()
-		CadApi.CadAddVertex(-T, y1, 0)
+		CadApi.CadAddVertex(-T, 0, 0)
 		CadApi.CadAddVertex(x1 - T, y1, 0)
 		CadApi.CadAddVertex(x2 - T, y2, 0)
 		CadApi.CadAddVertex(x3 - T, y3, 0)
@@ -133,7 +133,7 @@ Partial Friend Class Form8
 		' davaran leaves its result in rasmeghos1.tx and rasmeghos1.ty. Each result must be read
 		' before the next call overwrites it. Text that is not numeric raises an error on
 		' assignment to the Single x and y.
-		Call davaran(T, y1, del, True)
+		Call davaran(T, 0, del, True)
 		
 		
 		

@@ -149,7 +149,7 @@ Partial Friend Class Form8
         ' Cleared so each polyline gets only its own vertices.
         CadApi.CadClearVertices()
 
-        CadApi.CadAddVertex(-T, y1, 0.0#)
+        CadApi.CadAddVertex(-T, 0, 0.0#)
         CadApi.CadAddVertex(x1 - T, y1, 0.0#)
         CadApi.CadAddVertex(x2 - T, y2, 0.0#)
         CadApi.CadAddVertex(x3 - T, y3, 0.0#)
@@ -168,7 +168,7 @@ Partial Friend Class Form8
         CadApi.CadClearVertices()
         ' The second spiral is mirrored (x → T − x) and transformed by davaran. The result is read
         ' back from rasmeghos1.tx/ty, so each call must come before its read.
-        mdavaran.davaran(T, y1, del, True)
+        mdavaran.davaran(T, 0, del, True)
         cx0 = rasmeghos1.tx.Text
         cy0 = rasmeghos1.ty.Text
         CadApi.CadAddVertex(cx0, cy0, 0.0#)
