@@ -4,7 +4,7 @@ Public Class alldata
 
     Private Sub msf1_ClickEvent(ByVal sender As Object, ByVal e As System.EventArgs) Handles msf1.ClickEvent
         ' The clicked cell's text is also kept in the hidden Txtclip, which Button1 copies.
-        My.Computer.Clipboard.SetText(msf1.Clip)
+        If msf1.Clip <> "" Then My.Computer.Clipboard.SetText(msf1.Clip)
         Txtclip.Text = msf1.Clip
     End Sub
 

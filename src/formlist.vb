@@ -22,7 +22,7 @@ Friend Class formlist
     Private Sub msf1_ClickEvent(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles msf1.ClickEvent
         ' The selected cell text is also kept in Txtclip, so the Edit/copy menu can put it back on
         ' the clipboard later.
-        My.Computer.Clipboard.SetText(msf1.Clip)
+        If msf1.Clip <> "" Then My.Computer.Clipboard.SetText(msf1.Clip)
         Txtclip.Text = msf1.Clip
     End Sub
 
