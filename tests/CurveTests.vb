@@ -1,0 +1,329 @@
+Imports System.Reflection
+
+''' <summary>
+''' Horizontal curves: Form2 (minimum radius), Form3 (simple), Form7 (serpentine), Form8 (spiral),
+''' their Results/All grids (formlist, alldata). Form3, Form7, Form8 and alldata are MDI children
+''' that show main, so their bodies run in a child process.
+''' </summary>
+Public Class CurveTests
+
+    ''' <summary>Shows main (its Load resets masir1), then opens a project in a fresh temp folder.</summary>
+    Private Shared Function NewProject() As String
+        Ui.Forms.main.Show()
+        Dim dir As String = Path.Combine(Path.GetTempPath(), Path.GetRandomFileName())
+        Directory.CreateDirectory(dir)
+        Ui.Forms.masirs.masir1.Text = Path.Combine(dir, "p")
+        Return Ui.Forms.masirs.masir1.Text
+    End Function
+
+    ''' <summary>"Label=  value" list lines by label.</summary>
+    Private Shared Function Values(ByVal items As IEnumerable) As Dictionary(Of String, String)
+        Dim d As New Dictionary(Of String, String)
+        For Each s As String In items
+            d(s.Substring(0, s.IndexOf("="c)).Trim()) = s.Substring(s.IndexOf("="c) + 1).Trim()
+        Next
+        Return d
+    End Function
+
+    Private Shared Sub Near(ByVal expected As Double, ByVal actual As String)
+        Assert.InRange(CDbl(actual), expected - 0.0015, expected + 0.0015)
+    End Sub
+
+    Private Shared Function Cells(ByVal g As AxMSFlexGridLib.AxMSFlexGrid) As String()()
+        Dim rows As New List(Of String())
+        For r As Integer = 0 To g.Rows - 1
+            Dim row As New List(Of String)
+            For c As Integer = 0 To g.Cols - 1
+                g.Row = r
+                g.Col = c
+                row.Add(g.Text.Trim())
+            Next
+            rows.Add(row.ToArray())
+        Next
+        Return rows.ToArray()
+    End Function
+
+    Private Shared Sub ClickCell(ByVal g As Control, ByVal row As Integer, ByVal col As Integer)
+        Dim m = GetType(Control).GetMethod("OnMouseClick", BindingFlags.NonPublic Or BindingFlags.Instance)
+        m.Invoke(g, New Object() {New MouseEventArgs(MouseButtons.Left, 1, col * 80 + 5, row * 18 + 5, 0)})
+    End Sub
+
+    ' ---- Form2 ----
+
+    <Fact>
+    Public Sub Form2RadiusGoesToForm3()
+        Child.Run("CurveTests.Form2RadiusGoesToForm3Body")
+    End Sub
+
+    Public Shared Sub Form2RadiusGoesToForm3Body()
+        NewProject()
+        Dim f2 = Ui.Forms.Form2
+        f2.Show()
+        f2.txt1.Text = "80"
+        f2.txt2.Text = "0.08"
+        f2.txt3.Text = "0.1"
+        f2.Command1.PerformClick()
+        ' R = V² / (127.2 (e + f)) = 6400 / 22.896
+        Near(279.525, f2.lbl1.Text)
+        Ui.Forms.Form3.Show()
+        Assert.Equal(f2.lbl1.Text, Ui.Forms.Form3.txt1.Text)
+    End Sub
+
+    ' ---- Form3 ----
+
+    <Fact>
+    Public Sub Form3ComputesSavesReopensAndDeletes()
+        Child.Run("CurveTests.Form3JobBody")
+    End Sub
+
+    Public Shared Sub Form3JobBody()
+        Dim file As String = NewProject() & "_SCCurves.js"
+        Dim f = Ui.Forms.Form3
+        f.Show()
+        f.chk1.Checked = True
+        f.txt1.Text = "100"
+        f.txt2.Text = "60"
+        f.txt3.Text = "c1"
+        f.cmd2.PerformClick()
+        Dim v = Values(f.List1.Items)
+        Dim d As Double = Math.PI / 3
+        Near(100 * Math.Tan(d / 2), v("T"))
+        Near(100 * d, v("L"))
+        Near(200 * Math.Sin(d / 2), v("C"))
+        Near(100 * Math.Tan(d / 2) * Math.Tan(d / 4), v("BI"))
+        Near(100 * (1 - Math.Cos(d / 2)), v("M"))
+        f.Command11.PerformClick()
+        Assert.Equal("", f.txt1.Text)
+        f.txt3.Text = "c1"
+        Assert.Equal({"100", "60"}, {f.txt1.Text, f.txt2.Text})
+        Assert.True(f.Command99.Enabled)
+        f.Command99.PerformClick()
+        Assert.Equal("", IO.File.ReadAllText(file))
+        Assert.Equal(0, f.Combo1.Items.Count)
+    End Sub
+
+    <Fact>
+    Public Sub Form3ResultsOfADrawnCurveShowDeltaInDegrees()
+        Child.Run("CurveTests.Form3ResultsBody")
+    End Sub
+
+    Public Shared Sub Form3ResultsBody()
+        NewProject()
+        Dim f = Ui.Forms.Form3
+        f.Show()
+        f.chdraw.Checked = True
+        f.txt1.Text = "100"
+        f.txt2.Text = "60"
+        f.txt3.Text = "c1"
+        f.cmd2.PerformClick()
+        f.Command12.PerformClick()
+        Dim g = Cells(Ui.Forms.formlist.msf1)
+        Assert.Equal({"Name", "c1"}, g(0))
+        Assert.Equal({"Rmin", "100"}, g(1))
+        Assert.Equal({"Delta", "60"}, g(2))
+        Assert.Equal("T", g(3)(0))
+        Near(57.735, g(3)(1))
+        Assert.Equal(4, Ui.Forms.formlist.List1.Items.Count)
+    End Sub
+
+    <Fact>
+    Public Sub Form3AllListsTheSavedCurves()
+        Child.Run("CurveTests.Form3AllBody")
+    End Sub
+
+    Public Shared Sub Form3AllBody()
+        NewProject()
+        Dim f = Ui.Forms.Form3
+        f.Show()
+        For Each c In {({"a", "100", "60"}), ({"b", "250", "30"})}
+            f.txt3.Text = c(0)
+            f.txt1.Text = c(1)
+            f.txt2.Text = c(2)
+            f.Command11.PerformClick()
+        Next
+        f.Command66.PerformClick()
+        Dim g = Cells(Ui.Forms.alldata.msf1)
+        Assert.Equal(4, g.Length)
+        Assert.Equal({"1", "a", "100", "60"}, g(1))
+        Assert.Equal({"2", "b", "250", "30"}, g(2))
+        Assert.Equal("2", Ui.Forms.alldata.txtnn.Text)
+    End Sub
+
+    ' ---- Form7 ----
+
+    <Fact>
+    Public Sub Form7ComputesSavesReopensAndDeletes()
+        Child.Run("CurveTests.Form7JobBody")
+    End Sub
+
+    ''' <summary>Types R = 50, Delta = 120, R2 = 30, m = 20 into Form7.</summary>
+    Private Shared Function Form7With(ByVal name As String) As FendeBex.Form7
+        Dim f = Ui.Forms.Form7
+        f.Show()
+        f.Text1.Text = name
+        f.txt1.Text = "50"
+        f.txt2.Text = "120"
+        f.txt3.Text = "30"
+        f.txt4.Text = "20"
+        Return f
+    End Function
+
+    Public Shared Sub Form7JobBody()
+        Dim file As String = NewProject() & "_RLCurves.js"
+        Dim f = Form7With("s1")
+        f.Command1.PerformClick()
+        Dim v = Values(f.List1.Items)
+        ' Inner tangent of the circles (R2 at the tangent point, R at the PI): T² + R2² = m² + (R + R2)².
+        Near(Math.Sqrt(20 ^ 2 + 80 ^ 2 - 30 ^ 2), v("T"))
+        Near(54.63, v("Delta aux"))
+        Near(120 + 2 * 54.63, v("Delta main"))
+        Near(28.604, v("L aux1"))
+        Near(200.067, v("L main"))
+        Near(28.604, v("L aux2"))
+        Near(2 * 28.604 + 2 * 20 + 200.067, v("L"))
+        f.Command11.PerformClick()
+        Assert.Equal("""s1"",""50"",""120"",""30"",""20""", IO.File.ReadAllText(file).Trim())
+        Assert.Equal("", f.txt1.Text)
+        f.Text1.Text = "s1"
+        Assert.Equal({"50", "120", "30", "20"}, {f.txt1.Text, f.txt2.Text, f.txt3.Text, f.txt4.Text})
+        f.Command99.PerformClick()
+        Assert.Equal("", IO.File.ReadAllText(file))
+        Assert.Equal(0, f.Combo1.Items.Count)
+    End Sub
+
+    <Fact>
+    Public Sub Form7RefusesAMissingAuxiliaryRadius()
+        Child.Run("CurveTests.Form7RefusesBody")
+    End Sub
+
+    Public Shared Sub Form7RefusesBody()
+        NewProject()
+        Dim f = Form7With("s1")
+        f.txt3.Text = ""
+        f.Command1.PerformClick()
+        Assert.Equal(1, Ui.Messages.Count)
+        Assert.Equal(0, f.List1.Items.Count)
+        Assert.False(f.Command12.Enabled)
+    End Sub
+
+    <Fact>
+    Public Sub Form7ResultsFillFormlist()
+        Child.Run("CurveTests.Form7ResultsBody")
+    End Sub
+
+    Public Shared Sub Form7ResultsBody()
+        NewProject()
+        Dim f = Form7With("s1")
+        f.Command1.PerformClick()
+        f.Command12.PerformClick()
+        Dim g = Cells(Ui.Forms.formlist.msf1)
+        Assert.Equal(12, g.Length)
+        Assert.Equal({"Name", "s1"}, g(0))
+        Assert.Equal({"Delta", "120"}, g(2))
+        Assert.Equal({"T", "76.811"}, g(5))
+        Assert.Equal({"L", "297.275"}, g(11))
+        Assert.Equal(f.List1.Items.Cast(Of String)(), Ui.Forms.formlist.List1.Items.Cast(Of String)())
+    End Sub
+
+    <Fact>
+    Public Sub Form7AllListsTheSavedCurves()
+        Child.Run("CurveTests.Form7AllBody")
+    End Sub
+
+    Public Shared Sub Form7AllBody()
+        NewProject()
+        Dim f = Form7With("s1")
+        f.Command11.PerformClick()
+        Form7With("s2").Command11.PerformClick()
+        f.Command66.PerformClick()
+        Dim g = Cells(Ui.Forms.alldata.msf1)
+        Assert.Equal(3, g.Length)
+        Assert.Equal({"Name", "R", "Delta", "R2", "m"}, g(0).Skip(1))
+        Assert.Equal({"1", "s1", "50", "120", "30", "20"}, g(1))
+        Assert.Equal("s2", g(2)(1))
+        Assert.Equal("2", Ui.Forms.alldata.txtnn.Text)
+    End Sub
+
+    ' ---- Form8 ----
+
+    ''' <summary>Types R = 250, Delta = 40, n = 5, V = 80, e = 0.08, f = 0.1 into Form8.</summary>
+    Private Shared Function Form8With(ByVal name As String) As FendeBex.Form8
+        Dim f = Ui.Forms.Form8
+        f.Show()
+        f.Text2.Text = "5"
+        f.txt3.Text = "80"
+        f.txt4.Text = "0.08"
+        f.Text3.Text = "0.1"
+        f.txt1.Text = "250"
+        f.txt2.Text = "40"
+        f.Text1.Text = name
+        Return f
+    End Function
+
+    <Fact>
+    Public Sub Form8ComputesSavesReopensAndDeletes()
+        Child.Run("CurveTests.Form8JobBody")
+    End Sub
+
+    Public Shared Sub Form8JobBody()
+        Dim file As String = NewProject() & "_SpiralCurves.js"
+        Dim f = Form8With("s1")
+        f.Button2.PerformClick()
+        Dim v = Values(f.List1.Items)
+        Dim ls As Double = Math.Max(80 ^ 3 / (28 * 250), 13.65 * 80 * 0.08)
+        Dim dr As Double = ls ^ 2 / (24 * 250)
+        Dim t As Double = (250 + dr) * Math.Tan(Math.PI / 9)
+        Near(ls, v("Ls"))
+        Near(dr, v("Delta R"))
+        Near(t, v("t"))
+        Near(t + ls / 2, v("T"))
+        Near(Math.Sqrt(250 * ls), v("A"))
+        Near(ls / 500, v("tou"))
+        Assert.StartsWith(Math.Round(ls, 3) & " ", v("x5"))
+        f.Command11.PerformClick()
+        Assert.Equal("", f.txt1.Text)
+        f.Text1.Text = "s1"
+        Assert.Equal({"250", "40", "5"}, {f.txt1.Text, f.txt2.Text, f.Text2.Text})
+        f.Command99.PerformClick()
+        Assert.Equal("", IO.File.ReadAllText(file))
+        Assert.Equal(0, f.Combo1.Items.Count)
+    End Sub
+
+    <Fact>
+    Public Sub Form8AllListsTheSavedCurves()
+        Child.Run("CurveTests.Form8AllBody")
+    End Sub
+
+    Public Shared Sub Form8AllBody()
+        NewProject()
+        Dim f = Form8With("s1")
+        f.Command11.PerformClick()
+        f.Command66.PerformClick()
+        Dim g = Cells(Ui.Forms.alldata.msf1)
+        Assert.Equal(3, g.Length)
+        Assert.Equal({"1", "s1", "250", "40", "5", "80", "0.08", "0.1"}, g(1))
+    End Sub
+
+    ' ---- formlist / alldata ----
+
+    <Fact>
+    Public Sub ClickingAnEmptyCellCopiesNothing()
+        Child.Run("CurveTests.EmptyCellBody")
+    End Sub
+
+    Public Shared Sub EmptyCellBody()
+        For Each g In {Ui.Forms.formlist.msf1, Ui.Forms.alldata.msf1}
+            g.FindForm().Show()
+            g.Cols = 2
+            g.Rows = 2
+            g.Clear()
+            g.Row = 0
+            g.Col = 0
+            g.Text = "x"
+            ClickCell(g, 0, 0)
+            ClickCell(g, 1, 1)
+        Next
+        Assert.Equal("", Ui.Forms.formlist.Txtclip.Text)
+        Assert.Equal("", Ui.Forms.alldata.Txtclip.Text)
+    End Sub
+End Class
