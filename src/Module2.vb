@@ -16,7 +16,7 @@ Module Module2
         
         '''''''''''''''''''''''''begin first
        
-        If Form1.txt2.Text >= 0 And Form1.txt2.Text < CStr(0.2) Then
+        If Form1.txt2.Text >= 0 And Form1.txt2.Text < 0.2 Then
             ' First reading txt2: the band index goes to t1, the index plus one to t3, the lower
             ' limit to t17 and the upper limit to t19. Comparing the text with a number converts
             ' it to Double, so empty or non-numeric text throws InvalidCastException here and fun
@@ -30,28 +30,28 @@ Module Module2
 
         ' Each band includes its lower limit and excludes its upper limit. Each upper limit is the
         ' next band's lower limit, so 0 to 14 has no gaps.
-        If Form1.txt2.Text >= CStr(0.2) And Form1.txt2.Text < CStr(0.4) Then
+        If Form1.txt2.Text >= 0.2 And Form1.txt2.Text < 0.4 Then
             Form1.t1.Text = CStr(1)
             Form1.t3.Text = CStr(2)
             Form1.t17.Text = CStr(0.2)
             Form1.t19.Text = CStr(0.4)
         End If
 
-        If Form1.txt2.Text >= CStr(0.4) And Form1.txt2.Text < CStr(0.6) Then
+        If Form1.txt2.Text >= 0.4 And Form1.txt2.Text < 0.6 Then
             Form1.t1.Text = CStr(2)
             Form1.t3.Text = CStr(3)
             Form1.t17.Text = CStr(0.4)
             Form1.t19.Text = CStr(0.6)
         End If
 
-        If Form1.txt2.Text >= CStr(0.6) And Form1.txt2.Text < CStr(0.8) Then
+        If Form1.txt2.Text >= 0.6 And Form1.txt2.Text < 0.8 Then
             Form1.t1.Text = CStr(3)
             Form1.t3.Text = CStr(4)
             Form1.t17.Text = CStr(0.6)
             Form1.t19.Text = CStr(0.8)
         End If
 
-        If Form1.txt2.Text >= CStr(0.8) And Form1.txt2.Text < 1 Then
+        If Form1.txt2.Text >= 0.8 And Form1.txt2.Text < 1 Then
             Form1.t1.Text = CStr(4)
             Form1.t3.Text = CStr(5)
             Form1.t17.Text = CStr(0.8)
@@ -60,21 +60,21 @@ Module Module2
 
         ' From 1 upward the bands widen: 0.2 here, then 0.3 and 0.5, then 1 from 2 to 6, then 2
         ' from 6 to 14.
-        If Form1.txt2.Text >= 1 And Form1.txt2.Text < CStr(1.2) Then
+        If Form1.txt2.Text >= 1 And Form1.txt2.Text < 1.2 Then
             Form1.t1.Text = CStr(5)
             Form1.t3.Text = CStr(6)
             Form1.t17.Text = CStr(1)
             Form1.t19.Text = CStr(1.2)
         End If
 
-        If Form1.txt2.Text >= CStr(1.2) And Form1.txt2.Text < CStr(1.5) Then
+        If Form1.txt2.Text >= 1.2 And Form1.txt2.Text < 1.5 Then
             Form1.t1.Text = CStr(6)
             Form1.t3.Text = CStr(7)
             Form1.t17.Text = CStr(1.2)
             Form1.t19.Text = CStr(1.5)
         End If
 
-        If Form1.txt2.Text >= CStr(1.5) And Form1.txt2.Text < 2 Then
+        If Form1.txt2.Text >= 1.5 And Form1.txt2.Text < 2 Then
             Form1.t1.Text = CStr(7)
             Form1.t3.Text = CStr(8)
             Form1.t17.Text = CStr(1.5)
@@ -141,7 +141,7 @@ Module Module2
         End If
         ' '''''''''''''''''''end first
         ''''''''''''''' begin second
-        If Form1.txt1.Text >= 0 And Form1.txt1.Text < CStr(0.1) Then
+        If Form1.txt1.Text >= 0 And Form1.txt1.Text < 0.1 Then
             ' Second reading txt1 uses its own table: the index goes to t14, the index plus one to
             ' t16, the lower limit to t4 and the upper limit to t11. The bands are 0.1 wide from 0
             ' to 1.
@@ -152,35 +152,35 @@ Module Module2
         End If
 
 
-        If Form1.txt1.Text >= CStr(0.1) And Form1.txt1.Text < CStr(0.2) Then
+        If Form1.txt1.Text >= 0.1 And Form1.txt1.Text < 0.2 Then
             Form1.t14.Text = CStr(1)
             Form1.t16.Text = CStr(2)
             Form1.t4.Text = CStr(0.1)
             Form1.t11.Text = CStr(0.2)
         End If
 
-        If Form1.txt1.Text >= CStr(0.2) And Form1.txt1.Text < CStr(0.3) Then
+        If Form1.txt1.Text >= 0.2 And Form1.txt1.Text < 0.3 Then
             Form1.t14.Text = CStr(2)
             Form1.t16.Text = CStr(3)
             Form1.t4.Text = CStr(0.2)
             Form1.t11.Text = CStr(0.3)
         End If
 
-        If Form1.txt1.Text >= CStr(0.3) And Form1.txt1.Text < CStr(0.4) Then
+        If Form1.txt1.Text >= 0.3 And Form1.txt1.Text < 0.4 Then
             Form1.t14.Text = CStr(3)
             Form1.t16.Text = CStr(4)
             Form1.t4.Text = CStr(0.3)
             Form1.t11.Text = CStr(0.4)
         End If
 
-        If Form1.txt1.Text >= CStr(0.4) And Form1.txt1.Text < CStr(0.5) Then
+        If Form1.txt1.Text >= 0.4 And Form1.txt1.Text < 0.5 Then
             Form1.t14.Text = CStr(4)
             Form1.t16.Text = CStr(5)
             Form1.t4.Text = CStr(0.4)
             Form1.t11.Text = CStr(0.5)
         End If
 
-        If Form1.txt1.Text >= CStr(0.5) And Form1.txt1.Text < CStr(0.6) Then
+        If Form1.txt1.Text >= 0.5 And Form1.txt1.Text < 0.6 Then
             Form1.t14.Text = CStr(5)
             Form1.t16.Text = CStr(6)
             Form1.t4.Text = CStr(0.5)
@@ -188,14 +188,14 @@ Module Module2
         End If
 
 
-        If Form1.txt1.Text >= CStr(0.6) And Form1.txt1.Text < CStr(0.7) Then
+        If Form1.txt1.Text >= 0.6 And Form1.txt1.Text < 0.7 Then
             Form1.t14.Text = CStr(6)
             Form1.t16.Text = CStr(7)
             Form1.t4.Text = CStr(0.6)
             Form1.t11.Text = CStr(0.7)
         End If
 
-        If Form1.txt1.Text >= CStr(0.7) And Form1.txt1.Text < CStr(0.8) Then
+        If Form1.txt1.Text >= 0.7 And Form1.txt1.Text < 0.8 Then
             Form1.t14.Text = CStr(7)
             Form1.t16.Text = CStr(8)
             Form1.t4.Text = CStr(0.7)
@@ -203,14 +203,14 @@ Module Module2
         End If
 
 
-        If Form1.txt1.Text >= CStr(0.8) And Form1.txt1.Text < CStr(0.9) Then
+        If Form1.txt1.Text >= 0.8 And Form1.txt1.Text < 0.9 Then
             Form1.t14.Text = CStr(8)
             Form1.t16.Text = CStr(9)
             Form1.t4.Text = CStr(0.8)
             Form1.t11.Text = CStr(0.9)
         End If
 
-        If Form1.txt1.Text >= CStr(0.9) And Form1.txt1.Text < 1 Then
+        If Form1.txt1.Text >= 0.9 And Form1.txt1.Text < 1 Then
             Form1.t14.Text = CStr(9)
             Form1.t16.Text = CStr(10)
             Form1.t4.Text = CStr(0.9)
@@ -219,7 +219,7 @@ Module Module2
 
 
         ' Above 1 the widths are 0.2, 0.3, 0.5, 0.5 and 0.5, then 1 from 3 to 10.
-        If Form1.txt1.Text >= 1 And Form1.txt1.Text < CStr(1.2) Then
+        If Form1.txt1.Text >= 1 And Form1.txt1.Text < 1.2 Then
             Form1.t14.Text = CStr(10)
             Form1.t16.Text = CStr(11)
             Form1.t4.Text = CStr(1)
@@ -227,7 +227,7 @@ Module Module2
         End If
 
 
-        If Form1.txt1.Text >= CStr(1.2) And Form1.txt1.Text < CStr(1.5) Then
+        If Form1.txt1.Text >= 1.2 And Form1.txt1.Text < 1.5 Then
             Form1.t14.Text = CStr(11)
             Form1.t16.Text = CStr(12)
             Form1.t4.Text = CStr(1.2)
@@ -235,7 +235,7 @@ Module Module2
         End If
 
 
-        If Form1.txt1.Text >= CStr(1.5) And Form1.txt1.Text < 2 Then
+        If Form1.txt1.Text >= 1.5 And Form1.txt1.Text < 2 Then
             Form1.t14.Text = CStr(12)
             Form1.t16.Text = CStr(13)
             Form1.t4.Text = CStr(1.5)
@@ -243,14 +243,14 @@ Module Module2
         End If
 
 
-        If Form1.txt1.Text >= 2 And Form1.txt1.Text < CStr(2.5) Then
+        If Form1.txt1.Text >= 2 And Form1.txt1.Text < 2.5 Then
             Form1.t14.Text = CStr(13)
             Form1.t16.Text = CStr(14)
             Form1.t4.Text = CStr(2)
             Form1.t11.Text = CStr(2.5)
         End If
 
-        If Form1.txt1.Text >= CStr(2.5) And Form1.txt1.Text < 3 Then
+        If Form1.txt1.Text >= 2.5 And Form1.txt1.Text < 3 Then
             Form1.t14.Text = CStr(14)
             Form1.t16.Text = CStr(15)
             Form1.t4.Text = CStr(2.5)

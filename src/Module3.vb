@@ -17,8 +17,8 @@ Module Module3
         If Form1.t6f.Text = Form1.t13f.Text Then Form1.t10f.Text = Form1.t6f.Text : Else GoTo iL0
         If Form1.t5h.Text = Form1.t12h.Text Then Form1.t8h.Text = Form1.t5h.Text : Else GoTo iL0
         If Form1.t6h.Text = Form1.t13h.Text Then Form1.t10h.Text = Form1.t6h.Text : Else GoTo iL0
-        ' When all ten pairs match, t9 through t9h keep their previous text.
-        Exit Sub
+        ' When all ten pairs match, only the interpolation along the offset remains.
+        GoTo iL1
 iL0:
 
             ' Implicit string-to-Double conversion throws on empty or non-numeric text; equal t4
@@ -39,6 +39,7 @@ iL0:
 
             ' Reads t8 and t10 back from the text just written, so those lines must run first; Val
             ' gives 0 for non-numeric text.
+iL1:
             Form1.t9.Text = ((Val(Form1.t18.Text) - Val(Form1.t17.Text)) * (Val(Form1.t10.Text) - Val(Form1.t8.Text)) / (Val(Form1.t19.Text) - Val(Form1.t17.Text))) + Val(Form1.t8.Text)
 
             Form1.t9b.Text = ((Val(Form1.t18.Text) - Val(Form1.t17.Text)) * (Val(Form1.t10b.Text) - Val(Form1.t8b.Text)) / (Val(Form1.t19.Text) - Val(Form1.t17.Text))) + Val(Form1.t8b.Text)
