@@ -1,0 +1,119 @@
+Imports System.Globalization
+
+''' <summary>
+''' The classes behind the hidden earthwork and vertical-curve menus: masahat's outline area,
+''' hajm2's volume between two sections, ghaem's vertical curve and hajm's section computation.
+''' </summary>
+Public Class HiddenMenuTests
+
+    Private Shared Function Area(ByVal ParamArray xy() As Double) As String
+        Dim m = Ui.Forms.masahat
+        m.pakk1()
+        m.Text2.Text = CStr(xy.Length \ 2)
+        For k As Integer = 1 To xy.Length \ 2
+            m.Controls("tx" & k).Text = xy(2 * k - 2).ToString(CultureInfo.InvariantCulture)
+            m.Controls("ty" & k).Text = xy(2 * k - 1).ToString(CultureInfo.InvariantCulture)
+        Next
+        m.pakk2()
+        Return m.Text1.Text
+    End Function
+
+    <Fact>
+    Public Sub MasahatAreaOfSquareAndOfBothWindings()
+        Ui.Run(Sub()
+                   Dim m = Ui.Forms.masahat
+                   Assert.Equal("4", Area(0, 0, 2, 0, 2, 2, 0, 2))
+                   ' A vertex past the count Text2 gives is not part of the outline.
+                   m.tx5.Text = "9" : m.ty5.Text = "9"
+                   m.Text2.Text = "4"
+                   m.pakk2()
+                   Assert.Equal("4", m.Text1.Text)
+                   ' Anticlockwise and clockwise give the same area, with a "." decimal.
+                   Assert.Equal("3.75", Area(0, 0, 3, 0, 0, 2.5))
+                   Assert.Equal("3.75", Area(0, 0, 0, 2.5, 3, 0))
+               End Sub)
+    End Sub
+
+    Private Shared Sub Pair(ByVal ch1 As String, ByVal type1 As String, ByVal cut1 As String, ByVal fill1 As String,
+                            ByVal ch2 As String, ByVal type2 As String, ByVal cut2 As String, ByVal fill2 As String)
+        Dim h = Ui.Forms.hajm2
+        h.txt3.Text = ch1 : h.txt4.Text = type1 : h.txt5.Text = cut1 : h.txt6.Text = fill1
+        h.txt33.Text = ch2 : h.txt44.Text = type2 : h.txt55.Text = cut2 : h.txt66.Text = fill2
+        h.volume()
+    End Sub
+
+    <Fact>
+    Public Sub Hajm2VolumeOfFillPairAndOfMixedPairOnUnshownForm()
+        Ui.Run(Sub()
+                   Dim h = Ui.Forms.hajm2
+                   ' A-A: average end area, Vf = (Sf1 + Sf2) / 2 * L.
+                   Pair("100", "A", "0", "10", "130", "A", "0", "20")
+                   Assert.False(h.Visible)
+                   Assert.Equal(30.0, Val(h.txt7.Text))
+                   Assert.Equal(0.0, Val(h.txtc.Text))
+                   Assert.Equal(450.0, Val(h.txtf.Text), 3)
+                   ' hajm3 closes the form after each pair; the next use gets a new instance.
+                   h.Close()
+                   ' C-D: l1 = L·Sf1/(Sf1+Sc2), l2 = L·Sc2/(Sf1+Sc2), L1' = L·Sc1/(Sf2+Sc1),
+                   ' L2' = L·Sf2/(Sf2+Sc1); Vc = l2·Sc2/2 + L1'·Sc1/2, Vf = l1·Sf1/2 + L2'·Sf2/2.
+                   Pair("200", "c", "20", "10", "220", "D", "30", "30")
+                   h = Ui.Forms.hajm2
+                   Dim L = 20.0, sc1 = 20.0, sf1 = 10.0, sc2 = 30.0, sf2 = 30.0
+                   Dim vc = L * sc2 / (sf1 + sc2) * sc2 / 2 + L * sc1 / (sf2 + sc1) * sc1 / 2
+                   Dim vf = L * sf1 / (sf1 + sc2) * sf1 / 2 + L * sf2 / (sf2 + sc1) * sf2 / 2
+                   Assert.Equal(vc, Val(h.txtc.Text), 3)
+                   Assert.Equal(vf, Val(h.txtf.Text), 3)
+                   Assert.Equal("halat=  C-D", h.List1.Items(0))
+                   h.Close()
+               End Sub)
+    End Sub
+
+    <Fact>
+    Public Sub GhaemGivesCurveEndsAndEv()
+        Ui.Run(Sub()
+                   Dim g = Ui.Forms.ghaem
+                   g.Show()
+                   g.txtPI.Text = "500" : g.txtPIE.Text = "100"
+                   g.txtg1.Text = "2" : g.txtg2.Text = "-1" : g.txtL.Text = "200"
+                   g.Command1.PerformClick()
+                   Assert.Equal(400.0, Val(g.txtBVC.Text))
+                   Assert.Equal(98.0, Val(g.txtBVCE.Text))
+                   Assert.Equal(600.0, Val(g.txtEVC.Text))
+                   Assert.Equal(99.0, Val(g.txtEVCE.Text))
+                   Assert.Equal(0.75, Val(g.txtEv.Text))
+                   g.Command2.PerformClick()
+               End Sub)
+    End Sub
+
+    <Fact>
+    Public Sub HajmC2ComputesOneFillSection()
+        Child.Run("HiddenMenuTests.ComputeFillSection")
+    End Sub
+
+    ''' <summary>
+    ''' Project 100 over flat ground at 97, each side a 3.5 m lane and a 1.5 m shoulder at 2 % and
+    ''' a 1:2 fill slope: each half is 23.157 m² of fill (type A, case 1).
+    ''' </summary>
+    Public Shared Sub ComputeFillSection()
+        Ui.Forms.main.Show()
+        Ui.Pump()
+        Dim s = Ui.Forms.satherah
+        s.txt1.Text = "3.5" : s.txt1r.Text = "3.5"
+        s.txt2.Text = "1.5" : s.txt2r.Text = "1.5"
+        s.txt33.Text = "1.1458" : s.txt3.Text = "1.1458"
+        s.txt4.Text = "26.565" : s.txt4r.Text = "26.565"
+        s.txt5.Text = "45" : s.txt5r.Text = "45"
+        s.txt6.Text = "1" : s.txt6r.Text = "1"
+        s.txt7.Text = "0.5" : s.txt7r.Text = "0.5"
+        Dim h = Ui.Forms.hajm
+        h.txt1.Text = "1" : h.txt4.Text = "100" : h.txt5.Text = "97"
+        h.txt6.Text = "2" : h.txt7.Text = "2"
+        h.t1.Text = "5" : h.t2.Text = "97" : h.t3.Text = "30" : h.t4.Text = "97"
+        h.tt1.Text = "5" : h.tt2.Text = "97" : h.tt3.Text = "30" : h.tt4.Text = "97"
+        Ui.Forms.main.FghToolStripMenuItem.PerformClick()
+        Assert.Equal("A", h.txttype.Text)
+        Assert.Equal(46.314, Val(h.txtfill.Text), 2)
+        Assert.Equal(0.0, Val(h.txtcut.Text))
+        Assert.Equal(New String() {"1", "halat=  A", "Fill=  " & h.txtfill.Text, "Cut=  0"}, h.List1.Items.Cast(Of String)().ToArray())
+    End Sub
+End Class
