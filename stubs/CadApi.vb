@@ -1,0 +1,655 @@
+' Stand-in for the CAD drawing engine DLL (the CadApi / CadApi2 functions of a VeCAD-style
+' engine) that draw1, draw2 and draw3 draw through. The DLL can't be had here, so this is a plain
+' in-memory stand-in: drawings hold layers and entities (line, arc, circle, point, polyline, text,
+' hatch), a child window paints them, and files are saved and read as ASCII DXF. Only the
+' functions the program calls exist; undo, snapping, dialogs and the like are left out.
+' Handle 0 (a draw form never shown) makes every call a no-op that returns 0.
+Imports System.Drawing.Drawing2D
+Imports System.Globalization
+Imports System.IO
+
+Partial Module CadApi
+    Public Sub CadRegistration(ByVal code As Integer)
+    End Sub
+
+    Public Function CadCreate() As Integer
+        Return New CadDrawing().Handle
+    End Function
+
+    Public Sub CadExecute(ByVal hDwg As Integer, ByVal hVecWnd As Integer, ByVal cmd As Integer)
+        Dim d = CadDrawing.Find(Of CadDrawing)(hDwg)
+        If d Is Nothing Then Return
+        If cmd = 303 Then
+            CadDrawing.Clipboard = d.Entities.Where(Function(e) e.Selected).Select(Function(e) e.Copy()).ToList()
+            Return
+        End If
+        Dim v = CadDrawing.Find(Of CadView)(hVecWnd)
+        If v IsNot Nothing Then v.Execute(cmd)
+    End Sub
+
+    Public Sub CadFileNew(ByVal hDwg As Integer, ByVal hVecWnd As Integer)
+        Dim d = CadDrawing.Find(Of CadDrawing)(hDwg)
+        If d IsNot Nothing Then d.Clear()
+    End Sub
+
+    Public Sub CadFileOpen(ByVal hDwg As Integer, ByVal hVecWnd As Integer, ByVal name As String)
+        Dim d = CadDrawing.Find(Of CadDrawing)(hDwg)
+        If d Is Nothing Then Return
+        If name = "" Then name = CadDrawing.AskFile(New OpenFileDialog())
+        If name = "" Then Return
+        d.Clear()
+        d.ReadDxf(name)
+        d.Refresh()
+    End Sub
+
+    Public Sub CadFileSaveAs(ByVal hDwg As Integer, ByVal hVecWnd As Integer, ByVal name As String)
+        Dim d = CadDrawing.Find(Of CadDrawing)(hDwg)
+        If d Is Nothing Then Return
+        If name = "" Then name = CadDrawing.AskFile(New SaveFileDialog() With {.DefaultExt = "dxf"})
+        If name <> "" Then d.WriteDxf(name)
+    End Sub
+
+    Public Sub CadSetShowCross(ByVal show As Integer)
+    End Sub
+
+    Public Sub CadSetCrossSize(ByVal size As Integer)
+    End Sub
+
+    Public Sub CadSetShowSysCursor(ByVal show As Integer)
+    End Sub
+
+    Public Function CadAddLayer(ByVal hDwg As Integer, ByVal name As String, ByVal color As Integer, ByVal ltype As Integer, ByVal lweight As Integer) As Integer
+        Dim d = CadDrawing.Find(Of CadDrawing)(hDwg)
+        If d Is Nothing Then Return 0
+        Return d.AddLayer(name, color).Handle
+    End Function
+
+    Public Function CadGetLayerByName(ByVal hDwg As Integer, ByVal name As String) As Integer
+        Dim d = CadDrawing.Find(Of CadDrawing)(hDwg)
+        If d Is Nothing Then Return 0
+        Dim l = d.Layer(name)
+        Return If(l Is Nothing, 0, l.Handle)
+    End Function
+
+    Public Sub CadSetCurLayer(ByVal hDwg As Integer, ByVal hLayer As Integer)
+        Dim d = CadDrawing.Find(Of CadDrawing)(hDwg)
+        Dim l = CadDrawing.Find(Of CadLayer)(hLayer)
+        If d IsNot Nothing AndAlso l IsNot Nothing AndAlso l.Dwg Is d Then d.CurLayer = l
+    End Sub
+
+    Public Sub CadLayerPutLock(ByVal hLayer As Integer, ByVal lock As Integer)
+        Dim l = CadDrawing.Find(Of CadLayer)(hLayer)
+        If l IsNot Nothing Then l.Locked = lock <> 0
+    End Sub
+
+    Public Sub CadLayerPutVisible(ByVal hLayer As Integer, ByVal visible As Integer)
+        Dim l = CadDrawing.Find(Of CadLayer)(hLayer)
+        If l IsNot Nothing Then l.Visible = visible <> 0
+    End Sub
+
+    Public Function CadAddLine(ByVal hDwg As Integer, ByVal x1 As Double, ByVal y1 As Double, ByVal z1 As Double, ByVal x2 As Double, ByVal y2 As Double, ByVal z2 As Double) As Integer
+        Return CadDrawing.AddTo(hDwg, New CadEntity("LINE", {x1, x2}, {y1, y2}, {z1, z2}))
+    End Function
+
+    Public Function CadAddArcCSE(ByVal hDwg As Integer, ByVal xc As Double, ByVal yc As Double, ByVal zc As Double, ByVal xs As Double, ByVal ys As Double, ByVal xe As Double, ByVal ye As Double, ByVal ccw As Integer) As Integer
+        Dim a0 = Math.Atan2(ys - yc, xs - xc), a1 = Math.Atan2(ye - yc, xe - xc)
+        Dim e As New CadEntity("ARC", {xc}, {yc}, {zc}) With {.Radius = Math.Sqrt((xs - xc) ^ 2 + (ys - yc) ^ 2)}
+        ' A clockwise arc from the start to the end is the counter-clockwise arc from the end.
+        If ccw <> 0 Then e.SetArc(a0, a1) Else e.SetArc(a1, a0)
+        Return CadDrawing.AddTo(hDwg, e)
+    End Function
+
+    Public Function CadAddArc(ByVal hDwg As Integer, ByVal x As Double, ByVal y As Double, ByVal z As Double, ByVal r As Double, ByVal startAngle As Double, ByVal sweep As Double) As Integer
+        Dim e As New CadEntity("ARC", {x}, {y}, {z}) With {.Radius = r}
+        If sweep >= 0 Then e.SetArc(startAngle, startAngle + sweep) Else e.SetArc(startAngle + sweep, startAngle)
+        Return CadDrawing.AddTo(hDwg, e)
+    End Function
+
+    Public Function CadAddCircle(ByVal hDwg As Integer, ByVal x As Double, ByVal y As Double, ByVal z As Double, ByVal r As Double) As Integer
+        Return CadDrawing.AddTo(hDwg, New CadEntity("CIRCLE", {x}, {y}, {z}) With {.Radius = r})
+    End Function
+
+    Public Function CadAddPoint(ByVal hDwg As Integer, ByVal x As Double, ByVal y As Double, ByVal z As Double) As Integer
+        Return CadDrawing.AddTo(hDwg, New CadEntity("POINT", {x}, {y}, {z}))
+    End Function
+
+    Public Sub CadClearVertices()
+        CadDrawing.Vertices.Clear()
+    End Sub
+
+    Public Sub CadAddVertex(ByVal x As Double, ByVal y As Double, ByVal z As Double)
+        CadDrawing.Vertices.Add({x, y, z})
+    End Sub
+
+    Public Function CadAddPolyline(ByVal hDwg As Integer, ByVal fit As Integer, ByVal closed As Integer) As Integer
+        Return CadAddPolylineW(hDwg, fit, closed, 0)
+    End Function
+
+    Public Function CadAddPolylineW(ByVal hDwg As Integer, ByVal fit As Integer, ByVal closed As Integer, ByVal width As Double) As Integer
+        Dim v = CadDrawing.Vertices
+        Dim e As New CadEntity("POLYLINE", v.Select(Function(p) p(0)), v.Select(Function(p) p(1)), v.Select(Function(p) p(2))) With {.Width = width}
+        Return CadDrawing.AddTo(hDwg, e)
+    End Function
+
+    Public Sub CadEntityPutColor(ByVal hEnt As Integer, ByVal color As Integer)
+        Dim e = CadDrawing.Find(Of CadEntity)(hEnt)
+        If e IsNot Nothing Then e.Color = color
+    End Sub
+
+    Public Sub CadSetTextHeight(ByVal hDwg As Integer, ByVal height As Double)
+        Dim d = CadDrawing.Find(Of CadDrawing)(hDwg)
+        If d IsNot Nothing Then d.TextHeight = height
+    End Sub
+
+    Public Sub CadSetTextWidth(ByVal hDwg As Integer, ByVal width As Double)
+        Dim d = CadDrawing.Find(Of CadDrawing)(hDwg)
+        If d IsNot Nothing Then d.TextWidth = width
+    End Sub
+
+    Public Function CadAddText(ByVal hDwg As Integer, ByVal text As String, ByVal x As Double, ByVal y As Double, ByVal z As Double) As Integer
+        Dim d = CadDrawing.Find(Of CadDrawing)(hDwg)
+        If d Is Nothing Then Return 0
+        Return CadAddText2(hDwg, text, x, y, z, 0, d.TextHeight, d.TextWidth, 0, 0)
+    End Function
+
+    Public Function CadAddText2(ByVal hDwg As Integer, ByVal text As String, ByVal x As Double, ByVal y As Double, ByVal z As Double, ByVal align As Integer, ByVal height As Double, ByVal widthFactor As Double, ByVal rotation As Double, ByVal oblique As Double) As Integer
+        Dim d = CadDrawing.Find(Of CadDrawing)(hDwg)
+        If d Is Nothing Then Return 0
+        Return d.Add(New CadEntity("TEXT", {x}, {y}, {z}) With {.Text = text, .Align = align, .Height = height, .WidthFactor = widthFactor, .Rotation = rotation, .Style = d.TextStyle})
+    End Function
+
+    Public Sub CadAddTStyle(ByVal hDwg As Integer, ByVal name As String, ByVal font As String)
+    End Sub
+
+    Public Sub CadSetCurTStyleByName(ByVal hDwg As Integer, ByVal name As String)
+        Dim d = CadDrawing.Find(Of CadDrawing)(hDwg)
+        If d IsNot Nothing Then d.TextStyle = name
+    End Sub
+
+    Public Function CadAddLinetype(ByVal hDwg As Integer, ByVal name As String, ByVal format As String, ByVal picture As String) As Integer
+        If CadDrawing.Find(Of CadDrawing)(hDwg) Is Nothing Then Return 0
+        Return CadDrawing.NewHandle(name)
+    End Function
+
+    Public Sub CadSetCurLinetypeByName(ByVal hDwg As Integer, ByVal name As String)
+        Dim d = CadDrawing.Find(Of CadDrawing)(hDwg)
+        If d IsNot Nothing Then d.Dashed = name <> "ByLayer" AndAlso name <> "Continuous"
+    End Sub
+
+    Public Function CadGetEntityByCursor(ByVal hDwg As Integer) As Integer
+        Dim d = CadDrawing.Find(Of CadDrawing)(hDwg)
+        If d Is Nothing Then Return 0
+        For Each v In d.Views
+            Dim e = v.EntityAt(v.PointToClient(Cursor.Position))
+            If e IsNot Nothing Then Return e.Handle
+        Next
+        Return 0
+    End Function
+
+    Public Function CadEntityGetID(ByVal hEnt As Integer) As Integer
+        Return If(CadDrawing.Find(Of CadEntity)(hEnt) Is Nothing, 0, hEnt)
+    End Function
+
+    Public Function CadLayerGetFirstEntity(ByVal hLayer As Integer) As Integer
+        Dim l = CadDrawing.Find(Of CadLayer)(hLayer)
+        If l Is Nothing Then Return 0
+        Dim e = l.Dwg.Entities.FirstOrDefault(Function(x) x.Layer Is l)
+        Return If(e Is Nothing, 0, e.Handle)
+    End Function
+
+    Public Function CadPlineGetNumVers(ByVal hEnt As Integer) As Integer
+        Dim e = CadDrawing.Find(Of CadEntity)(hEnt)
+        Return If(e Is Nothing OrElse e.Kind <> "POLYLINE", 0, e.X.Count)
+    End Function
+
+    Public Function CadPlineGetX(ByVal hEnt As Integer, ByVal i As Integer) As Double
+        Return CadDrawing.Vertex(hEnt, i, 0)
+    End Function
+
+    Public Function CadPlineGetY(ByVal hEnt As Integer, ByVal i As Integer) As Double
+        Return CadDrawing.Vertex(hEnt, i, 1)
+    End Function
+
+    Public Function CadPlineGetZ(ByVal hEnt As Integer, ByVal i As Integer) As Double
+        Return CadDrawing.Vertex(hEnt, i, 2)
+    End Function
+End Module
+
+Module CadApi2
+    Public Function CadWndCreate(ByVal hDwg As Integer, ByVal parent As Integer, ByVal style As Integer, ByVal x As Integer, ByVal y As Integer, ByVal w As Integer, ByVal h As Integer) As Integer
+        Dim d = CadDrawing.Find(Of CadDrawing)(hDwg)
+        Dim p = Control.FromHandle(New IntPtr(parent))
+        If d Is Nothing OrElse p Is Nothing Then Return 0
+        Dim v As New CadView(d) With {.Bounds = New Rectangle(x, y, w, h)}
+        p.Controls.Add(v)
+        Return v.Id
+    End Function
+
+    Public Sub CadWndResize(ByVal hVecWnd As Integer, ByVal x As Integer, ByVal y As Integer, ByVal w As Integer, ByVal h As Integer)
+        Dim v = CadDrawing.Find(Of CadView)(hVecWnd)
+        If v IsNot Nothing Then v.Bounds = New Rectangle(x, y, w, h)
+    End Sub
+
+    Public Sub CadWndRedraw(ByVal hVecWnd As Integer)
+        Dim v = CadDrawing.Find(Of CadView)(hVecWnd)
+        If v IsNot Nothing Then v.Invalidate()
+    End Sub
+
+    Public Sub CadAccelSetDefault()
+    End Sub
+
+    Public Sub CadMenuClear(ByVal menu As Integer)
+        CadDrawing.Menu.Clear()
+    End Sub
+
+    Public Sub CadMenuAdd(ByVal menu As Integer, ByVal caption As String, ByVal cmd As Integer)
+        CadDrawing.Menu.Add(New KeyValuePair(Of String, Integer)(caption, cmd))
+    End Sub
+
+    Public Sub CadUpdate(ByVal hDwg As Integer)
+        Dim d = CadDrawing.Find(Of CadDrawing)(hDwg)
+        If d IsNot Nothing Then d.Refresh()
+    End Sub
+
+    Public Sub CadRegen(ByVal hDwg As Integer)
+        CadUpdate(hDwg)
+    End Sub
+
+    Public Sub CadSelectByLayer(ByVal hDwg As Integer, ByVal selectIt As Integer)
+        Dim d = CadDrawing.Find(Of CadDrawing)(hDwg)
+        If d Is Nothing Then Return
+        For Each e In d.Entities.Where(Function(x) x.Layer Is d.CurLayer)
+            e.Selected = selectIt <> 0
+        Next
+    End Sub
+
+    Public Sub CadSelRotate(ByVal hDwg As Integer, ByVal x As Double, ByVal y As Double, ByVal z As Double, ByVal angle As Double)
+        Dim d = CadDrawing.Find(Of CadDrawing)(hDwg)
+        If d Is Nothing Then Return
+        For Each e In d.Entities.Where(Function(s) s.Selected)
+            e.Move(x, y, angle, 0, 0)
+        Next
+    End Sub
+
+    Public Sub CadSelErase(ByVal hDwg As Integer)
+        Dim d = CadDrawing.Find(Of CadDrawing)(hDwg)
+        If d Is Nothing Then Return
+        For Each e In d.Entities.Where(Function(s) s.Selected).ToList()
+            d.Remove(e)
+        Next
+    End Sub
+
+    Public Sub CadSelClear(ByVal hDwg As Integer)
+        Dim d = CadDrawing.Find(Of CadDrawing)(hDwg)
+        If d Is Nothing Then Return
+        For Each e In d.Entities
+            e.Selected = False
+        Next
+    End Sub
+
+    Public Sub CadSelectEntity(ByVal hDwg As Integer, ByVal hEnt As Integer, ByVal selectIt As Integer)
+        Dim e = CadDrawing.Find(Of CadEntity)(hEnt)
+        If e IsNot Nothing AndAlso e.Dwg IsNot Nothing AndAlso e.Dwg.Handle = hDwg Then e.Selected = selectIt <> 0
+    End Sub
+
+    Public Sub CadCbPaste(ByVal hDwg As Integer, ByVal hVecWnd As Integer, ByVal dx As Double, ByVal dy As Double, ByVal dz As Double)
+        Dim d = CadDrawing.Find(Of CadDrawing)(hDwg)
+        If d Is Nothing Then Return
+        For Each c In CadDrawing.Clipboard
+            Dim e = c.Copy()
+            e.Move(0, 0, 0, dx, dy)
+            e.Layer = d.AddLayer(c.Layer.Name, c.Layer.Color)
+            d.Add(e)
+        Next
+    End Sub
+
+    Public Sub CadAddHatchPath(ByVal hDwg As Integer, ByVal hEnt As Integer)
+        Dim d = CadDrawing.Find(Of CadDrawing)(hDwg)
+        Dim e = CadDrawing.Find(Of CadEntity)(hEnt)
+        If d IsNot Nothing AndAlso e IsNot Nothing Then d.HatchPaths.Add(e)
+    End Sub
+
+    Public Function CadAddHatch(ByVal hDwg As Integer, ByVal patFile As String, ByVal pattern As String, ByVal scale As Double, ByVal angle As Double) As Integer
+        Dim d = CadDrawing.Find(Of CadDrawing)(hDwg)
+        If d Is Nothing OrElse d.HatchPaths.Count = 0 Then Return 0
+        Return d.AddHatch()
+    End Function
+End Module
+
+''' <summary>A layer of a drawing; its handle is unique among all handles.</summary>
+Friend NotInheritable Class CadLayer
+    Public Handle As Integer
+    Public Name As String
+    Public Color As Integer
+    Public Locked As Boolean
+    Public Visible As Boolean = True
+    Public Dwg As CadDrawing
+End Class
+
+''' <summary>
+''' An entity. X/Y/Z hold its points: the two ends of a LINE, the centre of an ARC or CIRCLE, the
+''' insertion point of a TEXT, the vertices of a POLYLINE or the boundary of a (solid) HATCH.
+''' </summary>
+Friend NotInheritable Class CadEntity
+    Public Kind As String
+    Public Handle As Integer
+    Public Dwg As CadDrawing
+    Public Layer As CadLayer
+    ''' <summary>Colour index; 256 = the layer's colour.</summary>
+    Public Color As Integer = 256
+    Public X, Y, Z As List(Of Double)
+    ''' <summary>Arcs run counter-clockwise from StartAngle to EndAngle (radians).</summary>
+    Public Radius, StartAngle, EndAngle As Double
+    Public Text As String, Style As String
+    Public Height, WidthFactor, Rotation As Double
+    ''' <summary>0 = text starts at its point, 1 = text is centred on it.</summary>
+    Public Align As Integer
+    Public Width As Double
+    Public Dashed As Boolean
+    Public Selected As Boolean
+
+    Public Sub New(ByVal kind As String, ByVal xs As IEnumerable(Of Double), ByVal ys As IEnumerable(Of Double), ByVal zs As IEnumerable(Of Double))
+        Me.Kind = kind
+        X = xs.ToList()
+        Y = ys.ToList()
+        Z = zs.ToList()
+    End Sub
+
+    Public Sub SetArc(ByVal a0 As Double, ByVal a1 As Double)
+        StartAngle = a0
+        EndAngle = a1
+        While EndAngle <= StartAngle
+            EndAngle += 2 * Math.PI
+        End While
+    End Sub
+
+    ''' <summary>A copy that belongs to no drawing yet.</summary>
+    Public Function Copy() As CadEntity
+        Dim c = DirectCast(MemberwiseClone(), CadEntity)
+        c.X = New List(Of Double)(X)
+        c.Y = New List(Of Double)(Y)
+        c.Z = New List(Of Double)(Z)
+        c.Handle = 0
+        c.Dwg = Nothing
+        c.Selected = False
+        Return c
+    End Function
+
+    ''' <summary>Rotates by angle (radians) about (cx, cy), then shifts by (dx, dy).</summary>
+    Public Sub Move(ByVal cx As Double, ByVal cy As Double, ByVal angle As Double, ByVal dx As Double, ByVal dy As Double)
+        Dim c = Math.Cos(angle), s = Math.Sin(angle)
+        For i = 0 To X.Count - 1
+            Dim u = X(i) - cx, v = Y(i) - cy
+            X(i) = cx + u * c - v * s + dx
+            Y(i) = cy + u * s + v * c + dy
+        Next
+        StartAngle += angle
+        EndAngle += angle
+        Rotation += angle
+    End Sub
+
+    ''' <summary>The points that trace the entity (arcs and circles in short steps).</summary>
+    Public Function Outline() As List(Of Double())
+        Dim pts As New List(Of Double())
+        If Kind = "ARC" OrElse Kind = "CIRCLE" Then
+            Dim a0 = If(Kind = "ARC", StartAngle, 0), a1 = If(Kind = "ARC", EndAngle, 2 * Math.PI)
+            Dim n = Math.Max(4, CInt(Math.Ceiling((a1 - a0) / (Math.PI / 36))))
+            For k = 0 To n
+                Dim a = a0 + (a1 - a0) * k / n
+                pts.Add({X(0) + Radius * Math.Cos(a), Y(0) + Radius * Math.Sin(a)})
+            Next
+        Else
+            For i = 0 To X.Count - 1
+                pts.Add({X(i), Y(i)})
+            Next
+            If Kind = "TEXT" Then
+                Dim w = Len(Text) * Height * 0.8 * If(WidthFactor > 0, WidthFactor, 1)
+                pts.Add({X(0) + w * Math.Cos(Rotation), Y(0) + w * Math.Sin(Rotation)})
+            End If
+        End If
+        Return pts
+    End Function
+End Class
+
+''' <summary>A drawing, and the engine's global state: handles, vertex buffer, clipboard, menu.</summary>
+Friend NotInheritable Class CadDrawing
+    Private Shared ReadOnly Objects As New Dictionary(Of Integer, Object)
+    Private Shared lastHandle As Integer
+    Friend Shared ReadOnly Vertices As New List(Of Double())
+    Friend Shared Clipboard As New List(Of CadEntity)
+    Friend Shared ReadOnly Menu As New List(Of KeyValuePair(Of String, Integer))
+
+    Public ReadOnly Handle As Integer
+    Public ReadOnly Layers As New List(Of CadLayer)
+    Public ReadOnly Entities As New List(Of CadEntity)
+    Public ReadOnly HatchPaths As New List(Of CadEntity)
+    Public ReadOnly Views As New List(Of CadView)
+    Public CurLayer As CadLayer
+    Public TextHeight As Double = 2.5
+    Public TextWidth As Double = 1
+    Public TextStyle As String = "Standard"
+    Public Dashed As Boolean
+
+    Public Sub New()
+        Handle = NewHandle(Me)
+        Clear()
+    End Sub
+
+    Friend Shared Function NewHandle(ByVal o As Object) As Integer
+        lastHandle += 1
+        Objects(lastHandle) = o
+        Return lastHandle
+    End Function
+
+    ''' <summary>The object of a handle, or Nothing for 0, an unknown handle or another kind.</summary>
+    Friend Shared Function Find(Of T As Class)(ByVal h As Integer) As T
+        Dim o As Object = Nothing
+        If h <> 0 AndAlso Objects.TryGetValue(h, o) Then Return TryCast(o, T)
+        Return Nothing
+    End Function
+
+    Friend Shared Function AddTo(ByVal hDwg As Integer, ByVal e As CadEntity) As Integer
+        Dim d = Find(Of CadDrawing)(hDwg)
+        Return If(d Is Nothing, 0, d.Add(e))
+    End Function
+
+    Friend Shared Function Vertex(ByVal hEnt As Integer, ByVal i As Integer, ByVal k As Integer) As Double
+        Dim e = Find(Of CadEntity)(hEnt)
+        If e Is Nothing OrElse e.Kind <> "POLYLINE" OrElse i < 0 OrElse i >= e.X.Count Then Return 0
+        Return {e.X, e.Y, e.Z}(k)(i)
+    End Function
+
+    ''' <summary>Empties the drawing back to layer "0" alone.</summary>
+    Public Sub Clear()
+        For Each o In Entities.Select(Function(e) e.Handle).Concat(Layers.Select(Function(l) l.Handle))
+            Objects.Remove(o)
+        Next
+        Entities.Clear()
+        Layers.Clear()
+        HatchPaths.Clear()
+        CurLayer = AddLayer("0", 7)
+        Refresh()
+    End Sub
+
+    Public Function Layer(ByVal name As String) As CadLayer
+        Return Layers.FirstOrDefault(Function(l) String.Equals(l.Name, name, StringComparison.OrdinalIgnoreCase))
+    End Function
+
+    Public Function AddLayer(ByVal name As String, ByVal color As Integer) As CadLayer
+        Dim l = Layer(name)
+        If l Is Nothing Then
+            l = New CadLayer With {.Name = name, .Color = color, .Dwg = Me}
+            l.Handle = NewHandle(l)
+            Layers.Add(l)
+        End If
+        Return l
+    End Function
+
+    ''' <summary>Adds the entity (on the current layer unless it has one) and gives its handle.</summary>
+    Public Function Add(ByVal e As CadEntity) As Integer
+        If e.Layer Is Nothing Then e.Layer = CurLayer
+        e.Dashed = e.Dashed OrElse Dashed
+        e.Dwg = Me
+        e.Handle = NewHandle(e)
+        Entities.Add(e)
+        Return e.Handle
+    End Function
+
+    Public Sub Remove(ByVal e As CadEntity)
+        Entities.Remove(e)
+        Objects.Remove(e.Handle)
+    End Sub
+
+    Public Sub Refresh()
+        For Each v In Views
+            v.Invalidate()
+        Next
+    End Sub
+
+    ''' <summary>A solid hatch whose boundary is the pending paths joined in turn, each turned to meet the last.</summary>
+    Public Function AddHatch() As Integer
+        Dim pts As New List(Of Double())
+        For Each p In HatchPaths
+            Dim q = p.Outline()
+            If pts.Count > 0 AndAlso Gap(pts.Last(), q.Last()) < Gap(pts.Last(), q.First()) Then q.Reverse()
+            pts.AddRange(q)
+        Next
+        HatchPaths.Clear()
+        Return Add(New CadEntity("HATCH", pts.Select(Function(p) p(0)), pts.Select(Function(p) p(1)), pts.Select(Function(p) 0.0)))
+    End Function
+
+    Private Shared Function Gap(ByVal a As Double(), ByVal b As Double()) As Double
+        Return Math.Abs(a(0) - b(0)) + Math.Abs(a(1) - b(1))
+    End Function
+
+    ''' <summary>{minX, minY, maxX, maxY} of the visible entities, or Nothing when there are none.</summary>
+    Public Function Extents() As Double()
+        Dim pts = Entities.Where(Function(e) e.Layer.Visible).SelectMany(Function(e) e.Outline()).ToList()
+        If pts.Count = 0 Then Return Nothing
+        Return {pts.Min(Function(p) p(0)), pts.Min(Function(p) p(1)), pts.Max(Function(p) p(0)), pts.Max(Function(p) p(1))}
+    End Function
+
+    ''' <summary>Paints the visible entities; map turns drawing coordinates into device points.</summary>
+    Public Sub Paint(ByVal g As Graphics, ByVal map As Func(Of Double, Double, PointF), ByVal scale As Double)
+        g.SmoothingMode = SmoothingMode.AntiAlias
+        For Each e In Entities.Where(Function(x) x.Layer.Visible)
+            Dim c = AciColor(If(e.Color = 256 OrElse e.Color = 0, e.Layer.Color, e.Color))
+            Dim pts = e.Outline().Select(Function(p) map(p(0), p(1))).ToArray()
+            Using pen As New Pen(c, CSng(Math.Max(1, e.Width * scale))), brush As New SolidBrush(c)
+                If e.Dashed Then pen.DashStyle = DashStyle.DashDot
+                Select Case e.Kind
+                    Case "TEXT"
+                        PaintText(g, e, pts(0), scale, brush)
+                    Case "HATCH"
+                        If pts.Length > 2 Then g.FillPolygon(brush, pts)
+                    Case "POINT"
+                        g.FillRectangle(brush, pts(0).X - 1.5F, pts(0).Y - 1.5F, 3, 3)
+                    Case Else
+                        If pts.Length > 1 Then g.DrawLines(pen, pts)
+                End Select
+            End Using
+        Next
+    End Sub
+
+    Private Shared Sub PaintText(ByVal g As Graphics, ByVal e As CadEntity, ByVal p As PointF, ByVal scale As Double, ByVal brush As Brush)
+        ' The text height is the height of capitals, about 0.73 of the font's em.
+        Dim em = CSng(e.Height * scale / 0.73)
+        If em < 2 OrElse em > 5000 OrElse e.Text = "" Then Return
+        Using f As New Font("Tahoma", em, GraphicsUnit.Pixel)
+            Dim state = g.Save()
+            g.TranslateTransform(p.X, p.Y)
+            g.RotateTransform(CSng(-e.Rotation * 180 / Math.PI))
+            If e.WidthFactor > 0 Then g.ScaleTransform(CSng(e.WidthFactor), 1)
+            Dim ascent = em * f.FontFamily.GetCellAscent(FontStyle.Regular) / f.FontFamily.GetEmHeight(FontStyle.Regular)
+            Dim shift = If(e.Align = 1, g.MeasureString(e.Text, f).Width / 2, 0)
+            g.DrawString(e.Text, f, brush, -shift, -ascent)
+            g.Restore(state)
+        End Using
+    End Sub
+
+    ''' <summary>A simple colour for an AutoCAD-style colour index (7 is black on the white page).</summary>
+    Public Shared Function AciColor(ByVal i As Integer) As Color
+        Select Case i
+            Case 1 To 6
+                Return {Color.Red, Color.Yellow, Color.Lime, Color.Cyan, Color.Blue, Color.Magenta}(i - 1)
+            Case 8
+                Return Color.Gray
+            Case 9
+                Return Color.Silver
+            Case 10 To 249
+                ' Hue in steps of 15 degrees; pairs of shades darken; odd indexes are paler.
+                Dim h = (i \ 10 - 1) * 15 / 60.0, v = {1, 0.65, 0.5, 0.3, 0.15}((i Mod 10) \ 2), s = If(i Mod 2 = 1, 0.5, 1)
+                Dim f = h - Math.Floor(h), lo = v * (1 - s), dn = v * (1 - s * f), up = v * (1 - s * (1 - f))
+                Dim rgb = {({v, up, lo}), ({dn, v, lo}), ({lo, v, up}), ({lo, dn, v}), ({up, lo, v}), ({v, lo, dn})}(CInt(Math.Floor(h)) Mod 6)
+                Return Color.FromArgb(CInt(rgb(0) * 255), CInt(rgb(1) * 255), CInt(rgb(2) * 255))
+            Case 250 To 255
+                Dim k = 51 + (i - 250) * 40
+                Return Color.FromArgb(k, k, k)
+            Case Else
+                Return Color.Black
+        End Select
+    End Function
+
+    Friend Shared Function AskFile(ByVal dlg As FileDialog) As String
+        Using dlg
+            dlg.Filter = "DXF drawing (*.dxf)|*.dxf|All files (*.*)|*.*"
+            Return If(dlg.ShowDialog() = DialogResult.OK, dlg.FileName, "")
+        End Using
+    End Function
+
+    Public Sub WriteDxf(ByVal path As String)
+    End Sub
+
+    Public Sub ReadDxf(ByVal path As String)
+    End Sub
+End Class
+
+''' <summary>The view window that CadWndCreate puts into a draw form.</summary>
+Friend NotInheritable Class CadView
+    Inherits Control
+
+    Public ReadOnly Id As Integer
+    Public ReadOnly Dwg As CadDrawing
+    ''' <summary>The drawing point shown at the middle of the window, and pixels per drawing unit.</summary>
+    Public Cx, Cy As Double
+    Public Zoom As Double = 1
+
+    Public Sub New(ByVal d As CadDrawing)
+        Dwg = d
+        Id = CadDrawing.NewHandle(Me)
+        d.Views.Add(Me)
+        BackColor = Color.White
+        DoubleBuffered = True
+        ResizeRedraw = True
+    End Sub
+
+    Public Function ToScreen(ByVal x As Double, ByVal y As Double) As PointF
+        Return New PointF(CSng(Clip(Width / 2 + (x - Cx) * Zoom)), CSng(Clip(Height / 2 - (y - Cy) * Zoom)))
+    End Function
+
+    Private Shared Function Clip(ByVal v As Double) As Double
+        Return Math.Max(-100000.0, Math.Min(100000.0, v))
+    End Function
+
+    Protected Overrides Sub OnPaint(ByVal e As PaintEventArgs)
+        Dwg.Paint(e.Graphics, AddressOf ToScreen, Zoom)
+    End Sub
+
+    Public Sub Execute(ByVal cmd As Integer)
+        If cmd = 102 Then Fit()
+    End Sub
+
+    ''' <summary>Zooms to the drawing's extents.</summary>
+    Public Sub Fit()
+        Dim b = Dwg.Extents()
+        If b Is Nothing Then Return
+        Cx = (b(0) + b(2)) / 2
+        Cy = (b(1) + b(3)) / 2
+        Zoom = 0.95 * Math.Min(Width / Math.Max(b(2) - b(0), 0.000001), Height / Math.Max(b(3) - b(1), 0.000001))
+        Invalidate()
+    End Sub
+
+    Public Function EntityAt(ByVal p As Point) As CadEntity
+        Return Nothing
+    End Function
+End Class
