@@ -326,4 +326,130 @@ Public Class CurveTests
         Assert.Equal("", Ui.Forms.formlist.Txtclip.Text)
         Assert.Equal("", Ui.Forms.alldata.Txtclip.Text)
     End Sub
+
+    ' ---- drawings ----
+
+    Private Shared Function Drawn(ByVal hDwg As Integer) As List(Of FendeBex.CadEntity)
+        Return FendeBex.CadDrawing.Find(Of FendeBex.CadDrawing)(hDwg).Entities
+    End Function
+
+    Private Shared Function Kinds(ByVal es As IEnumerable(Of FendeBex.CadEntity)) As String
+        Return String.Join(",", es.Select(Function(e) e.Kind).OrderBy(Function(k) k))
+    End Function
+
+    Private Shared Sub At(ByVal x As Double, ByVal y As Double, ByVal e As FendeBex.CadEntity, ByVal i As Integer)
+        Assert.InRange(Math.Sqrt((e.X(i) - x) ^ 2 + (e.Y(i) - y) ^ 2), 0, 0.01)
+    End Sub
+
+    ''' <summary>The start (k = 0) or end (k = 1) point of an arc.</summary>
+    Private Shared Function ArcEnd(ByVal e As FendeBex.CadEntity, ByVal k As Integer) As Double()
+        Dim a As Double = If(k = 0, e.StartAngle, e.EndAngle)
+        Return {e.X(0) + e.Radius * Math.Cos(a), e.Y(0) + e.Radius * Math.Sin(a)}
+    End Function
+
+    <Fact>
+    Public Sub Form3DrawsTangentsRadiiAndArc()
+        Child.Run("CurveTests.Form3DrawBody")
+    End Sub
+
+    Public Shared Sub Form3DrawBody()
+        NewProject()
+        Dim f = Ui.Forms.Form3
+        f.Show()
+        f.chdraw.Checked = True
+        f.txt1.Text = "100"
+        f.txt2.Text = "60"
+        f.cmd2.PerformClick()
+        Dim es = Drawn(Ui.Forms.draw2.hDwg)
+        Assert.Equal("ARC,LINE,LINE,LINE,LINE", Kinds(es))
+        ' Tangent points at T = 57.735 from the PI, 30° below the x axis; centre R/cos30° below the PI.
+        At(0, 0, es(0), 0)
+        At(-50, -28.868, es(0), 1)
+        At(50, -28.868, es(1), 1)
+        Dim arc = es(4)
+        At(0, -115.47, arc, 0)
+        Assert.Equal(100, arc.Radius, 2)
+        Assert.Equal(Math.PI / 3, arc.StartAngle, 3)
+        Assert.Equal(2 * Math.PI / 3, arc.EndAngle, 3)
+    End Sub
+
+    <Fact>
+    Public Sub Form7DrawsAConnectedSerpentine()
+        Child.Run("CurveTests.Form7DrawBody")
+    End Sub
+
+    Public Shared Sub Form7DrawBody()
+        NewProject()
+        Dim f = Form7With("s1")
+        f.chdraw.Checked = True
+        f.Command1.PerformClick()
+        Dim es = Drawn(Ui.Forms.draw2.hDwg)
+        Assert.Equal("ARC,ARC,ARC,LINE,LINE,LINE,LINE", Kinds(es))
+        Dim lines = es.Where(Function(e) e.Kind = "LINE").ToList()
+        Dim arcs = es.Where(Function(e) e.Kind = "ARC").OrderBy(Function(e) e.X(0)).ToList()
+        ' Tangents from the PI, as in Form3: T = 76.811 at 60° below the x axis.
+        At(-38.406, -66.521, lines(0), 1)
+        At(38.406, -66.521, lines(2), 1)
+        Assert.Equal({30.0, 50, 30}, arcs.Select(Function(a) Math.Round(a.Radius, 3)))
+        At(0, 0, arcs(1), 0)
+        Assert.Equal({54.63, 229.26, 54.63}, arcs.Select(Function(a) Math.Round((a.EndAngle - a.StartAngle) * 180 / Math.PI, 2)))
+        Assert.Equal(Math.PI / 2, (arcs(1).EndAngle + arcs(1).StartAngle) / 2, 3)
+        ' Every arc end meets the end of a tangent or a straight.
+        For Each a In arcs
+            For k As Integer = 0 To 1
+                Dim p = ArcEnd(a, k)
+                Assert.Contains(lines, Function(l) Math.Abs(l.X(1) - p(0)) + Math.Abs(l.Y(1) - p(1)) < 0.01 OrElse _
+                                                   Math.Abs(l.X(0) - p(0)) + Math.Abs(l.Y(0) - p(1)) < 0.01)
+            Next
+        Next
+    End Sub
+
+    <Fact>
+    Public Sub Form8SpiralsStartOnTheTangents()
+        Child.Run("CurveTests.Form8DrawBody")
+    End Sub
+
+    Public Shared Sub Form8DrawBody()
+        NewProject()
+        Dim f = Form8With("s1")
+        f.chdraw.Checked = True
+        f.Button2.PerformClick()
+        Dim es = Drawn(Ui.Forms.draw2.hDwg)
+        Assert.Equal("ARC,LINE,LINE,LINE,LINE,POLYLINE,POLYLINE", Kinds(es))
+        Dim tangents = es.Take(2).ToList()
+        Dim spirals = es.Where(Function(e) e.Kind = "POLYLINE").ToList()
+        Assert.Equal(6, spirals(0).X.Count)
+        ' Each spiral starts where its tangent ends.
+        At(tangents(0).X(1), tangents(0).Y(1), spirals(0), 0)
+        At(tangents(1).X(1), tangents(1).Y(1), spirals(1), 0)
+    End Sub
+
+    <Fact>
+    Public Sub AlignmentDrawingPastesASimpleAndASerpentineCurve()
+        Child.Run("CurveTests.AlignmentBody")
+    End Sub
+
+    ''' <summary>A vertex record of the alignment table: 17 quoted fields, the rest empty.</summary>
+    Private Shared Function Vertex(ByVal ParamArray f() As String) As String
+        Return String.Join(",", f.Concat(Enumerable.Repeat("", 17 - f.Length)).Select(Function(s) """" & s & """"))
+    End Function
+
+    Public Shared Sub AlignmentBody()
+        Dim p As String = NewProject()
+        ' Start, a simple curve turning 60° (R 100), a serpentine turning 120° (R 50, R2 30, m 20), end.
+        IO.File.WriteAllLines(p & "_horizontal1.mpg", {Vertex("P1", "0", "0"), Vertex("P2", "300", "0", "C1", "100", "60"),
+            Vertex("P3", "500", "346.41", "C4", "50", "120", "", "", "", "", "", "30", "20"), Vertex("P4", "200", "346.41")})
+        FendeBex.language.menu_ena()
+        Ui.Forms.main.JToolStripMenuItem8.PerformClick()
+        Dim es = Drawn(Ui.Forms.draw1.hDwg)
+        Assert.Equal(5 + 7 + 1, es.Count)
+        ' Each curve's tangents run from its vertex along the alignment, T = 57.735 and 76.811.
+        Dim ends = es.Where(Function(e) e.Kind = "LINE" AndAlso e.Color = 5).ToList()
+        Assert.Equal(4, ends.Count)
+        For Each pt In {({242.265, 0}), ({328.868, 50}), ({461.594, 279.89}), ({423.189, 346.41})}
+            Assert.Contains(ends, Function(l) Math.Abs(l.X(1) - pt(0)) + Math.Abs(l.Y(1) - pt(1)) < 0.05)
+        Next
+        ' The serpentine's main curve is centred on its vertex.
+        Assert.Contains(es, Function(e) e.Kind = "ARC" AndAlso Math.Abs(e.Radius - 50) < 0.01 AndAlso Math.Abs(e.X(0) - 500) + Math.Abs(e.Y(0) - 346.41) < 0.05)
+    End Sub
 End Class
