@@ -3,7 +3,8 @@ Imports System.Math
 ''' <summary>
 ''' Form4 (two-centred) and Form5 (three-centred) compound curves, one child process per tab (the
 ''' forms show main): compute from typed values with "Draw Curve" checked and check the elements
-''' against the formulas of the survey note, then Results, Save, All, reopen by name and Delete.
+''' against the formulas of the survey note and the drawing in draw2, then Results, Save, All,
+''' reopen by name (and, on Form4, Draw) and Delete.
 ''' </summary>
 Public Class CompoundCurveTests
     Private Const Rad As Double = PI / 180
@@ -57,11 +58,53 @@ Public Class CompoundCurveTests
         Return grid.Text
     End Function
 
+    Private Shared Function Drawn() As List(Of FendeBex.CadEntity)
+        Return FendeBex.CadDrawing.Find(Of FendeBex.CadDrawing)(Ui.Forms.draw2.hDwg).Entities
+    End Function
+
+    Private Shared Sub At(ByVal p() As Double, ByVal q() As Double)
+        Assert.True(Abs(p(0) - q(0)) + Abs(p(1) - q(1)) < 0.02, $"expected ({p(0)}, {p(1)}), got ({q(0)}, {q(1)})")
+    End Sub
+
+    ''' <summary>The start (k = 0) or end (k = 1) point of an arc, or of a line.</summary>
+    Private Shared Function EndOf(ByVal e As FendeBex.CadEntity, ByVal k As Integer) As Double()
+        If e.Kind = "LINE" Then Return {e.X(k), e.Y(k)}
+        Dim a As Double = If(k = 0, e.StartAngle, e.EndAngle)
+        Return {e.X(0) + e.Radius * Cos(a), e.Y(0) + e.Radius * Sin(a)}
+    End Function
+
+    ''' <summary>
+    ''' The new drawing: tangents from the PI (0, 0) to tp1 and tp2, two radii per arc, and the arcs
+    ''' with these radii, the first ending at tp1 and, when the search left no gap, the last starting at tp2.
+    ''' </summary>
+    Private Shared Sub CheckDrawing(ByVal tp1() As Double, ByVal tp2() As Double, ByVal closes As Boolean, ByVal ParamArray radii() As Double)
+        Dim es = Drawn()
+        Dim arcs = es.Where(Function(e) e.Kind = "ARC").ToList()
+        Assert.Equal({3 * radii.Length + 2, radii.Length}, {es.Count, arcs.Count})
+        At(tp1, EndOf(es(0), 1))
+        At(tp2, EndOf(es(1), 1))
+        For k As Integer = 0 To radii.Length - 1
+            Near(radii(k), arcs(k).Radius, 0.01)
+        Next
+        At(tp1, EndOf(arcs(0), 1))
+        If closes Then At(tp2, EndOf(arcs.Last, 0))
+    End Sub
+
+    ''' <summary>Picking the saved curve enables Draw, which recomputes and adds the curve again.</summary>
+    Private Shared Function Redraw(ByVal pick As ComboBox, ByVal draw As Button, ByVal tp2() As Double) As Action
+        Return Sub()
+                   pick.SelectedIndex = 0
+                   draw.PerformClick()
+                   Assert.Equal(16, Drawn().Count)
+                   At(tp2, EndOf(Drawn()(9), 1))
+               End Sub
+    End Function
+
     ''' <summary>
     ''' Saves the computed curve, lists all records, reopens the curve by name (the typed boxes and
-    ''' the saved date come back) and deletes it from the project's file.
+    ''' the saved date come back), runs reopened, and deletes it from the project's file.
     ''' </summary>
-    Private Shared Sub SaveListReopenDelete(ByVal file As String, ByVal save As Button, ByVal all As Button, ByVal delete As Button, ByVal name As TextBox, ByVal saved As TextBox, ByVal ParamArray boxes() As TextBox)
+    Private Shared Sub SaveListReopenDelete(ByVal file As String, ByVal save As Button, ByVal all As Button, ByVal delete As Button, ByVal name As TextBox, ByVal saved As TextBox, ByVal reopened As Action, ByVal ParamArray boxes() As TextBox)
         Dim nm As String = name.Text
         Dim typed As String = String.Join("|", boxes.Select(Function(b) b.Text))
         save.PerformClick()
@@ -73,6 +116,7 @@ Public Class CompoundCurveTests
         name.Text = nm
         Assert.Equal(typed, String.Join("|", boxes.Select(Function(b) b.Text)))
         Assert.Equal(CStr(Today), saved.Text)
+        If reopened IsNot Nothing Then reopened()
         delete.PerformClick()
         Assert.DoesNotContain(nm, IO.File.ReadAllText(file))
         Assert.Empty(Ui.Messages)
@@ -94,11 +138,13 @@ Public Class CompoundCurveTests
         Near(40, Item(f.List1, "Delta2(degree)="))
         Near(t(0), Item(f.List1, "T1="))
         Near(t(1), Item(f.List1, "T2="))
+        Dim tp2 = {t(1) * Cos(40 * Rad), -t(1) * Sin(40 * Rad)}
+        CheckDrawing({-t(0) * Cos(20 * Rad), -t(0) * Sin(20 * Rad)}, tp2, True, 100, 200)
         f.Command10.PerformClick()
         Near(40, Result("Delta2"))
         Near(t(0), Result("T1"))
         Near(t(1), Result("T2"))
-        SaveListReopenDelete(Ui.Forms.masirs.masir1.Text & "_2CCCurves1.js", f.Command8, f.Command66, f.Command99, f.Text1, f.Text2, f.txt1, f.txt2, f.txt3)
+        SaveListReopenDelete(Ui.Forms.masirs.masir1.Text & "_2CCCurves1.js", f.Command8, f.Command66, f.Command99, f.Text1, f.Text2, Redraw(f.Combo1, f.Button1, tp2), f.txt1, f.txt2, f.txt3)
     End Sub
 
     Public Shared Sub Form4Tab2()
@@ -112,10 +158,13 @@ Public Class CompoundCurveTests
         Near(d1 / Rad, Item(f.List2, "Delta1(degree)="))
         Near(60 - d1 / Rad, Item(f.List2, "Delta2(degree)="))
         Near(Tangents2(100, r2, d1, d - d1)(0), Item(f.List2, "T1="), 0.01)
+        ' The drawing takes the typed tangents.
+        Dim tp2 = {108.5 * Cos(d - d1), -108.5 * Sin(d - d1)}
+        CheckDrawing({-85 * Cos(d1), -85 * Sin(d1)}, tp2, False, 100, r2)
         f.Command11.PerformClick()
         Near(60 - d1 / Rad, Result("Delta2"))
         Near(108.5, Result("T2"))
-        SaveListReopenDelete(Ui.Forms.masirs.masir1.Text & "_2CCCurves2.js", f.Command88, f.Command666, f.Command999, f.txt35, f.Text2, f.txt31, f.txt32, f.txt33, f.txt34)
+        SaveListReopenDelete(Ui.Forms.masirs.masir1.Text & "_2CCCurves2.js", f.Command88, f.Command666, f.Command999, f.txt35, f.Text2, Redraw(f.Combo2, f.Button2, tp2), f.txt31, f.txt32, f.txt33, f.txt34)
     End Sub
 
     Public Shared Sub Form4Tab3()
@@ -127,14 +176,20 @@ Public Class CompoundCurveTests
         Near(200, Item(f.List3, "R2="))
         Near(t(0), Item(f.List3, "T1="))
         Near(t(1), Item(f.List3, "T2="))
+        Dim tp2 = {t(1) * Cos(40 * Rad), -t(1) * Sin(40 * Rad)}
+        CheckDrawing({-t(0) * Cos(20 * Rad), -t(0) * Sin(20 * Rad)}, tp2, True, 100, 200)
         f.Command12.PerformClick()
         Near(40, Result("Delta2"))
         Near(t(0), Result("T1"))
-        SaveListReopenDelete(Ui.Forms.masirs.masir1.Text & "_2CCCurves3.js", f.Command888, f.Command6666, f.Command9999, f.txt25, f.Text2, f.txt21, f.txt22, f.txt23, f.txt24)
+        SaveListReopenDelete(Ui.Forms.masirs.masir1.Text & "_2CCCurves3.js", f.Command888, f.Command6666, f.Command9999, f.txt25, f.Text2, Redraw(f.Combo3, f.Button3, tp2), f.txt21, f.txt22, f.txt23, f.txt24)
     End Sub
 
-    ''' <summary>Checks the radii, angles and tangents listed for a three-centred curve with R2 = 100, Delta = 60.</summary>
-    Private Shared Sub Check3(ByVal list As ListBox, ByVal r1 As Double, ByVal r3 As Double, ByVal d1 As Double, ByVal d3 As Double, Optional ByVal angleTolerance As Double = 0.002)
+    ''' <summary>
+    ''' Checks the radii, angles and tangents listed for a three-centred curve with R2 = 100 and
+    ''' Delta = 60, and its drawing: the first tangent on the x axis, the second turned by Delta, of
+    ''' the listed lengths or the typed ones.
+    ''' </summary>
+    Private Shared Sub Check3(ByVal list As ListBox, ByVal r1 As Double, ByVal r3 As Double, ByVal d1 As Double, ByVal d3 As Double, Optional ByVal angleTolerance As Double = 0.002, Optional ByVal typed() As Double = Nothing)
         Dim d As Double = 60 * Rad, d2 As Double = d - d1 - d3
         Near(r1, Item(list, "R1="), 0.01)
         Near(r3, Item(list, "R3="), 0.01)
@@ -143,6 +198,8 @@ Public Class CompoundCurveTests
         Near(d3 / Rad, Item(list, "Delta3(degree)="), angleTolerance)
         Near((r3 - r1 * Cos(d) - (r3 - 100) * Cos(d3) - (100 - r1) * Cos(d2 + d3)) / Sin(d), Item(list, "T1="), 0.01)
         Near((r1 - r3 * Cos(d) + (100 - r1) * Cos(d1) + (r3 - 100) * Cos(d1 + d2)) / Sin(d), Item(list, "T2="), 0.01)
+        Dim t = If(typed, {Item(list, "T1="), Item(list, "T2=")})
+        CheckDrawing({-t(0), 0}, {t(1) * Cos(d), -t(1) * Sin(d)}, typed Is Nothing, r1, 100, r3)
     End Sub
 
     Public Shared Sub Form5Tab1()
@@ -153,7 +210,7 @@ Public Class CompoundCurveTests
         f.Command12.PerformClick()
         Near(60, Result("Delta"))
         Near(200, Result("R1"))
-        SaveListReopenDelete(Ui.Forms.masirs.masir1.Text & "_3CCCurves1.js", f.Command2, f.Command66, f.Command99, f.txt7, f.Text2, f.txt1, f.txt2, f.txt3, f.txt4, f.txt5, f.txt6)
+        SaveListReopenDelete(Ui.Forms.masirs.masir1.Text & "_3CCCurves1.js", f.Command2, f.Command66, f.Command99, f.txt7, f.Text2, Nothing, f.txt1, f.txt2, f.txt3, f.txt4, f.txt5, f.txt6)
     End Sub
 
     Public Shared Sub Form5Tab2()
@@ -161,14 +218,15 @@ Public Class CompoundCurveTests
         f.txt21.Text = "100" : f.txt22.Text = "60" : f.txt23.Text = "73" : f.txt26.Text = "70.2" : f.txt24.Text = "1" : f.txt25.Text = "1.5" : f.txt27.Text = "c2"
         f.Command5.PerformClick()
         ' 0.11 and 0.23 rad are the first 0.01-rad steps whose T1x and T2x lie within 5 of 73 and
-        ' within 1 of 70.2; then R1 = p1 / (1 - cos Delta1) + R2 and R3 likewise.
+        ' within 1 of 70.2; then R1 = p1 / (1 - cos Delta1) + R2 and R3 likewise. The drawing takes
+        ' the typed tangents.
         Dim d1 As Double = 0.11, d3 As Double = 0.23
         Dim r3 As Double = 1.5 / (1 - Cos(d3)) + 100
-        Check3(f.List2, 1 / (1 - Cos(d1)) + 100, r3, d1, d3, 0.05)
+        Check3(f.List2, 1 / (1 - Cos(d1)) + 100, r3, d1, d3, 0.05, {73, 70.2})
         f.Command13.PerformClick()
         Near(60, Result("Delta"))
         Near(r3, Result("R3"), 0.01)
-        SaveListReopenDelete(Ui.Forms.masirs.masir1.Text & "_3CCCurves2.js", f.Command88, f.Command666, f.Command999, f.txt27, f.Text2, f.txt21, f.txt22, f.txt23, f.txt24, f.txt25, f.txt26)
+        SaveListReopenDelete(Ui.Forms.masirs.masir1.Text & "_3CCCurves2.js", f.Command88, f.Command666, f.Command999, f.txt27, f.Text2, Nothing, f.txt21, f.txt22, f.txt23, f.txt24, f.txt25, f.txt26)
     End Sub
 
     Public Shared Sub Form5Tab3()
@@ -181,7 +239,7 @@ Public Class CompoundCurveTests
         f.Command14.PerformClick()
         Near(60, Result("Delta"))
         Near(35, Result("Delta2"))
-        SaveListReopenDelete(Ui.Forms.masirs.masir1.Text & "_3CCCurves3.js", f.Command888, f.Command6666, f.Command9999, f.txt38, f.Text2, f.txt31, f.txt32, f.txt33, f.txt34, f.txt35, f.txt36, f.txt37)
+        SaveListReopenDelete(Ui.Forms.masirs.masir1.Text & "_3CCCurves3.js", f.Command888, f.Command6666, f.Command9999, f.txt38, f.Text2, Nothing, f.txt31, f.txt32, f.txt33, f.txt34, f.txt35, f.txt36, f.txt37)
     End Sub
 
     Public Shared Sub Form5Tab4()
@@ -198,6 +256,6 @@ Public Class CompoundCurveTests
         f.Command15.PerformClick()
         Near(60, Result("Delta"))
         Near(r1, Result("R1"), 0.01)
-        SaveListReopenDelete(Ui.Forms.masirs.masir1.Text & "_3CCCurves4.js", f.Command2t, f.Command66t, f.Command99t, f.txt46, f.Text2, f.txt41, f.txt42, f.txt43, f.txt44, f.txt45)
+        SaveListReopenDelete(Ui.Forms.masirs.masir1.Text & "_3CCCurves4.js", f.Command2t, f.Command66t, f.Command99t, f.txt46, f.Text2, Nothing, f.txt41, f.txt42, f.txt43, f.txt44, f.txt45)
     End Sub
 End Class
