@@ -49,7 +49,7 @@ Partial Module Mvolume
             x1 = Val(k1)
             y1 = h1 - 92
             ' This is the chainage within its kilometre; 2345.67 gives 345.67.
-            id = CadApi.CadAddText2(draw1.hDwg, Math.Round(Val(Lxg(i)) - Val(Lxg(i)) \ 1000 * 1000, 2), x1, y1 - 25, 0, 0, 3, 1, Math.PI / 2, 0)
+            id = CadApi.CadAddText2(draw1.hDwg, Math.Round(Val(Lxg(i)) - (Val(Lxg(i)) \ 1000) * 1000, 2), x1, y1 - 25, 0, 0, 3, 1, Math.PI / 2, 0)
             CadApi.CadEntityPutColor(CInt(id), 5)
             x1 = Val(k1)
             y1 = h1 - 102

@@ -249,10 +249,10 @@ Partial Module Mvolume
                 Zi(j) = Zi(j) + Krah(hatti + 1) / (2 * Lin(hatti + 1)) * (Xi(j) - G1(hatti + 1)) ^ 2
                 flag = 1
             Else
-                ' The walk moves to the next grade only after leaving a curve. So every curve
-                ' needs a sample strictly inside it, which means a length above the 2-unit step.
-                ' Curves must not overlap.
-                If flag = 1 Then
+                ' The walk moves to the next grade after leaving a curve, or on reaching the end
+                ' of one no sample fell inside (L = 0 or under the 2-unit step), but never past
+                ' the last grade. Curves must not overlap.
+                If flag = 1 Or (Xi(j) >= G2(hatti + 1) And hatti + 1 < tedad) Then
                     hatti = hatti + 1
                     flag = 0
                 End If

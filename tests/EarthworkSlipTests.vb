@@ -107,4 +107,35 @@ Public Class EarthworkSlipTests
         Assert.Equal({"12+345", "12+400"}, {b.DG1.Rows(0).Cells(0).Value, b.DG1.Rows(0).Cells(1).Value})
         Assert.Equal({"12+345", "12+345"}, {b.DG1.Rows(1).Cells(0).Value, b.DG1.Rows(1).Cells(1).Value})
     End Sub
+
+    Private Shared Function Drawn() As List(Of FendeBex.CadEntity)
+        Return FendeBex.CadDrawing.Find(Of FendeBex.CadDrawing)(Ui.Forms.draw1.hDwg).Entities
+    End Function
+
+    ' 3. The same in the Station Location row of the profile band (Mvolume.kadr_Project).
+    <Fact>
+    Public Sub ProfileBandShowsMetresWithinTheKilometre()
+        Child.Run("EarthworkSlipTests.ProfileBand")
+    End Sub
+
+    Public Shared Sub ProfileBand()
+        NewProject("_vol1.dat", """S1"",12345,100,100" & vbCrLf & """S2"",12400,101,101" & vbCrLf)
+        FendeBex.Mvolume.drawground1()
+        Dim t = Drawn().Where(Function(e) e.Kind = "TEXT" AndAlso e.Color = 5 AndAlso e.X(0) = 12345).Select(Function(e) e.Text)
+        Assert.Equal({"345", "12 +"}, t)
+    End Sub
+
+    ' 4. A grade break without a vertical curve (L = 0) turns the design line onto the next grade.
+    <Fact>
+    Public Sub DesignLineTurnsAtAGradeBreakWithoutCurve()
+        Child.Run("EarthworkSlipTests.GradeBreak")
+    End Sub
+
+    Public Shared Sub GradeBreak()
+        NewProject("_vol1.dat", """S1"",0,100,0" & vbCrLf & """S2"",100,100,0" & vbCrLf & """S3"",200,100,0" & vbCrLf,
+                   "_Proje.dat", "0,100,0" & vbCrLf & "100,102,0" & vbCrLf & "200,101,0" & vbCrLf, "_Lock.dat", "", "_Bridg.dat", "", "_HorSide.mpg", "")
+        FendeBex.Mvolume.drawproject1()
+        Dim line = Drawn().Single(Function(e) e.Kind = "POLYLINE" AndAlso e.Width = 0.4)
+        Assert.Equal({1000.0, 1020.0, 1015.0, 1010.0}, {0, 50, 75, 100}.Select(Function(k) Math.Round(line.Y(k), 3)))
+    End Sub
 End Class
