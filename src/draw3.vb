@@ -83,7 +83,8 @@ Public Class draw3
         ' stname and stch share indexes, and each follows the other, so setting the same index
         ' again raises no further change.
         stch.SelectedIndex = stname.SelectedIndex
-        section.comboname.SelectedIndex = stname.SelectedIndex
+        ' Through listname, whose handler saves the shown station before it moves comboname.
+        section.listname.SelectedIndex = stname.SelectedIndex
         ' Rows of DG2 follow the station order; Val turns a blank cell into 0.
         stground.Text = Val(section.DG2.Rows(stname.SelectedIndex).Cells(2).Value)
         stproject.Text = Val(section.DG2.Rows(stname.SelectedIndex).Cells(3).Value)

@@ -534,10 +534,9 @@ Public Class section
         ' that matches no station, and the form still closes.
         On Error Resume Next
         draw3.Close()
-        ' Changing the list selection raises listname_SelectedIndexChanged, which runs save55
-        ' while the edited flag is set. That puts the current station's grid into the working file
-        ' before the working file is copied back below.
-        If listname.SelectedIndex = 0 Then listname.SelectedIndex = 1 Else listname.SelectedIndex = 0
+        ' save55 runs while the edited flag is set. That puts the current station's grid into the
+        ' working file before the working file is copied back below.
+        If Val(tediT.Text) = 1 Then Call save55()
         SetAttr(tmasir2.Text, vbArchive)
         Kill(tmasir2.Text)
         ' The working copy holds every station's grid and replaces the _vol2 file only here.
@@ -706,28 +705,28 @@ Public Class section
 
                 ' This reverses save55's layout. F = 1, 5, 9 ... fill column 0 of rows 0, 1, 2
                 ' ..., and steps of 4 from each column's start give 50 rows.
-                For F = 1 To 196 Step 4
+                For F = 1 To 200 Step 4
                     With DG1
                         .Rows(F1 - 1).Cells(0).Value = tina(F)
                     End With
                     F1 = F1 + 1
                 Next
                 F1 = 1
-                For F = 2 To 196 Step 4
+                For F = 2 To 200 Step 4
                     With DG1
                         .Rows(F1 - 1).Cells(1).Value = tina(F)
                     End With
                     F1 = F1 + 1
                 Next
                 F1 = 1
-                For F = 3 To 196 Step 4
+                For F = 3 To 200 Step 4
                     With DG1
                         .Rows(F1 - 1).Cells(2).Value = tina(F)
                     End With
                     F1 = F1 + 1
                 Next
                 F1 = 1
-                For F = 4 To 196 Step 4
+                For F = 4 To 200 Step 4
                     With DG1
                         .Rows(F1 - 1).Cells(3).Value = tina(F)
                     End With
@@ -810,7 +809,7 @@ Public Class section
 
         draw1.Show()
 
-        draw3.stname.SelectedIndex = 1
+        If Val(LblN.Text) > 1 Then draw3.stname.SelectedIndex = 1
         CheckBox1.Checked = True
         draw3.ToolColor.Checked = False
 

@@ -138,4 +138,77 @@ Public Class EarthworkSlipTests
         Dim line = Drawn().Single(Function(e) e.Kind = "POLYLINE" AndAlso e.Width = 0.4)
         Assert.Equal({1000.0, 1020.0, 1015.0, 1010.0}, {0, 50, 75, 100}.Select(Function(k) Math.Round(line.Y(k), 3)))
     End Sub
+
+    ' ---- section (5, 6, 7) ----
+
+    Private Const TwoStations As String = """S1"",0,100,101" & vbCrLf & """S2"",20,90,91" & vbCrLf
+
+    ''' <summary>Types a value into a cell of section's grid as the user does.</summary>
+    Private Shared Sub Edit(ByVal row As Integer, ByVal col As Integer, ByVal value As String)
+        Dim g = Ui.Forms.section.DG1
+        g.CurrentCell = g.Rows(row).Cells(col)
+        g.BeginEdit(True)
+        g.EditingControl.Text = value
+        g.EndEdit()
+    End Sub
+
+    ' 5. Next in draw3 saves the shown station under its own name before moving on.
+    <Fact>
+    Public Sub SectionViewNextSavesUnderTheRightStation()
+        Child.Run("EarthworkSlipTests.SectionViewNext")
+    End Sub
+
+    Public Shared Sub SectionViewNext()
+        Dim p = NewProject("_vol1.dat", TwoStations, "_vol2.dat", Vol2("S1", "T", "4", "101") & Vol2("S2", "T", "3", "91"))
+        Dim s = Ui.Forms.section
+        s.Show()
+        Edit(0, 1, "111")
+        Ui.Forms.draw3.ToolStripButton2.PerformClick()
+        Assert.Equal("S2", s.comboname.Text)
+        s.Button1.PerformClick()
+        Dim v = Fields(p & "_vol2.dat")
+        Assert.Equal({"S1", "4", "111", "S2", "3", "91"}, {v(0), v(6), v(7), v(206), v(212), v(213)})
+    End Sub
+
+    ' 6. All 50 stored rows come back, so none is left over from the previous station.
+    <Fact>
+    Public Sub SectionGridShowsAllFiftyRows()
+        Child.Run("EarthworkSlipTests.SectionFiftyRows")
+    End Sub
+
+    Public Shared Sub SectionFiftyRows()
+        Dim last = Enumerable.Repeat("", 196).Concat({"50", "100", "50", "100"}).ToArray()
+        NewProject("_vol1.dat", TwoStations, "_vol2.dat", Vol2("S1", "T", last) & Vol2("S2", "T", "3", "91"))
+        Dim s = Ui.Forms.section
+        s.Show()
+        Assert.Equal("50", s.DG1.Rows(49).Cells(0).Value)
+        s.comboname.SelectedIndex = 1
+        Assert.Equal("", s.DG1.Rows(49).Cells(0).Value)
+    End Sub
+
+    ' 7. A one-station project: OK saves the edits, and Draw All Sections draws it.
+    <Fact>
+    Public Sub OneStationOkSavesTheEdits()
+        Child.Run("EarthworkSlipTests.OneStationOk")
+    End Sub
+
+    Public Shared Sub OneStationOk()
+        Dim p = NewProject("_vol1.dat", """S1"",0,100,101" & vbCrLf, "_vol2.dat", Vol2("S1", "T", "4", "101"))
+        Ui.Forms.section.Show()
+        Edit(0, 1, "111")
+        Ui.Forms.section.Button1.PerformClick()
+        Assert.Equal("111", Fields(p & "_vol2.dat")(7))
+    End Sub
+
+    <Fact>
+    Public Sub OneStationDrawsAllSections()
+        Child.Run("EarthworkSlipTests.OneStationDrawAll")
+    End Sub
+
+    Public Shared Sub OneStationDrawAll()
+        NewProject("_vol1.dat", """S1"",0,100,101" & vbCrLf, "_vol2.dat", Vol2("S1", "T", "4", "101"))
+        Ui.Forms.section.Show()
+        Ui.Forms.section.Button3.PerformClick()
+        Assert.NotEmpty(Drawn())
+    End Sub
 End Class
