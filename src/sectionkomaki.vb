@@ -60,6 +60,8 @@ Public Class sectionkomaki
         Dim tNumber, tNumber1 As String
 
         x1 = "" : x2 = "" : x3 = "" : x4 = "" : x5 = "" : x6 = ""
+        ' A station without a record is shown as a blank one, not with the previous station's.
+        tType.Text = "" : TxtR.Text = 0 : DG1.Rows.Clear() : DG1.RowCount = 51
         i = FreeFile()
         FileOpen(i, tmasir2.Text, OpenMode.Input)
         ' Each record is 6 fields followed by exactly 200 values. A shorter record throws partway

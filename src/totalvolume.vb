@@ -214,13 +214,13 @@ Public Class totalvolume
             Input(ff, cc2)
             Input(ff, cc3)
             Input(ff, cc4)
-            For qq = 1 To DG1.RowCount Step 2
+            For qq = 1 To DG1.RowCount - 1 Step 2
                 kk = Val(DG1.Rows(qq - 1).Cells(2).Value)
                 ' Range is half-open: a station at cc1 matches and one at cc2 does not. cc1 and
                 ' cc2 are strings, converted to numbers for the comparison.
                 If kk >= cc1 And kk < cc2 Then
                     ' The bridge value replaces both cut and fill volumes of the interval after
-                    ' the matching station.
+                    ' the matching station; the last station has none, so the loop stops before it.
                     DG1.Rows(qq).Cells(7).Value = cc3
                     DG1.Rows(qq).Cells(8).Value = cc3
 

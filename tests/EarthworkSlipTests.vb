@@ -211,4 +211,42 @@ Public Class EarthworkSlipTests
         Ui.Forms.section.Button3.PerformClick()
         Assert.NotEmpty(Drawn())
     End Sub
+
+    ' ---- volume run (8, 9) ----
+
+    ''' <summary>Three stations 20 m apart, section type T, ground 100 and project 101 at the centre.</summary>
+    Private Shared Function VolumeProject(ByVal vol2 As String, ByVal bridg As String) As String
+        Dim t = """T"",3.5,3.5,1.5,1.5,2,2,2,2,2,2,1,1,0.5,0.5,4,4" & vbCrLf
+        Dim v4 = """0"",""berm"",0,0,0,0,0,"""","""","""",""0"",""shib1"",0,0,0,0,0,0,"""",0" & vbCrLf
+        Return NewProject("_vol1.dat", """S1"",0,100,101" & vbCrLf & """S2"",20,100,101" & vbCrLf & """S3"",40,100,101" & vbCrLf,
+                          "_vol2.dat", vol2, "_vol3.dat", t, "_vol4.dat", v4, "_Berm.dat", "", "_Shib.dat", "", "_Bridg.dat", bridg)
+    End Function
+
+    Private Shared ReadOnly Flat As String() = {"20", "100", "20", "100"}
+
+    ' 8. A bridge over the last station: totalvolume loads and marks every interval in the range.
+    <Fact>
+    Public Sub StructureAtTheLastStationLoadsTotalVolume()
+        Child.Run("EarthworkSlipTests.StructureAtLastStation")
+    End Sub
+
+    Public Shared Sub StructureAtLastStation()
+        VolumeProject(Vol2("S1", "T", Flat) & Vol2("S2", "T", Flat) & Vol2("S3", "T", Flat), "0,50,""Bridge"",""b""" & vbCrLf)
+        Dim g = Ui.Forms.totalvolume.DG1
+        Ui.Forms.totalvolume.Show()
+        Assert.Equal({"Bridge", "Bridge", "Bridge", "Bridge"}, {g.Rows(1).Cells(7).Value, g.Rows(1).Cells(8).Value, g.Rows(3).Cells(7).Value, g.Rows(3).Cells(8).Value})
+    End Sub
+
+    ' 9. A station without a _vol2 record gets no ground, not the previous station's.
+    <Fact>
+    Public Sub StationWithoutSectionDataHasNoArea()
+        Child.Run("EarthworkSlipTests.StationWithoutSection")
+    End Sub
+
+    Public Shared Sub StationWithoutSection()
+        VolumeProject(Vol2("S1", "T", Flat) & Vol2("S3", "T", Flat), "")
+        Dim g = Ui.Forms.totalvolume.DG1
+        Ui.Forms.totalvolume.Show()
+        Assert.Equal({"0", "10.965", "0", "0"}, {g.Rows(0).Cells(4).Value, g.Rows(0).Cells(5).Value, g.Rows(2).Cells(4).Value, g.Rows(2).Cells(5).Value})
+    End Sub
 End Class
