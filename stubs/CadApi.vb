@@ -597,14 +597,98 @@ Friend NotInheritable Class CadDrawing
         End Using
     End Function
 
+    ''' <summary>Writes the drawing as an ASCII DXF: layer table and entities (a hatch as its outline).</summary>
     Public Sub WriteDxf(ByVal path As String)
+        Dim w As New StringWriter(CultureInfo.InvariantCulture)
+        Dim put = Sub(code As Integer, value As Object) w.Write(code & vbCrLf & Convert.ToString(value, CultureInfo.InvariantCulture) & vbCrLf)
+        put(0, "SECTION") : put(2, "HEADER") : put(9, "$ACADVER") : put(1, "AC1009") : put(0, "ENDSEC")
+        put(0, "SECTION") : put(2, "TABLES") : put(0, "TABLE") : put(2, "LAYER") : put(70, Layers.Count)
+        For Each l In Layers
+            put(0, "LAYER") : put(2, l.Name) : put(70, If(l.Locked, 4, 0)) : put(62, If(l.Visible, l.Color, -l.Color)) : put(6, "CONTINUOUS")
+        Next
+        put(0, "ENDTAB") : put(0, "ENDSEC") : put(0, "SECTION") : put(2, "ENTITIES")
+        For Each e In Entities
+            put(0, If(e.Kind = "HATCH", "POLYLINE", e.Kind)) : put(8, e.Layer.Name) : put(62, e.Color)
+            Select Case e.Kind
+                Case "LINE"
+                    put(10, e.X(0)) : put(20, e.Y(0)) : put(30, e.Z(0)) : put(11, e.X(1)) : put(21, e.Y(1)) : put(31, e.Z(1))
+                Case "POLYLINE", "HATCH"
+                    put(66, 1) : put(10, 0) : put(20, 0) : put(30, 0) : put(70, If(e.Kind = "HATCH", 1, 0)) : put(40, e.Width) : put(41, e.Width)
+                    For i = 0 To e.X.Count - 1
+                        put(0, "VERTEX") : put(8, e.Layer.Name) : put(10, e.X(i)) : put(20, e.Y(i)) : put(30, e.Z(i))
+                    Next
+                    put(0, "SEQEND") : put(8, e.Layer.Name)
+                Case Else
+                    put(10, e.X(0)) : put(20, e.Y(0)) : put(30, e.Z(0))
+                    If e.Kind = "ARC" OrElse e.Kind = "CIRCLE" Then put(40, e.Radius)
+                    If e.Kind = "ARC" Then put(50, e.StartAngle * 180 / Math.PI) : put(51, e.EndAngle * 180 / Math.PI)
+                    If e.Kind = "TEXT" Then
+                        put(40, e.Height) : put(1, e.Text) : put(50, e.Rotation * 180 / Math.PI) : put(41, e.WidthFactor)
+                        If e.Align = 1 Then put(72, 1) : put(11, e.X(0)) : put(21, e.Y(0)) : put(31, e.Z(0))
+                    End If
+            End Select
+        Next
+        put(0, "ENDSEC") : put(0, "EOF")
+        File.WriteAllText(path, w.ToString(), New System.Text.UTF8Encoding(False))
     End Sub
 
+    ''' <summary>Adds the layers and entities of a DXF file (LINE, ARC, CIRCLE, POINT, TEXT, POLYLINE, LWPOLYLINE).</summary>
     Public Sub ReadDxf(ByVal path As String)
+        Dim lines = File.ReadAllLines(path)
+        Dim pairs As New List(Of KeyValuePair(Of Integer, String))
+        For i = 0 To lines.Length - 2 Step 2
+            pairs.Add(New KeyValuePair(Of Integer, String)(CInt(lines(i).Trim()), lines(i + 1).Trim()))
+        Next
+        Dim section = "", poly As CadEntity = Nothing, k = 0
+        While k < pairs.Count
+            ' An object runs from its code-0 pair to the next one.
+            Dim kind = pairs(k).Value, g As New List(Of KeyValuePair(Of Integer, String))
+            k += 1
+            While k < pairs.Count AndAlso pairs(k).Key <> 0
+                g.Add(pairs(k))
+                k += 1
+            End While
+            Dim all = Function(code As Integer) g.Where(Function(p) p.Key = code).Select(Function(p) Double.Parse(p.Value, CultureInfo.InvariantCulture)).ToList()
+            Dim num = Function(code As Integer, def As Double) If(all(code).Count > 0, all(code)(0), def)
+            Dim str = Function(code As Integer) g.Where(Function(p) p.Key = code).Select(Function(p) p.Value).FirstOrDefault()
+            Dim e As CadEntity = Nothing
+            If kind = "SECTION" Then section = str(2)
+            If kind = "LAYER" Then
+                Dim l = AddLayer(str(2), CInt(Math.Abs(num(62, 7))))
+                l.Visible = num(62, 7) >= 0
+                l.Locked = (CInt(num(70, 0)) And 4) <> 0
+            End If
+            If section <> "ENTITIES" Then Continue While
+            Select Case kind
+                Case "LINE"
+                    e = New CadEntity(kind, {num(10, 0), num(11, 0)}, {num(20, 0), num(21, 0)}, {num(30, 0), num(31, 0)})
+                Case "ARC", "CIRCLE", "POINT", "TEXT"
+                    e = New CadEntity(kind, {num(10, 0)}, {num(20, 0)}, {num(30, 0)}) With {.Radius = num(40, 0), .Text = str(1), .Height = num(40, 0), .WidthFactor = num(41, 1), .Rotation = num(50, 0) * Math.PI / 180}
+                    If kind = "ARC" Then e.SetArc(num(50, 0) * Math.PI / 180, num(51, 0) * Math.PI / 180) : e.Rotation = 0
+                    If kind = "TEXT" AndAlso num(72, 0) = 1 Then e.Align = 1 : e.X(0) = num(11, e.X(0)) : e.Y(0) = num(21, e.Y(0))
+                Case "LWPOLYLINE"
+                    e = New CadEntity("POLYLINE", all(10), all(20), all(10).Select(Function(x) num(38, 0))) With {.Width = num(43, 0)}
+                Case "POLYLINE"
+                    poly = New CadEntity(kind, {}, {}, {}) With {.Width = num(40, 0), .Color = CInt(num(62, 256)), .Layer = AddLayer(If(str(8), "0"), 7)}
+                Case "VERTEX"
+                    If poly IsNot Nothing Then poly.X.Add(num(10, 0)) : poly.Y.Add(num(20, 0)) : poly.Z.Add(num(30, 0))
+                Case "SEQEND"
+                    If poly IsNot Nothing Then Add(poly)
+                    poly = Nothing
+            End Select
+            If e IsNot Nothing Then
+                e.Color = CInt(num(62, 256))
+                e.Layer = AddLayer(If(str(8), "0"), 7)
+                Add(e)
+            End If
+        End While
     End Sub
 End Class
 
-''' <summary>The view window that CadWndCreate puts into a draw form.</summary>
+''' <summary>
+''' The view window that CadWndCreate puts into a draw form: it paints the drawing, zooms, shows
+''' the right-click menu, takes the points of the interactive commands and prints.
+''' </summary>
 Friend NotInheritable Class CadView
     Inherits Control
 
@@ -613,6 +697,11 @@ Friend NotInheritable Class CadView
     ''' <summary>The drawing point shown at the middle of the window, and pixels per drawing unit.</summary>
     Public Cx, Cy As Double
     Public Zoom As Double = 1
+    Private ReadOnly previous As New Stack(Of Double())
+    ''' <summary>The interactive command under way (201, 205, 209 or 952) and its clicked points.</summary>
+    Private command As Integer
+    Private ReadOnly picks As New List(Of Double())
+    Private ReadOnly menu As New ContextMenuStrip()
 
     Public Sub New(ByVal d As CadDrawing)
         Dwg = d
@@ -631,25 +720,118 @@ Friend NotInheritable Class CadView
         Return Math.Max(-100000.0, Math.Min(100000.0, v))
     End Function
 
+    Public Function ToDrawing(ByVal p As Point) As Double()
+        Return {Cx + (p.X - Width / 2) / Zoom, Cy - (p.Y - Height / 2) / Zoom, 0}
+    End Function
+
     Protected Overrides Sub OnPaint(ByVal e As PaintEventArgs)
         Dwg.Paint(e.Graphics, AddressOf ToScreen, Zoom)
+        If picks.Count > 1 AndAlso command = 209 Then e.Graphics.DrawLines(Pens.Gray, picks.Select(Function(p) ToScreen(p(0), p(1))).ToArray())
     End Sub
 
     Public Sub Execute(ByVal cmd As Integer)
-        If cmd = 102 Then Fit()
+        Select Case cmd
+            Case 102
+                Fit()
+            Case 103
+                SetView(Cx, Cy, Zoom * 2)
+            Case 104
+                SetView(Cx, Cy, Zoom / 2)
+            Case 105
+                If previous.Count > 0 Then
+                    Dim v = previous.Pop()
+                    Cx = v(0) : Cy = v(1) : Zoom = v(2)
+                    Invalidate()
+                End If
+            Case 201, 205, 209, 952
+                command = cmd
+                picks.Clear()
+                Cursor = Cursors.Cross
+                Focus()
+            Case 252
+                Dim name = CadDrawing.AskFile(New OpenFileDialog())
+                If name <> "" Then Dwg.ReadDxf(name) : Dwg.Refresh()
+            Case 901
+                Using doc = NewDocument(), dlg As New PrintDialog With {.Document = doc}
+                    If dlg.ShowDialog() = DialogResult.OK Then doc.Print()
+                End Using
+            Case 903
+                Using doc = NewDocument(), dlg As New PrintPreviewDialog With {.Document = doc}
+                    dlg.ShowDialog()
+                End Using
+            Case 914
+                Focus()
+        End Select
+    End Sub
+
+    Private Sub SetView(ByVal x As Double, ByVal y As Double, ByVal z As Double)
+        previous.Push({Cx, Cy, Zoom})
+        Cx = x : Cy = y : Zoom = z
+        Invalidate()
     End Sub
 
     ''' <summary>Zooms to the drawing's extents.</summary>
     Public Sub Fit()
         Dim b = Dwg.Extents()
-        If b Is Nothing Then Return
-        Cx = (b(0) + b(2)) / 2
-        Cy = (b(1) + b(3)) / 2
-        Zoom = 0.95 * Math.Min(Width / Math.Max(b(2) - b(0), 0.000001), Height / Math.Max(b(3) - b(1), 0.000001))
-        Invalidate()
+        If b Is Nothing OrElse Width < 1 OrElse Height < 1 Then Return
+        Dim z = 0.95 * Math.Min(Width / Math.Max(b(2) - b(0), 0.000001), Height / Math.Max(b(3) - b(1), 0.000001))
+        SetView((b(0) + b(2)) / 2, (b(1) + b(3)) / 2, If(b(2) > b(0) OrElse b(3) > b(1), z, Zoom))
     End Sub
 
+    Protected Overrides Sub OnMouseDown(ByVal e As MouseEventArgs)
+        MyBase.OnMouseDown(e)
+        Dim p = ToDrawing(e.Location)
+        If e.Button = MouseButtons.Left AndAlso command <> 0 Then
+            picks.Add(p)
+            Dim n = picks.Count
+            If command = 201 Then Dwg.Add(New CadEntity("POINT", {p(0)}, {p(1)}, {0.0}))
+            If command = 205 AndAlso n > 1 Then Dwg.Add(New CadEntity("LINE", {picks(n - 2)(0), p(0)}, {picks(n - 2)(1), p(1)}, {0.0, 0.0}))
+            If command = 952 AndAlso n = 2 Then
+                EndCommand()
+                MsgBox("Distance = " & Math.Sqrt((picks(1)(0) - picks(0)(0)) ^ 2 + (picks(1)(1) - picks(0)(1)) ^ 2).ToString("0.###"))
+            End If
+            Dwg.Refresh()
+        ElseIf e.Button = MouseButtons.Right AndAlso command <> 0 Then
+            If command = 209 AndAlso picks.Count > 1 Then Dwg.Add(New CadEntity("POLYLINE", picks.Select(Function(q) q(0)), picks.Select(Function(q) q(1)), picks.Select(Function(q) 0.0)))
+            EndCommand()
+            Dwg.Refresh()
+        ElseIf e.Button = MouseButtons.Right Then
+            menu.Items.Clear()
+            For Each item In CadDrawing.Menu
+                Dim cmd = item.Value
+                If item.Key = "-" Then menu.Items.Add(New ToolStripSeparator()) Else menu.Items.Add(item.Key, Nothing, Sub() Execute(cmd))
+            Next
+            If menu.Items.Count > 0 Then menu.Show(Me, e.Location)
+        End If
+    End Sub
+
+    Private Sub EndCommand()
+        command = 0
+        Cursor = Cursors.Default
+    End Sub
+
+    ''' <summary>A document that prints what the window shows, scaled to the page margins.</summary>
+    Private Function NewDocument() As Printing.PrintDocument
+        Dim doc As New Printing.PrintDocument()
+        AddHandler doc.PrintPage,
+            Sub(o, e)
+                Dim m = e.MarginBounds
+                Dim f = Math.Min(m.Width / Math.Max(Width, 1), m.Height / Math.Max(Height, 1))
+                Dim left = m.Left + (m.Width - Width * f) / 2, top = m.Top + (m.Height - Height * f) / 2
+                e.Graphics.SetClip(New RectangleF(CSng(left), CSng(top), CSng(Width * f), CSng(Height * f)))
+                Dwg.Paint(e.Graphics, Function(x, y) New PointF(CSng(left + ToScreen(x, y).X * f), CSng(top + ToScreen(x, y).Y * f)), Zoom * f)
+            End Sub
+        Return doc
+    End Function
+
+    ''' <summary>The last-drawn entity whose outline box holds the point (3 pixels of slack).</summary>
     Public Function EntityAt(ByVal p As Point) As CadEntity
+        For i = Dwg.Entities.Count - 1 To 0 Step -1
+            Dim e = Dwg.Entities(i)
+            Dim pts = e.Outline().Select(Function(q) ToScreen(q(0), q(1))).ToList()
+            If pts.Count > 0 AndAlso e.Layer.Visible AndAlso p.X >= pts.Min(Function(q) q.X) - 3 AndAlso p.X <= pts.Max(Function(q) q.X) + 3 AndAlso
+               p.Y >= pts.Min(Function(q) q.Y) - 3 AndAlso p.Y <= pts.Max(Function(q) q.Y) + 3 Then Return e
+        Next
         Return Nothing
     End Function
 End Class
