@@ -6,9 +6,15 @@ Partial Module Mvolumekomaki
     ''' centreline (X1 = 0) and Y is elevation. rasmeghos1.TTLx/TTLy show the outermost crossing
     ''' a branch chose, "?" when nothing beyond the platform is crossed, and blank when the
     ''' section is unresolved. mdavaran.taghato hands its result back through rasmeghos1.tx/ty,
-    ''' so each call is read back before the next one.
+    ''' so each call is read back before the next one. Mvolume.Surf_Left (draw3) passes A: the
+    ''' station is then the one picked in section, the half is drawn into draw3 and A(0 to 3)
+    ''' gets the four areas.
     ''' </summary>
-    Public Sub Surf_Left_komaki()
+    Public Sub Surf_Left_komaki(Optional ByVal A() As Single = Nothing)
+        ' Below, sectionkomaki stands for the form that holds the station: section for draw3.
+        Dim sectionkomaki As Object = If(A Is Nothing, My.Forms.sectionkomaki, CObj(section))
+        Dim modeR As Object = If(A Is Nothing, sectionkomaki.TxtR.Text, section.comboR.SelectedIndex)
+        rasmA = A
         Dim v, w As String
         Dim txt, FG1, FL1, S1, ti1, TB1, ix1, Rs2, HH1, TS1, txt1, txt2, txt3, txt4, txt5, txt6, txt7 As String
         Dim tx, tp As String
@@ -141,7 +147,7 @@ Partial Module Mvolumekomaki
         ' rise from the previous point, ha(i) = d + ha(i-1), so ha(0) = 100.0 with rows +0.5
         ' and -0.2 gives 100.5 then 100.3. Mode 2 takes a rise over the centreline ground. Any
         ' other value leaves ha(1..50) at 0.
-        If sectionkomaki.TxtR.Text = 0 Then
+        If modeR = 0 Then
             For i = 1 To 50
                 ' Filling stops at the first blank distance, and rows after it keep ha = 0
                 ' even though xa was filled for them.
@@ -150,13 +156,13 @@ Partial Module Mvolumekomaki
                 ' An elevation of exactly 0 is stored as 0.000001.
                 If ha(i) = 0 Then ha(i) = 0.000001
             Next
-        ElseIf sectionkomaki.TxtR.Text = 1 Then
+        ElseIf modeR = 1 Then
             For i = 1 To 50
                 If CStr(sectionkomaki.DG1.Rows(i - 1).Cells(0).Value) = "" Then Exit For
                 ha(i) = Val(sectionkomaki.DG1.Rows(i - 1).Cells(1).Value) + Val(ha(i - 1))
                 If ha(i) = 0 Then ha(i) = 0.000001
             Next
-        ElseIf sectionkomaki.TxtR.Text = 2 Then
+        ElseIf modeR = 2 Then
             For i = 1 To 50
                 If CStr(sectionkomaki.DG1.Rows(i - 1).Cells(0).Value) = "" Then Exit For
                 ha(i) = Val(sectionkomaki.DG1.Rows(i - 1).Cells(1).Value) + Val(sectionkomaki.DG2.Rows(sectionkomaki.comboname.SelectedIndex).Cells(2).Value)
@@ -171,6 +177,7 @@ Partial Module Mvolumekomaki
         For Field = 0 To 49
             If Val(sectionkomaki.DG1.Rows(Field).Cells(0).Value) <> 0 Then card = Field + 1
         Next
+        RasmZamin(xa, ha, card)
 
         ' shoulder (1-2) and its extension (2-3)
         Field = 0
@@ -391,7 +398,7 @@ case3Area:
                 ' (-2,0) gives +1. Keep the push order of every polygon below unchanged.
                 For i = 1 To L - 1 - 1 : P1x = P1x + (X0(i) * Y0(i + 1) - X0(i + 1) * Y0(i)) / 2 : Next
                 P1x = P1x + (X0(L - 1) * Y0(1) - X0(1) * Y0(L - 1)) / 2
-                L_CL = P1x : L_CR = 0 : L_FL = 0 : L_FR = 0
+                L_CL = P1x : L_CR = 0 : L_FL = 0 : L_FR = 0 : Rasm3(X0, Y0, L, True)
                 Exit Sub
             End If
 
@@ -412,7 +419,7 @@ case3Area:
                 P1x = 0
                 For i = 1 To L - 1 - 1 : P1x = P1x + (X0(i) * Y0(i + 1) - X0(i + 1) * Y0(i)) / 2 : Next
                 P1x = P1x + (X0(L - 1) * Y0(1) - X0(1) * Y0(L - 1)) / 2
-                L_CL = P1x : L_CR = 0 : L_FL = 0 : L_FR = 0
+                L_CL = P1x : L_CR = 0 : L_FL = 0 : L_FR = 0 : Rasm3(X0, Y0, L, True)
                 Exit Sub
             End If
 
@@ -532,7 +539,7 @@ case5Area:
                 P1x = 0
                 For i = 1 To L - 1 - 1 : P1x = P1x + (X0(i) * Y0(i + 1) - X0(i + 1) * Y0(i)) / 2 : Next
                 P1x = P1x + (X0(L - 1) * Y0(1) - X0(1) * Y0(L - 1)) / 2
-                L_CL = 0 : L_CR = P1x : L_FR = 0
+                L_CL = 0 : L_CR = P1x : L_FR = 0 : Rasm3(X0, Y0, L, True)
                 For L = 1 To L : X0(L) = 0 : Y0(L) = 0 : Next
                 L = 1
                 X0(L) = xc3 : Y0(L) = yc3 : L = L + 1
@@ -547,14 +554,14 @@ case5Area:
                     P1x = 0
                     For i = 1 To L - 1 - 1 : P1x = P1x + (X0(i) * Y0(i + 1) - X0(i + 1) * Y0(i)) / 2 : Next
                     P1x = P1x + (X0(L - 1) * Y0(1) - X0(1) * Y0(L - 1)) / 2
-                    L_CL = 0 : L_FL = P1x : L_FR = 0
+                    L_CL = 0 : L_FL = P1x : L_FR = 0 : Rasm3(X0, Y0, L, False)
                 Else
                     For Field = segC + 1 To segE2 : X0(L) = xa(Field) : Y0(L) = ha(Field) : L = L + 1 : Next
                     X0(L) = xc1 : Y0(L) = yc1
                     P1x = 0
                     For i = 1 To L - 1 - 1 : P1x = P1x + (X0(i) * Y0(i + 1) - X0(i + 1) * Y0(i)) / 2 : Next
                     P1x = P1x + (X0(L - 1) * Y0(1) - X0(1) * Y0(L - 1)) / 2
-                    L_CL = 0 : L_FL = P1x : L_FR = 0
+                    L_CL = 0 : L_FL = P1x : L_FR = 0 : Rasm3(X0, Y0, L, False)
                 End If
                 Exit Sub
             End If
@@ -661,7 +668,7 @@ case6Area:
                 P1x = 0
                 For i = 1 To L - 1 - 1 : P1x = P1x + (X0(i) * Y0(i + 1) - X0(i + 1) * Y0(i)) / 2 : Next
                 P1x = P1x + (X0(L - 1) * Y0(1) - X0(1) * Y0(L - 1)) / 2
-                L_CL = 0 : L_CR = P1x : L_FR = 0
+                L_CL = 0 : L_CR = P1x : L_FR = 0 : Rasm3(X0, Y0, L, True)
                 For L = 1 To L : X0(L) = 0 : Y0(L) = 0 : Next
                 L = 1
                 X0(L) = xc3 : Y0(L) = yc3 : L = L + 1
@@ -673,14 +680,14 @@ case6Area:
                     P1x = 0
                     For i = 1 To L - 1 - 1 : P1x = P1x + (X0(i) * Y0(i + 1) - X0(i + 1) * Y0(i)) / 2 : Next
                     P1x = P1x + (X0(L - 1) * Y0(1) - X0(1) * Y0(L - 1)) / 2
-                    L_CL = 0 : L_FL = P1x : L_FR = 0
+                    L_CL = 0 : L_FL = P1x : L_FR = 0 : Rasm3(X0, Y0, L, False)
                 Else
                     For Field = segC + 1 To segE2 : X0(L) = xa(Field) : Y0(L) = ha(Field) : L = L + 1 : Next
                     X0(L) = xc1 : Y0(L) = yc1
                     P1x = 0
                     For i = 1 To L - 1 - 1 : P1x = P1x + (X0(i) * Y0(i + 1) - X0(i + 1) * Y0(i)) / 2 : Next
                     P1x = P1x + (X0(L - 1) * Y0(1) - X0(1) * Y0(L - 1)) / 2
-                    L_CL = 0 : L_FL = P1x : L_FR = 0
+                    L_CL = 0 : L_FL = P1x : L_FR = 0 : Rasm3(X0, Y0, L, False)
                 End If
                 Exit Sub
             End If
@@ -708,7 +715,7 @@ case6Area:
                 P1x = 0
                 For i = 1 To L - 1 - 1 : P1x = P1x + (X0(i) * Y0(i + 1) - X0(i + 1) * Y0(i)) / 2 : Next
                 P1x = P1x + (X0(L - 1) * Y0(1) - X0(1) * Y0(L - 1)) / 2
-                L_CL = P1x : L_CR = 0 : L_FL = 0 : L_FR = 0
+                L_CL = P1x : L_CR = 0 : L_FL = 0 : L_FR = 0 : Rasm3(X0, Y0, L, True)
                 Exit Sub
             End If
 
@@ -731,7 +738,7 @@ case6Area:
                 P1x = 0
                 For i = 1 To L - 1 - 1 : P1x = P1x + (X0(i) * Y0(i + 1) - X0(i + 1) * Y0(i)) / 2 : Next
                 P1x = P1x + (X0(L - 1) * Y0(1) - X0(1) * Y0(L - 1)) / 2
-                L_CL = 0 : L_CR = 0 : L_FL = P1x : L_FR = 0
+                L_CL = 0 : L_CR = 0 : L_FL = P1x : L_FR = 0 : Rasm3(X0, Y0, L, False)
                 Exit Sub
             End If
 
@@ -842,7 +849,7 @@ case9Area:
                 P1x = 0
                 For i = 1 To L - 1 - 1 : P1x = P1x + (X0(i) * Y0(i + 1) - X0(i + 1) * Y0(i)) / 2 : Next
                 P1x = P1x + (X0(L - 1) * Y0(1) - X0(1) * Y0(L - 1)) / 2
-                L_CL = 0 : L_CR = 0 : L_FL = P1x : L_FR = 0
+                L_CL = 0 : L_CR = 0 : L_FL = P1x : L_FR = 0 : Rasm3(X0, Y0, L, False)
                 Exit Sub
             End If
 
@@ -860,7 +867,7 @@ case9Area:
                 P1x = 0
                 For i = 1 To L - 1 - 1 : P1x = P1x + (X0(i) * Y0(i + 1) - X0(i + 1) * Y0(i)) / 2 : Next
                 P1x = P1x + (X0(L - 1) * Y0(1) - X0(1) * Y0(L - 1)) / 2
-                L_CL = 0 : L_CR = P1x : L_FR = 0
+                L_CL = 0 : L_CR = P1x : L_FR = 0 : Rasm3(X0, Y0, L, True)
                 For L = 1 To L : X0(L) = 0 : Y0(L) = 0 : Next
                 L = 1
                 X0(L) = xc2 : Y0(L) = yc2 : L = L + 1
@@ -874,14 +881,14 @@ case9Area:
                     P1x = 0
                     For i = 1 To L - 1 - 1 : P1x = P1x + (X0(i) * Y0(i + 1) - X0(i + 1) * Y0(i)) / 2 : Next
                     P1x = P1x + (X0(L - 1) * Y0(1) - X0(1) * Y0(L - 1)) / 2
-                    L_CL = 0 : L_FL = P1x : L_FR = 0
+                    L_CL = 0 : L_FL = P1x : L_FR = 0 : Rasm3(X0, Y0, L, False)
                 Else
                     For Field = segC + 1 To segE : X0(L) = xa(Field) : Y0(L) = ha(Field) : L = L + 1 : Next
                     X0(L) = xc2 : Y0(L) = yc2
                     P1x = 0
                     For i = 1 To L - 1 - 1 : P1x = P1x + (X0(i) * Y0(i + 1) - X0(i + 1) * Y0(i)) / 2 : Next
                     P1x = P1x + (X0(L - 1) * Y0(1) - X0(1) * Y0(L - 1)) / 2
-                    L_CL = 0 : L_FL = P1x : L_FR = 0
+                    L_CL = 0 : L_FL = P1x : L_FR = 0 : Rasm3(X0, Y0, L, False)
                 End If
                 Exit Sub
             End If
@@ -899,7 +906,7 @@ case9Area:
                 P1x = 0
                 For i = 1 To L - 1 - 1 : P1x = P1x + (X0(i) * Y0(i + 1) - X0(i + 1) * Y0(i)) / 2 : Next
                 P1x = P1x + (X0(L - 1) * Y0(1) - X0(1) * Y0(L - 1)) / 2
-                L_CL = 0 : L_CR = P1x : L_FR = 0
+                L_CL = 0 : L_CR = P1x : L_FR = 0 : Rasm3(X0, Y0, L, True)
                 For L = 1 To L : X0(L) = 0 : Y0(L) = 0 : Next
                 L = 1
                 X0(L) = xc2 : Y0(L) = yc2 : L = L + 1
@@ -910,14 +917,14 @@ case9Area:
                     P1x = 0
                     For i = 1 To L - 1 - 1 : P1x = P1x + (X0(i) * Y0(i + 1) - X0(i + 1) * Y0(i)) / 2 : Next
                     P1x = P1x + (X0(L - 1) * Y0(1) - X0(1) * Y0(L - 1)) / 2
-                    L_CL = 0 : L_FL = P1x : L_FR = 0
+                    L_CL = 0 : L_FL = P1x : L_FR = 0 : Rasm3(X0, Y0, L, False)
                 Else
                     For Field = segC + 1 To segE : X0(L) = xa(Field) : Y0(L) = ha(Field) : L = L + 1 : Next
                     X0(L) = xc2 : Y0(L) = yc2
                     P1x = 0
                     For i = 1 To L - 1 - 1 : P1x = P1x + (X0(i) * Y0(i + 1) - X0(i + 1) * Y0(i)) / 2 : Next
                     P1x = P1x + (X0(L - 1) * Y0(1) - X0(1) * Y0(L - 1)) / 2
-                    L_CL = 0 : L_FL = P1x : L_FR = 0
+                    L_CL = 0 : L_FL = P1x : L_FR = 0 : Rasm3(X0, Y0, L, False)
                 End If
                 Exit Sub
             End If
@@ -934,7 +941,7 @@ case9Area:
                 P1x = 0
                 For i = 1 To L - 1 - 1 : P1x = P1x + (X0(i) * Y0(i + 1) - X0(i + 1) * Y0(i)) / 2 : Next
                 P1x = P1x + (X0(L - 1) * Y0(1) - X0(1) * Y0(L - 1)) / 2
-                L_CL = 0 : L_CR = P1x : L_FR = 0
+                L_CL = 0 : L_CR = P1x : L_FR = 0 : Rasm3(X0, Y0, L, True)
                 For L = 1 To L : X0(L) = 0 : Y0(L) = 0 : Next
                 L = 1
                 X0(L) = xc2 : Y0(L) = yc2 : L = L + 1
@@ -946,14 +953,14 @@ case9Area:
                     P1x = 0
                     For i = 1 To L - 1 - 1 : P1x = P1x + (X0(i) * Y0(i + 1) - X0(i + 1) * Y0(i)) / 2 : Next
                     P1x = P1x + (X0(L - 1) * Y0(1) - X0(1) * Y0(L - 1)) / 2
-                    L_CL = 0 : L_FL = P1x : L_FR = 0
+                    L_CL = 0 : L_FL = P1x : L_FR = 0 : Rasm3(X0, Y0, L, False)
                 Else
                     For Field = segC + 1 To segE : X0(L) = xa(Field) : Y0(L) = ha(Field) : L = L + 1 : Next
                     X0(L) = xc2 : Y0(L) = yc2
                     P1x = 0
                     For i = 1 To L - 1 - 1 : P1x = P1x + (X0(i) * Y0(i + 1) - X0(i + 1) * Y0(i)) / 2 : Next
                     P1x = P1x + (X0(L - 1) * Y0(1) - X0(1) * Y0(L - 1)) / 2
-                    L_CL = 0 : L_FL = P1x : L_FR = 0
+                    L_CL = 0 : L_FL = P1x : L_FR = 0 : Rasm3(X0, Y0, L, False)
                 End If
                 Exit Sub
             End If
@@ -971,7 +978,7 @@ case9Area:
                 P1x = 0
                 For i = 1 To L - 1 - 1 : P1x = P1x + (X0(i) * Y0(i + 1) - X0(i + 1) * Y0(i)) / 2 : Next
                 P1x = P1x + (X0(L - 1) * Y0(1) - X0(1) * Y0(L - 1)) / 2
-                L_CL = 0 : L_CR = P1x : L_FR = 0
+                L_CL = 0 : L_CR = P1x : L_FR = 0 : Rasm3(X0, Y0, L, True)
                 For L = 1 To L : X0(L) = 0 : Y0(L) = 0 : Next
                 L = 1
                 X0(L) = xc2 : Y0(L) = yc2 : L = L + 1
@@ -982,14 +989,14 @@ case9Area:
                     P1x = 0
                     For i = 1 To L - 1 - 1 : P1x = P1x + (X0(i) * Y0(i + 1) - X0(i + 1) * Y0(i)) / 2 : Next
                     P1x = P1x + (X0(L - 1) * Y0(1) - X0(1) * Y0(L - 1)) / 2
-                    L_CL = 0 : L_FL = P1x : L_FR = 0
+                    L_CL = 0 : L_FL = P1x : L_FR = 0 : Rasm3(X0, Y0, L, False)
                 Else
                     For Field = segC + 1 To segE : X0(L) = xa(Field) : Y0(L) = ha(Field) : L = L + 1 : Next
                     X0(L) = xc2 : Y0(L) = yc2
                     P1x = 0
                     For i = 1 To L - 1 - 1 : P1x = P1x + (X0(i) * Y0(i + 1) - X0(i + 1) * Y0(i)) / 2 : Next
                     P1x = P1x + (X0(L - 1) * Y0(1) - X0(1) * Y0(L - 1)) / 2
-                    L_CL = 0 : L_FL = P1x : L_FR = 0
+                    L_CL = 0 : L_FL = P1x : L_FR = 0 : Rasm3(X0, Y0, L, False)
                 End If
                 Exit Sub
             End If
@@ -1010,7 +1017,7 @@ case9Area:
                 P1x = 0
                 For i = 1 To L - 1 - 1 : P1x = P1x + (X0(i) * Y0(i + 1) - X0(i + 1) * Y0(i)) / 2 : Next
                 P1x = P1x + (X0(L - 1) * Y0(1) - X0(1) * Y0(L - 1)) / 2
-                L_CR = 0 : L_FL = 0 : L_FR = P1x
+                L_CR = 0 : L_FL = 0 : L_FR = P1x : Rasm3(X0, Y0, L, False)
                 For L = 1 To L : X0(L) = 0 : Y0(L) = 0 : Next
                 L = 1
                 X0(L) = xc4 : Y0(L) = yc4 : L = L + 1
@@ -1021,14 +1028,14 @@ case9Area:
                     P1x = 0
                     For i = 1 To L - 1 - 1 : P1x = P1x + (X0(i) * Y0(i + 1) - X0(i + 1) * Y0(i)) / 2 : Next
                     P1x = P1x + (X0(L - 1) * Y0(1) - X0(1) * Y0(L - 1)) / 2
-                    L_CL = P1x : L_CR = 0 : L_FL = 0
+                    L_CL = P1x : L_CR = 0 : L_FL = 0 : Rasm3(X0, Y0, L, True)
                 Else
                     For Field = segE + 1 To segF : X0(L) = xa(Field) : Y0(L) = ha(Field) : L = L + 1 : Next
                     X0(L) = xc4 : Y0(L) = yc4
                     P1x = 0
                     For i = 1 To L - 1 - 1 : P1x = P1x + (X0(i) * Y0(i + 1) - X0(i + 1) * Y0(i)) / 2 : Next
                     P1x = P1x + (X0(L - 1) * Y0(1) - X0(1) * Y0(L - 1)) / 2
-                    L_CL = P1x : L_CR = 0 : L_FL = 0
+                    L_CL = P1x : L_CR = 0 : L_FL = 0 : Rasm3(X0, Y0, L, True)
                 End If
                 Exit Sub
             End If
@@ -1049,7 +1056,7 @@ case9Area:
                 P1x = 0
                 For i = 1 To L - 1 - 1 : P1x = P1x + (X0(i) * Y0(i + 1) - X0(i + 1) * Y0(i)) / 2 : Next
                 P1x = P1x + (X0(L - 1) * Y0(1) - X0(1) * Y0(L - 1)) / 2
-                L_CR = 0 : L_FL = 0 : L_FR = P1x
+                L_CR = 0 : L_FL = 0 : L_FR = P1x : Rasm3(X0, Y0, L, False)
                 For L = 1 To L : X0(L) = 0 : Y0(L) = 0 : Next
                 L = 1
                 X0(L) = xc5 : Y0(L) = yc5 : L = L + 1
@@ -1061,14 +1068,14 @@ case9Area:
                     P1x = 0
                     For i = 1 To L - 1 - 1 : P1x = P1x + (X0(i) * Y0(i + 1) - X0(i + 1) * Y0(i)) / 2 : Next
                     P1x = P1x + (X0(L - 1) * Y0(1) - X0(1) * Y0(L - 1)) / 2
-                    L_CL = P1x : L_CR = 0 : L_FL = 0
+                    L_CL = P1x : L_CR = 0 : L_FL = 0 : Rasm3(X0, Y0, L, True)
                 Else
                     For Field = segE + 1 To segT : X0(L) = xa(Field) : Y0(L) = ha(Field) : L = L + 1 : Next
                     X0(L) = xc5 : Y0(L) = yc5
                     P1x = 0
                     For i = 1 To L - 1 - 1 : P1x = P1x + (X0(i) * Y0(i + 1) - X0(i + 1) * Y0(i)) / 2 : Next
                     P1x = P1x + (X0(L - 1) * Y0(1) - X0(1) * Y0(L - 1)) / 2
-                    L_CL = P1x : L_CR = 0 : L_FL = 0
+                    L_CL = P1x : L_CR = 0 : L_FL = 0 : Rasm3(X0, Y0, L, True)
                 End If
                 Exit Sub
             End If
@@ -1132,7 +1139,7 @@ case16Area:
                 P1x = 0
                 For i = 1 To L - 1 - 1 : P1x = P1x + (X0(i) * Y0(i + 1) - X0(i + 1) * Y0(i)) / 2 : Next
                 P1x = P1x + (X0(L - 1) * Y0(1) - X0(1) * Y0(L - 1)) / 2
-                L_CR = 0 : L_FL = 0 : L_FR = P1x
+                L_CR = 0 : L_FL = 0 : L_FR = P1x : Rasm3(X0, Y0, L, False)
                 For L = 1 To L : X0(L) = 0 : Y0(L) = 0 : Next
                 L = 1
                 X0(L) = xc5 : Y0(L) = yc5 : L = L + 1
@@ -1146,14 +1153,14 @@ case16Area:
                     P1x = 0
                     For i = 1 To L - 1 - 1 : P1x = P1x + (X0(i) * Y0(i + 1) - X0(i + 1) * Y0(i)) / 2 : Next
                     P1x = P1x + (X0(L - 1) * Y0(1) - X0(1) * Y0(L - 1)) / 2
-                    L_CL = P1x : L_CR = 0 : L_FL = 0
+                    L_CL = P1x : L_CR = 0 : L_FL = 0 : Rasm3(X0, Y0, L, True)
                 Else
                     For Field = segC + 1 To segT : X0(L) = xa(Field) : Y0(L) = ha(Field) : L = L + 1 : Next
                     X0(L) = xc5 : Y0(L) = yc5
                     P1x = 0
                     For i = 1 To L - 1 - 1 : P1x = P1x + (X0(i) * Y0(i + 1) - X0(i + 1) * Y0(i)) / 2 : Next
                     P1x = P1x + (X0(L - 1) * Y0(1) - X0(1) * Y0(L - 1)) / 2
-                    L_CL = P1x : L_CR = 0 : L_FL = 0
+                    L_CL = P1x : L_CR = 0 : L_FL = 0 : Rasm3(X0, Y0, L, True)
                 End If
                 Exit Sub
             End If
@@ -1216,7 +1223,7 @@ case17Area:
                 P1x = 0
                 For i = 1 To L - 1 - 1 : P1x = P1x + (X0(i) * Y0(i + 1) - X0(i + 1) * Y0(i)) / 2 : Next
                 P1x = P1x + (X0(L - 1) * Y0(1) - X0(1) * Y0(L - 1)) / 2
-                L_CR = 0 : L_FL = 0 : L_FR = P1x
+                L_CR = 0 : L_FL = 0 : L_FR = P1x : Rasm3(X0, Y0, L, False)
                 For L = 1 To L : X0(L) = 0 : Y0(L) = 0 : Next
                 L = 1
                 X0(L) = xc5 : Y0(L) = yc5 : L = L + 1
@@ -1229,14 +1236,14 @@ case17Area:
                     P1x = 0
                     For i = 1 To L - 1 - 1 : P1x = P1x + (X0(i) * Y0(i + 1) - X0(i + 1) * Y0(i)) / 2 : Next
                     P1x = P1x + (X0(L - 1) * Y0(1) - X0(1) * Y0(L - 1)) / 2
-                    L_CL = P1x : L_CR = 0 : L_FL = 0
+                    L_CL = P1x : L_CR = 0 : L_FL = 0 : Rasm3(X0, Y0, L, True)
                 Else
                     For Field = segC + 1 To segT : X0(L) = xa(Field) : Y0(L) = ha(Field) : L = L + 1 : Next
                     X0(L) = xc5 : Y0(L) = yc5
                     P1x = 0
                     For i = 1 To L - 1 - 1 : P1x = P1x + (X0(i) * Y0(i + 1) - X0(i + 1) * Y0(i)) / 2 : Next
                     P1x = P1x + (X0(L - 1) * Y0(1) - X0(1) * Y0(L - 1)) / 2
-                    L_CL = P1x : L_CR = 0 : L_FL = 0
+                    L_CL = P1x : L_CR = 0 : L_FL = 0 : Rasm3(X0, Y0, L, True)
                 End If
                 Exit Sub
             End If
@@ -1325,7 +1332,7 @@ berm3Ground:
             P1x = 0
             For i = 1 To L - 1 - 1 : P1x = P1x + (X0(i) * Y0(i + 1) - X0(i + 1) * Y0(i)) / 2 : Next
             P1x = P1x + (X0(L - 1) * Y0(1) - X0(1) * Y0(L - 1)) / 2
-            L_CL = P1x : L_CR = 0 : L_FL = 0 : L_FR = 0
+            L_CL = P1x : L_CR = 0 : L_FL = 0 : L_FR = 0 : Rasm3(X0, Y0, L, True)
             Exit Sub
 
 ' The first polygon, from the centreline to xc1, goes to L_FR. The berm polygon then climbs from
@@ -1340,7 +1347,7 @@ berm16:
             P1x = 0
             For i = 1 To L - 1 - 1 : P1x = P1x + (X0(i) * Y0(i + 1) - X0(i + 1) * Y0(i)) / 2 : Next
             P1x = P1x + (X0(L - 1) * Y0(1) - X0(1) * Y0(L - 1)) / 2
-            L_CR = 0 : L_FL = 0 : L_FR = P1x
+            L_CR = 0 : L_FL = 0 : L_FR = P1x : Rasm3(X0, Y0, L, False)
             For L = 1 To L : X0(L) = 0 : Y0(L) = 0 : Next
             L = 1
             ' Same berm construction as in berm3.
@@ -1428,7 +1435,7 @@ berm16Ground:
             P1x = 0
             For i = 1 To L - 1 - 1 : P1x = P1x + (X0(i) * Y0(i + 1) - X0(i + 1) * Y0(i)) / 2 : Next
             P1x = P1x + (X0(L - 1) * Y0(1) - X0(1) * Y0(L - 1)) / 2
-            L_CL = P1x : L_CR = 0 : L_FL = 0
+            L_CL = P1x : L_CR = 0 : L_FL = 0 : Rasm3(X0, Y0, L, True)
             Exit Sub
 
 ' Same as berm16, but the platform crossing is on 2-3, so point 2 belongs to the first polygon.
@@ -1443,7 +1450,7 @@ berm17:
             P1x = 0
             For i = 1 To L - 1 - 1 : P1x = P1x + (X0(i) * Y0(i + 1) - X0(i + 1) * Y0(i)) / 2 : Next
             P1x = P1x + (X0(L - 1) * Y0(1) - X0(1) * Y0(L - 1)) / 2
-            L_CR = 0 : L_FL = 0 : L_FR = P1x
+            L_CR = 0 : L_FL = 0 : L_FR = P1x : Rasm3(X0, Y0, L, False)
             For L = 1 To L : X0(L) = 0 : Y0(L) = 0 : Next
             L = 1
             bermS = 1 / Val(Be(7))
@@ -1524,7 +1531,7 @@ berm17Ground:
             P1x = 0
             For i = 1 To L - 1 - 1 : P1x = P1x + (X0(i) * Y0(i + 1) - X0(i + 1) * Y0(i)) / 2 : Next
             P1x = P1x + (X0(L - 1) * Y0(1) - X0(1) * Y0(L - 1)) / 2
-            L_CL = P1x : L_CR = 0 : L_FL = 0
+            L_CL = P1x : L_CR = 0 : L_FL = 0 : Rasm3(X0, Y0, L, True)
             Exit Sub
 
 ' The band heights stack: each band starts where the previous one ended, and the last band's
@@ -1653,7 +1660,7 @@ slope9Area:
             P1x = 0
             For i = 1 To L - 1 - 1 : P1x = P1x + (X0(i) * Y0(i + 1) - X0(i + 1) * Y0(i)) / 2 : Next
             P1x = P1x + (X0(L - 1) * Y0(1) - X0(1) * Y0(L - 1)) / 2
-            L_CL = 0 : L_CR = 0 : L_FL = P1x : L_FR = 0
+            L_CL = 0 : L_CR = 0 : L_FL = P1x : L_FR = 0 : Rasm3(X0, Y0, L, False)
             Exit Sub
 
 ' Stepped slope after a crossing on 1-2. The centreline polygon goes to L_CR and the stepped one,
@@ -1709,7 +1716,7 @@ slope5:
             P1x = 0
             For i = 1 To L - 1 - 1 : P1x = P1x + (X0(i) * Y0(i + 1) - X0(i + 1) * Y0(i)) / 2 : Next
             P1x = P1x + (X0(L - 1) * Y0(1) - X0(1) * Y0(L - 1)) / 2
-            L_CL = 0 : L_CR = P1x : L_FR = 0
+            L_CL = 0 : L_CR = P1x : L_FR = 0 : Rasm3(X0, Y0, L, True)
             For L = 1 To L : X0(L) = 0 : Y0(L) = 0 : Next
             L = 1
             mdavaran.taghato(xa(segE2), ha(segE2), xc3, yc3, Ca, Ma, Cb, Mb)
@@ -1788,7 +1795,7 @@ slope5Area:
             P1x = 0
             For i = 1 To L - 1 - 1 : P1x = P1x + (X0(i) * Y0(i + 1) - X0(i + 1) * Y0(i)) / 2 : Next
             P1x = P1x + (X0(L - 1) * Y0(1) - X0(1) * Y0(L - 1)) / 2
-            L_CL = 0 : L_FL = P1x : L_FR = 0
+            L_CL = 0 : L_FL = P1x : L_FR = 0 : Rasm3(X0, Y0, L, False)
             Exit Sub
 
 ' Same as slope5, but the crossing is on 2-3, so point 2 moves into the centreline polygon.
@@ -1844,7 +1851,7 @@ slope6:
             P1x = 0
             For i = 1 To L - 1 - 1 : P1x = P1x + (X0(i) * Y0(i + 1) - X0(i + 1) * Y0(i)) / 2 : Next
             P1x = P1x + (X0(L - 1) * Y0(1) - X0(1) * Y0(L - 1)) / 2
-            L_CL = 0 : L_CR = P1x : L_FR = 0
+            L_CL = 0 : L_CR = P1x : L_FR = 0 : Rasm3(X0, Y0, L, True)
             For L = 1 To L : X0(L) = 0 : Y0(L) = 0 : Next
             L = 1
             mdavaran.taghato(xa(segE2), ha(segE2), xc3, yc3, Ca, Ma, Cb, Mb)
@@ -1919,7 +1926,7 @@ slope6Area:
             P1x = 0
             For i = 1 To L - 1 - 1 : P1x = P1x + (X0(i) * Y0(i + 1) - X0(i + 1) * Y0(i)) / 2 : Next
             P1x = P1x + (X0(L - 1) * Y0(1) - X0(1) * Y0(L - 1)) / 2
-            L_CL = 0 : L_FL = P1x : L_FR = 0
+            L_CL = 0 : L_FL = P1x : L_FR = 0 : Rasm3(X0, Y0, L, False)
             Exit Sub
 
 ' The section is logged as unresolved, the areas are zeroed and the catch-point display is
@@ -1936,4 +1943,80 @@ unknownSection:
         End If
     End Sub
 
+    ' For draw3 (Mvolume.Surf_Left/Surf_Right): the array the areas go back in, Nothing when the
+    ' halves are computed for sectionkomaki, and the ground of the half being drawn.
+    Private rasmA() As Single
+    Private rasmX(), rasmY() As Single, rasmN As Integer
+
+    ''' <summary>
+    ''' For draw3 only: draws the ground points 0 to n of the half as a polyline in colour 3 and
+    ''' keeps them for Rasm3.
+    ''' </summary>
+    Private Sub RasmZamin(ByVal x() As Single, ByVal y() As Single, ByVal n As Integer)
+        If rasmA Is Nothing Then Exit Sub
+        rasmX = x : rasmY = y : rasmN = n
+        If n = 0 Then Exit Sub
+        Dim k As Integer
+        CadApi.CadClearVertices()
+        For k = 0 To n : CadApi.CadAddVertex(x(k), y(k), 0) : Next
+        CadApi.CadEntityPutColor(CadApi.CadAddPolyline(draw3.hDwg, 0, 0), 3)
+    End Sub
+
+    ''' <summary>
+    ''' Called with each area polygon once it is summed: vertices 1 to n - 1, vertex n repeating
+    ''' vertex 1. For draw3 only: hands the areas found so far back through rasmA, draws the
+    ''' polygon's design edges (those on neither the ground nor the centreline) in colour 2 and,
+    ''' when draw3.ToolColor is checked, hatches it on layer "khatch", cut in 31 and fill in 61
+    ''' (Mvolume's C_Color and F_Color).
+    ''' </summary>
+    Private Sub Rasm3(ByVal x() As Single, ByVal y() As Single, ByVal n As Integer, ByVal cut As Boolean)
+        If rasmA Is Nothing Then Exit Sub
+        rasmA(0) = L_CL : rasmA(1) = L_CR : rasmA(2) = L_FL : rasmA(3) = L_FR
+        rasmA(4) = R_CL : rasmA(5) = R_CR : rasmA(6) = R_FL : rasmA(7) = R_FR
+        Dim k, e As Integer
+        For k = 1 To n - 1
+            If (x(k) <> 0 Or x(k + 1) <> 0) And (x(k) <> x(k + 1) Or y(k) <> y(k + 1)) And Not RoyeZamin((x(k) + x(k + 1)) / 2, (y(k) + y(k + 1)) / 2) Then
+                e = CadApi.CadAddLine(draw3.hDwg, x(k), y(k), 0, x(k + 1), y(k + 1), 0)
+                CadApi.CadEntityPutColor(e, 2)
+            End If
+        Next
+        If draw3.ToolColor.Checked Then
+            CadApi.CadAddLayer(draw3.hDwg, "khatch", 7, 0, 0)
+            CadApi.CadSetCurLayer(draw3.hDwg, CadApi.CadGetLayerByName(draw3.hDwg, "khatch"))
+            CadApi.CadClearVertices()
+            For k = 1 To n : CadApi.CadAddVertex(x(k), y(k), 0) : Next
+            CadApi2.CadAddHatchPath(draw3.hDwg, CadApi.CadAddPolyline(draw3.hDwg, 0, 0))
+            e = CadApi2.CadAddHatch(draw3.hDwg, My.Application.Info.DirectoryPath & "\hatches.pat", "Solid", 1, 0)
+            CadApi.CadEntityPutColor(e, If(cut, 31, 61))
+            CadApi.CadSetCurLayer(draw3.hDwg, CadApi.CadGetLayerByName(draw3.hDwg, "0"))
+        End If
+    End Sub
+
+    ''' <summary>
+    ''' True when (px, py) lies within 0.01 of the ground kept by RasmZamin; the last ground
+    ''' segment counts as running on past its end, as the searches take it.
+    ''' </summary>
+    Private Function RoyeZamin(ByVal px As Single, ByVal py As Single) As Boolean
+        Dim k As Integer, dx, dy, t As Single
+        For k = 0 To rasmN - 1
+            dx = rasmX(k + 1) - rasmX(k) : dy = rasmY(k + 1) - rasmY(k)
+            t = ((px - rasmX(k)) * dx + (py - rasmY(k)) * dy) / (dx * dx + dy * dy)
+            If t < 0 Then t = 0
+            If t > 1 And k < rasmN - 1 Then t = 1
+            If Math.Abs(px - rasmX(k) - t * dx) + Math.Abs(py - rasmY(k) - t * dy) < 0.01 Then Return True
+        Next
+        Return False
+    End Function
+End Module
+
+Partial Module Mvolume
+    ''' <summary>
+    ''' The left half of the station selected in section, for draw3: Surf_Left_komaki computes
+    ''' and draws it, and its areas go where kind() reads them.
+    ''' </summary>
+    Public Sub Surf_Left()
+        Dim A(7) As Single
+        Surf_Left_komaki(A)
+        L_CL = A(0) : L_CR = A(1) : L_FL = A(2) : L_FR = A(3)
+    End Sub
 End Module

@@ -7,9 +7,15 @@ Partial Module Mvolumekomaki
     ''' legs from the matching template record in _vol3.dat and finds where each leg meets the
     ''' ground profile from DG1. It then picks a case from the hit flags, stores signed shoelace
     ''' areas in R_CL, R_CR, R_FL and R_FR, and shows the governing hit in rasmeghos1.TTRx/TTRy.
-    ''' Every file name is masirs.masir1.Text plus a suffix.
+    ''' Every file name is masirs.masir1.Text plus a suffix. Mvolume.Surf_Right (draw3) passes A:
+    ''' the station is then the one picked in section, the half is drawn into draw3 and A(4 to 7)
+    ''' gets the four areas.
     ''' </summary>
-    Public Sub Surf_Right_komaki()
+    Public Sub Surf_Right_komaki(Optional ByVal A() As Single = Nothing)
+        ' Below, sectionkomaki stands for the form that holds the station: section for draw3.
+        Dim sectionkomaki As Object = If(A Is Nothing, My.Forms.sectionkomaki, CObj(section))
+        Dim modeR As Object = If(A Is Nothing, sectionkomaki.TxtR.Text, section.comboR.SelectedIndex)
+        rasmA = A
         Dim sb1, sb2 As String
         Dim comSel As String
         Dim cmbType As String
@@ -171,7 +177,7 @@ Partial Module Mvolumekomaki
         ' TxtR selects how DG1 column 3 is read: 0 means absolute elevations, 1 means steps added
         ' to the previous point, 2 means offsets from the centreline ground elevation. The text is
         ' compared as a number, so non-numeric text throws.
-        If sectionkomaki.TxtR.Text = 0 Then
+        If modeR = 0 Then
             For N5 = 1 To 50
                 ' An empty x cell ends the profile. Later yc entries stay 0.
                 If CStr(sectionkomaki.DG1.Rows(N5 - 1).Cells(2).Value) = "" Then Exit For
@@ -180,14 +186,14 @@ Partial Module Mvolumekomaki
                 ' exactly 0.
                 If yc(N5) = 0 Then yc(N5) = 0.000001
             Next N5
-        ElseIf sectionkomaki.TxtR.Text = 1 Then
+        ElseIf modeR = 1 Then
             For N5 = 1 To 50
                 If CStr(sectionkomaki.DG1.Rows(N5 - 1).Cells(2).Value) = "" Then Exit For
                 ' Example: centreline ground 100 and steps -0.5 then +0.2 give 99.5 then 99.7.
                 yc(N5) = Val(sectionkomaki.DG1.Rows(N5 - 1).Cells(3).Value) + Val(yc(N5 - 1))
                 If yc(N5) = 0 Then yc(N5) = 0.000001
             Next N5
-        ElseIf sectionkomaki.TxtR.Text = 2 Then
+        ElseIf modeR = 2 Then
             For N5 = 1 To 50
                 If CStr(sectionkomaki.DG1.Rows(N5 - 1).Cells(2).Value) = "" Then Exit For
                 ' Example: centreline ground 100 and a value of -1.2 give 98.8.
@@ -203,6 +209,7 @@ Partial Module Mvolumekomaki
         For N4 = 0 To 49
             If Val(sectionkomaki.DG1.Rows(N4).Cells(2).Value) <> 0 Then JJ = N4 + 1
         Next N4
+        RasmZamin(xc, yc, JJ)
 
         N4 = 0
         ' Tests the first design leg against each ground segment in turn. The intersection is read
@@ -378,7 +385,7 @@ tagh:
                 yyy = yyy + (u(N5) * uu(N5 + 1) - u(N5 + 1) * uu(N5)) / 2
             Next N5
             yyy = yyy + (u(N3 - 1) * uu(1) - u(1) * uu(N3 - 1)) / 2
-            R_CL = 0 : R_CR = yyy : R_FL = 0 : R_FR = 0
+            R_CL = 0 : R_CR = yyy : R_FL = 0 : R_FR = 0 : Rasm3(u, uu, N3, True)
             GoTo 9
         End If
 
@@ -405,7 +412,7 @@ tagh:
                 yyy = yyy + (u(N5) * uu(N5 + 1) - u(N5 + 1) * uu(N5)) / 2
             Next N5
             yyy = yyy + (u(N3 - 1) * uu(1) - u(1) * uu(N3 - 1)) / 2
-            R_CL = 0 : R_CR = yyy : R_FL = 0 : R_FR = 0
+            R_CL = 0 : R_CR = yyy : R_FL = 0 : R_FR = 0 : Rasm3(u, uu, N3, True)
             GoTo 9
         End If
 
@@ -517,7 +524,7 @@ tagh:
                 yyy = yyy + (u(N5) * uu(N5 + 1) - u(N5 + 1) * uu(N5)) / 2
             Next N5
             yyy = yyy + (u(N3 - 1) * uu(1) - u(1) * uu(N3 - 1)) / 2
-            R_CL = yyy : R_CR = 0 : R_FL = 0
+            R_CL = yyy : R_CR = 0 : R_FL = 0 : Rasm3(u, uu, N3, True)
             For N3 = 1 To N3
                 u(N3) = 0
                 uu(N3) = 0
@@ -536,7 +543,7 @@ tagh:
                     yyy = yyy + (u(N5) * uu(N5 + 1) - u(N5 + 1) * uu(N5)) / 2
                 Next N5
                 yyy = yyy + (u(N3 - 1) * uu(1) - u(1) * uu(N3 - 1)) / 2
-                R_CR = 0 : R_FL = 0 : R_FR = yyy
+                R_CR = 0 : R_FL = 0 : R_FR = yyy : Rasm3(u, uu, N3, False)
             Else
                 ' Ground vertices strictly between the two hits, J1 + 1 through J3.
                 For N4 = J1 + 1 To J3
@@ -548,7 +555,7 @@ tagh:
                     yyy = yyy + (u(N5) * uu(N5 + 1) - u(N5 + 1) * uu(N5)) / 2
                 Next N5
                 yyy = yyy + (u(N3 - 1) * uu(1) - u(1) * uu(N3 - 1)) / 2
-                R_CR = 0 : R_FL = 0 : R_FR = yyy
+                R_CR = 0 : R_FL = 0 : R_FR = yyy : Rasm3(u, uu, N3, False)
             End If
             GoTo 9
         End If
@@ -648,7 +655,7 @@ tagh:
                 yyy = yyy + (u(N5) * uu(N5 + 1) - u(N5 + 1) * uu(N5)) / 2
             Next N5
             yyy = yyy + (u(N3 - 1) * uu(1) - u(1) * uu(N3 - 1)) / 2
-            R_CL = yyy : R_CR = 0 : R_FL = 0
+            R_CL = yyy : R_CR = 0 : R_FL = 0 : Rasm3(u, uu, N3, True)
             For N3 = 1 To N3
                 u(N3) = 0
                 uu(N3) = 0
@@ -665,7 +672,7 @@ tagh:
                     yyy = yyy + (u(N5) * uu(N5 + 1) - u(N5 + 1) * uu(N5)) / 2
                 Next N5
                 yyy = yyy + (u(N3 - 1) * uu(1) - u(1) * uu(N3 - 1)) / 2
-                R_CR = 0 : R_FL = 0 : R_FR = yyy
+                R_CR = 0 : R_FL = 0 : R_FR = yyy : Rasm3(u, uu, N3, False)
             Else
                 For N4 = J1 + 1 To J3
                     u(N3) = xc(N4) : uu(N3) = yc(N4) : N3 = N3 + 1
@@ -676,7 +683,7 @@ tagh:
                     yyy = yyy + (u(N5) * uu(N5 + 1) - u(N5 + 1) * uu(N5)) / 2
                 Next N5
                 yyy = yyy + (u(N3 - 1) * uu(1) - u(1) * uu(N3 - 1)) / 2
-                R_CR = 0 : R_FL = 0 : R_FR = yyy
+                R_CR = 0 : R_FL = 0 : R_FR = yyy : Rasm3(u, uu, N3, False)
             End If
             GoTo 9
         End If
@@ -705,7 +712,7 @@ tagh:
                 yyy = yyy + (u(N5) * uu(N5 + 1) - u(N5 + 1) * uu(N5)) / 2
             Next N5
             yyy = yyy + (u(N3 - 1) * uu(1) - u(1) * uu(N3 - 1)) / 2
-            R_CL = 0 : R_CR = yyy : R_FL = 0 : R_FR = 0
+            R_CL = 0 : R_CR = yyy : R_FL = 0 : R_FR = 0 : Rasm3(u, uu, N3, True)
             GoTo 9
         End If
 
@@ -731,7 +738,7 @@ tagh:
                 yyy = yyy + (u(N5) * uu(N5 + 1) - u(N5 + 1) * uu(N5)) / 2
             Next N5
             yyy = yyy + (u(N3 - 1) * uu(1) - u(1) * uu(N3 - 1)) / 2
-            R_CL = 0 : R_CR = 0 : R_FL = 0 : R_FR = yyy
+            R_CL = 0 : R_CR = 0 : R_FL = 0 : R_FR = yyy : Rasm3(u, uu, N3, False)
             GoTo 9
         End If
 
@@ -832,7 +839,7 @@ tagh:
                 yyy = yyy + (u(N5) * uu(N5 + 1) - u(N5 + 1) * uu(N5)) / 2
             Next N5
             yyy = yyy + (u(N3 - 1) * uu(1) - u(1) * uu(N3 - 1)) / 2
-            R_CL = 0 : R_CR = 0 : R_FL = 0 : R_FR = yyy
+            R_CL = 0 : R_CR = 0 : R_FL = 0 : R_FR = yyy : Rasm3(u, uu, N3, False)
             GoTo 9
         End If
 
@@ -856,7 +863,7 @@ tagh:
                 yyy = yyy + (u(N5) * uu(N5 + 1) - u(N5 + 1) * uu(N5)) / 2
             Next N5
             yyy = yyy + (u(N3 - 1) * uu(1) - u(1) * uu(N3 - 1)) / 2
-            R_CL = yyy : R_CR = 0 : R_FL = 0
+            R_CL = yyy : R_CR = 0 : R_FL = 0 : Rasm3(u, uu, N3, True)
             For N3 = 1 To N3
                 u(N3) = 0
                 uu(N3) = 0
@@ -873,7 +880,7 @@ tagh:
                     yyy = yyy + (u(N5) * uu(N5 + 1) - u(N5 + 1) * uu(N5)) / 2
                 Next N5
                 yyy = yyy + (u(N3 - 1) * uu(1) - u(1) * uu(N3 - 1)) / 2
-                R_CR = 0 : R_FL = 0 : R_FR = yyy
+                R_CR = 0 : R_FL = 0 : R_FR = yyy : Rasm3(u, uu, N3, False)
             Else
                 For N4 = J1 + 1 To J2
                     u(N3) = xc(N4) : uu(N3) = yc(N4) : N3 = N3 + 1
@@ -884,7 +891,7 @@ tagh:
                     yyy = yyy + (u(N5) * uu(N5 + 1) - u(N5 + 1) * uu(N5)) / 2
                 Next N5
                 yyy = yyy + (u(N3 - 1) * uu(1) - u(1) * uu(N3 - 1)) / 2
-                R_CR = 0 : R_FL = 0 : R_FR = yyy
+                R_CR = 0 : R_FL = 0 : R_FR = yyy : Rasm3(u, uu, N3, False)
             End If
             GoTo 9
         End If
@@ -909,7 +916,7 @@ tagh:
                 yyy = yyy + (u(N5) * uu(N5 + 1) - u(N5 + 1) * uu(N5)) / 2
             Next N5
             yyy = yyy + (u(N3 - 1) * uu(1) - u(1) * uu(N3 - 1)) / 2
-            R_CL = yyy : R_CR = 0 : R_FL = 0
+            R_CL = yyy : R_CR = 0 : R_FL = 0 : Rasm3(u, uu, N3, True)
             For N3 = 1 To N3
                 u(N3) = 0
                 uu(N3) = 0
@@ -925,7 +932,7 @@ tagh:
                     yyy = yyy + (u(N5) * uu(N5 + 1) - u(N5 + 1) * uu(N5)) / 2
                 Next N5
                 yyy = yyy + (u(N3 - 1) * uu(1) - u(1) * uu(N3 - 1)) / 2
-                R_CR = 0 : R_FL = 0 : R_FR = yyy
+                R_CR = 0 : R_FL = 0 : R_FR = yyy : Rasm3(u, uu, N3, False)
             Else
                 For N4 = J1 + 1 To J2
                     u(N3) = xc(N4) : uu(N3) = yc(N4) : N3 = N3 + 1
@@ -936,7 +943,7 @@ tagh:
                     yyy = yyy + (u(N5) * uu(N5 + 1) - u(N5 + 1) * uu(N5)) / 2
                 Next N5
                 yyy = yyy + (u(N3 - 1) * uu(1) - u(1) * uu(N3 - 1)) / 2
-                R_CR = 0 : R_FL = 0 : R_FR = yyy
+                R_CR = 0 : R_FL = 0 : R_FR = yyy : Rasm3(u, uu, N3, False)
             End If
             GoTo 9
         End If
@@ -961,7 +968,7 @@ tagh:
                 yyy = yyy + (u(N5) * uu(N5 + 1) - u(N5 + 1) * uu(N5)) / 2
             Next N5
             yyy = yyy + (u(N3 - 1) * uu(1) - u(1) * uu(N3 - 1)) / 2
-            R_CL = yyy : R_CR = 0 : R_FL = 0
+            R_CL = yyy : R_CR = 0 : R_FL = 0 : Rasm3(u, uu, N3, True)
             For N3 = 1 To N3
                 u(N3) = 0
                 uu(N3) = 0
@@ -978,7 +985,7 @@ tagh:
                     yyy = yyy + (u(N5) * uu(N5 + 1) - u(N5 + 1) * uu(N5)) / 2
                 Next N5
                 yyy = yyy + (u(N3 - 1) * uu(1) - u(1) * uu(N3 - 1)) / 2
-                R_CR = 0 : R_FL = 0 : R_FR = yyy
+                R_CR = 0 : R_FL = 0 : R_FR = yyy : Rasm3(u, uu, N3, False)
             Else
                 For N4 = J1 + 1 To J2
                     u(N3) = xc(N4) : uu(N3) = yc(N4) : N3 = N3 + 1
@@ -989,7 +996,7 @@ tagh:
                     yyy = yyy + (u(N5) * uu(N5 + 1) - u(N5 + 1) * uu(N5)) / 2
                 Next N5
                 yyy = yyy + (u(N3 - 1) * uu(1) - u(1) * uu(N3 - 1)) / 2
-                R_CR = 0 : R_FL = 0 : R_FR = yyy
+                R_CR = 0 : R_FL = 0 : R_FR = yyy : Rasm3(u, uu, N3, False)
             End If
             GoTo 9
         End If
@@ -1014,7 +1021,7 @@ tagh:
                 yyy = yyy + (u(N5) * uu(N5 + 1) - u(N5 + 1) * uu(N5)) / 2
             Next N5
             yyy = yyy + (u(N3 - 1) * uu(1) - u(1) * uu(N3 - 1)) / 2
-            R_CL = yyy : R_CR = 0 : R_FL = 0
+            R_CL = yyy : R_CR = 0 : R_FL = 0 : Rasm3(u, uu, N3, True)
             For N3 = 1 To N3
                 u(N3) = 0
                 uu(N3) = 0
@@ -1030,7 +1037,7 @@ tagh:
                     yyy = yyy + (u(N5) * uu(N5 + 1) - u(N5 + 1) * uu(N5)) / 2
                 Next N5
                 yyy = yyy + (u(N3 - 1) * uu(1) - u(1) * uu(N3 - 1)) / 2
-                R_CR = 0 : R_FL = 0 : R_FR = yyy
+                R_CR = 0 : R_FL = 0 : R_FR = yyy : Rasm3(u, uu, N3, False)
             Else
                 For N4 = J1 + 1 To J2
                     u(N3) = xc(N4) : uu(N3) = yc(N4) : N3 = N3 + 1
@@ -1041,7 +1048,7 @@ tagh:
                     yyy = yyy + (u(N5) * uu(N5 + 1) - u(N5 + 1) * uu(N5)) / 2
                 Next N5
                 yyy = yyy + (u(N3 - 1) * uu(1) - u(1) * uu(N3 - 1)) / 2
-                R_CR = 0 : R_FL = 0 : R_FR = yyy
+                R_CR = 0 : R_FL = 0 : R_FR = yyy : Rasm3(u, uu, N3, False)
             End If
             GoTo 9
         End If
@@ -1069,7 +1076,7 @@ tagh:
                 yyy = yyy + (u(N5) * uu(N5 + 1) - u(N5 + 1) * uu(N5)) / 2
             Next N5
             yyy = yyy + (u(N3 - 1) * uu(1) - u(1) * uu(N3 - 1)) / 2
-            R_CL = 0 : R_FL = yyy : R_FR = 0
+            R_CL = 0 : R_FL = yyy : R_FR = 0 : Rasm3(u, uu, N3, False)
             For N3 = 1 To N3
                 u(N3) = 0
                 uu(N3) = 0
@@ -1085,7 +1092,7 @@ tagh:
                     yyy = yyy + (u(N5) * uu(N5 + 1) - u(N5 + 1) * uu(N5)) / 2
                 Next N5
                 yyy = yyy + (u(N3 - 1) * uu(1) - u(1) * uu(N3 - 1)) / 2
-                R_CL = 0 : R_CR = yyy : R_FR = 0
+                R_CL = 0 : R_CR = yyy : R_FR = 0 : Rasm3(u, uu, N3, True)
             Else
                 For N4 = J2 + 1 To J4
                     u(N3) = xc(N4) : uu(N3) = yc(N4) : N3 = N3 + 1
@@ -1096,7 +1103,7 @@ tagh:
                     yyy = yyy + (u(N5) * uu(N5 + 1) - u(N5 + 1) * uu(N5)) / 2
                 Next N5
                 yyy = yyy + (u(N3 - 1) * uu(1) - u(1) * uu(N3 - 1)) / 2
-                R_CL = 0 : R_CR = yyy : R_FR = 0
+                R_CL = 0 : R_CR = yyy : R_FR = 0 : Rasm3(u, uu, N3, True)
             End If
             GoTo 9
         End If
@@ -1123,7 +1130,7 @@ tagh:
                 yyy = yyy + (u(N5) * uu(N5 + 1) - u(N5 + 1) * uu(N5)) / 2
             Next N5
             yyy = yyy + (u(N3 - 1) * uu(1) - u(1) * uu(N3 - 1)) / 2
-            R_CL = 0 : R_FL = yyy : R_FR = 0
+            R_CL = 0 : R_FL = yyy : R_FR = 0 : Rasm3(u, uu, N3, False)
             For N3 = 1 To N3
                 u(N3) = 0
                 uu(N3) = 0
@@ -1140,7 +1147,7 @@ tagh:
                     yyy = yyy + (u(N5) * uu(N5 + 1) - u(N5 + 1) * uu(N5)) / 2
                 Next N5
                 yyy = yyy + (u(N3 - 1) * uu(1) - u(1) * uu(N3 - 1)) / 2
-                R_CL = 0 : R_CR = yyy : R_FR = 0
+                R_CL = 0 : R_CR = yyy : R_FR = 0 : Rasm3(u, uu, N3, True)
             Else
                 For N4 = J2 + 1 To J5
                     u(N3) = xc(N4) : uu(N3) = yc(N4) : N3 = N3 + 1
@@ -1151,7 +1158,7 @@ tagh:
                     yyy = yyy + (u(N5) * uu(N5 + 1) - u(N5 + 1) * uu(N5)) / 2
                 Next N5
                 yyy = yyy + (u(N3 - 1) * uu(1) - u(1) * uu(N3 - 1)) / 2
-                R_CL = 0 : R_CR = yyy : R_FR = 0
+                R_CL = 0 : R_CR = yyy : R_FR = 0 : Rasm3(u, uu, N3, True)
             End If
             GoTo 9
         End If
@@ -1218,7 +1225,7 @@ tagh:
                 yyy = yyy + (u(N5) * uu(N5 + 1) - u(N5 + 1) * uu(N5)) / 2
             Next N5
             yyy = yyy + (u(N3 - 1) * uu(1) - u(1) * uu(N3 - 1)) / 2
-            R_CL = 0 : R_FL = yyy : R_FR = 0
+            R_CL = 0 : R_FL = yyy : R_FR = 0 : Rasm3(u, uu, N3, False)
             For N3 = 1 To N3
                 u(N3) = 0
                 uu(N3) = 0
@@ -1237,7 +1244,7 @@ tagh:
                     yyy = yyy + (u(N5) * uu(N5 + 1) - u(N5 + 1) * uu(N5)) / 2
                 Next N5
                 yyy = yyy + (u(N3 - 1) * uu(1) - u(1) * uu(N3 - 1)) / 2
-                R_CL = 0 : R_CR = yyy : R_FR = 0
+                R_CL = 0 : R_CR = yyy : R_FR = 0 : Rasm3(u, uu, N3, True)
             Else
                 For N4 = J1 + 1 To J5
                     u(N3) = xc(N4) : uu(N3) = yc(N4) : N3 = N3 + 1
@@ -1248,7 +1255,7 @@ tagh:
                     yyy = yyy + (u(N5) * uu(N5 + 1) - u(N5 + 1) * uu(N5)) / 2
                 Next N5
                 yyy = yyy + (u(N3 - 1) * uu(1) - u(1) * uu(N3 - 1)) / 2
-                R_CL = 0 : R_CR = yyy : R_FR = 0
+                R_CL = 0 : R_CR = yyy : R_FR = 0 : Rasm3(u, uu, N3, True)
             End If
             GoTo 9
         End If
@@ -1315,7 +1322,7 @@ tagh:
                 yyy = yyy + (u(N5) * uu(N5 + 1) - u(N5 + 1) * uu(N5)) / 2
             Next N5
             yyy = yyy + (u(N3 - 1) * uu(1) - u(1) * uu(N3 - 1)) / 2
-            R_CL = 0 : R_FL = yyy : R_FR = 0
+            R_CL = 0 : R_FL = yyy : R_FR = 0 : Rasm3(u, uu, N3, False)
             For N3 = 1 To N3
                 u(N3) = 0
                 uu(N3) = 0
@@ -1333,7 +1340,7 @@ tagh:
                     yyy = yyy + (u(N5) * uu(N5 + 1) - u(N5 + 1) * uu(N5)) / 2
                 Next N5
                 yyy = yyy + (u(N3 - 1) * uu(1) - u(1) * uu(N3 - 1)) / 2
-                R_CL = 0 : R_CR = yyy : R_FR = 0
+                R_CL = 0 : R_CR = yyy : R_FR = 0 : Rasm3(u, uu, N3, True)
             Else
                 For N4 = J1 + 1 To J5
                     u(N3) = xc(N4) : uu(N3) = yc(N4) : N3 = N3 + 1
@@ -1344,7 +1351,7 @@ tagh:
                     yyy = yyy + (u(N5) * uu(N5 + 1) - u(N5 + 1) * uu(N5)) / 2
                 Next N5
                 yyy = yyy + (u(N3 - 1) * uu(1) - u(1) * uu(N3 - 1)) / 2
-                R_CL = 0 : R_CR = yyy : R_FR = 0
+                R_CL = 0 : R_CR = yyy : R_FR = 0 : Rasm3(u, uu, N3, True)
             End If
             GoTo 9
         End If
@@ -1421,7 +1428,7 @@ tagh:
             yyy = yyy + (u(N5) * uu(N5 + 1) - u(N5 + 1) * uu(N5)) / 2
         Next N5
         yyy = yyy + (u(N3 - 1) * uu(1) - u(1) * uu(N3 - 1)) / 2
-        R_CL = 0 : R_CR = yyy : R_FL = 0 : R_FR = 0
+        R_CL = 0 : R_CR = yyy : R_FL = 0 : R_FR = 0 : Rasm3(u, uu, N3, True)
         GoTo 9
 
 241:
@@ -1444,7 +1451,7 @@ tagh:
             yyy = yyy + (u(N5) * uu(N5 + 1) - u(N5 + 1) * uu(N5)) / 2
         Next N5
         yyy = yyy + (u(N3 - 1) * uu(1) - u(1) * uu(N3 - 1)) / 2
-        R_CL = 0 : R_FL = yyy : R_FR = 0
+        R_CL = 0 : R_FL = yyy : R_FR = 0 : Rasm3(u, uu, N3, False)
         For N3 = 1 To N3
             u(N3) = 0
             uu(N3) = 0
@@ -1521,7 +1528,7 @@ tagh:
             yyy = yyy + (u(N5) * uu(N5 + 1) - u(N5 + 1) * uu(N5)) / 2
         Next N5
         yyy = yyy + (u(N3 - 1) * uu(1) - u(1) * uu(N3 - 1)) / 2
-        R_CL = 0 : R_CR = yyy : R_FR = 0
+        R_CL = 0 : R_CR = yyy : R_FR = 0 : Rasm3(u, uu, N3, True)
         GoTo 9
 
 258:
@@ -1542,7 +1549,7 @@ tagh:
             yyy = yyy + (u(N5) * uu(N5 + 1) - u(N5 + 1) * uu(N5)) / 2
         Next N5
         yyy = yyy + (u(N3 - 1) * uu(1) - u(1) * uu(N3 - 1)) / 2
-        R_CL = 0 : R_FL = yyy : R_FR = 0
+        R_CL = 0 : R_FL = yyy : R_FR = 0 : Rasm3(u, uu, N3, False)
         For N3 = 1 To N3
             u(N3) = 0
             uu(N3) = 0
@@ -1614,7 +1621,7 @@ tagh:
             yyy = yyy + (u(N5) * uu(N5 + 1) - u(N5 + 1) * uu(N5)) / 2
         Next N5
         yyy = yyy + (u(N3 - 1) * uu(1) - u(1) * uu(N3 - 1)) / 2
-        R_CL = 0 : R_CR = yyy : R_FR = 0
+        R_CL = 0 : R_CR = yyy : R_FR = 0 : Rasm3(u, uu, N3, True)
         GoTo 9
 
 275:
@@ -1735,7 +1742,7 @@ tagh:
             yyy = yyy + (u(N5) * uu(N5 + 1) - u(N5 + 1) * uu(N5)) / 2
         Next N5
         yyy = yyy + (u(N3 - 1) * uu(1) - u(1) * uu(N3 - 1)) / 2
-        R_CL = 0 : R_CR = 0 : R_FL = 0 : R_FR = yyy
+        R_CL = 0 : R_CR = 0 : R_FL = 0 : R_FR = yyy : Rasm3(u, uu, N3, False)
         GoTo 9
 
 288:
@@ -1796,7 +1803,7 @@ tagh:
             yyy = yyy + (u(N5) * uu(N5 + 1) - u(N5 + 1) * uu(N5)) / 2
         Next N5
         yyy = yyy + (u(N3 - 1) * uu(1) - u(1) * uu(N3 - 1)) / 2
-        R_CL = yyy : R_FL = 0 : R_FR = 0
+        R_CL = yyy : R_FL = 0 : R_FR = 0 : Rasm3(u, uu, N3, True)
         For N3 = 1 To N3
             u(N3) = 0
             uu(N3) = 0
@@ -1873,7 +1880,7 @@ tagh:
             yyy = yyy + (u(N5) * uu(N5 + 1) - u(N5 + 1) * uu(N5)) / 2
         Next N5
         yyy = yyy + (u(N3 - 1) * uu(1) - u(1) * uu(N3 - 1)) / 2
-        R_CR = 0 : R_FL = 0 : R_FR = yyy
+        R_CR = 0 : R_FL = 0 : R_FR = yyy : Rasm3(u, uu, N3, False)
         GoTo 9
 
 308:
@@ -1935,7 +1942,7 @@ tagh:
             yyy = yyy + (u(N5) * uu(N5 + 1) - u(N5 + 1) * uu(N5)) / 2
         Next N5
         yyy = yyy + (u(N3 - 1) * uu(1) - u(1) * uu(N3 - 1)) / 2
-        R_CL = yyy : R_FL = 0 : R_FR = 0
+        R_CL = yyy : R_FL = 0 : R_FR = 0 : Rasm3(u, uu, N3, True)
         For N3 = 1 To N3
             u(N3) = 0
             uu(N3) = 0
@@ -2007,7 +2014,7 @@ tagh:
             yyy = yyy + (u(N5) * uu(N5 + 1) - u(N5 + 1) * uu(N5)) / 2
         Next N5
         yyy = yyy + (u(N3 - 1) * uu(1) - u(1) * uu(N3 - 1)) / 2
-        R_CR = 0 : R_FL = 0 : R_FR = yyy
+        R_CR = 0 : R_FL = 0 : R_FR = yyy : Rasm3(u, uu, N3, False)
         GoTo 9
 
 327:
@@ -2020,5 +2027,17 @@ tagh:
         End If
 
 
+    End Sub
+End Module
+
+Partial Module Mvolume
+    ''' <summary>
+    ''' The right half of the station selected in section, for draw3: Surf_Right_komaki computes
+    ''' and draws it, and its areas go where kind() reads them.
+    ''' </summary>
+    Public Sub Surf_Right()
+        Dim A(7) As Single
+        Surf_Right_komaki(A)
+        R_CL = A(4) : R_CR = A(5) : R_FL = A(6) : R_FR = A(7)
     End Sub
 End Module
