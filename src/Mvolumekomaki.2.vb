@@ -12,8 +12,8 @@ Partial Module Mvolumekomaki
     ''' </summary>
     Public Sub Surf_Left_komaki(Optional ByVal A() As Single = Nothing)
         ' Below, sectionkomaki stands for the form that holds the station: section for draw3.
-        Dim sectionkomaki As Object = If(A Is Nothing, My.Forms.sectionkomaki, CObj(section))
-        Dim modeR As Object = If(A Is Nothing, sectionkomaki.TxtR.Text, section.comboR.SelectedIndex)
+        Dim sectionkomaki As New Maghta(A IsNot Nothing)
+        Dim modeR As Object = sectionkomaki.modeR
         rasmA = A
         Dim v, w As String
         Dim txt, FG1, FL1, S1, ti1, TB1, ix1, Rs2, HH1, TS1, txt1, txt2, txt3, txt4, txt5, txt6, txt7 As String
@@ -1942,6 +1942,23 @@ unknownSection:
             L_CL = 0 : L_CR = 0 : L_FL = 0 : L_FR = 0
         End If
     End Sub
+
+    ''' <summary>
+    ''' The controls the halves take the station from: sectionkomaki's, or section's when draw3
+    ''' draws; modeR is the height mode, sectionkomaki.TxtR's text or section.comboR's index.
+    ''' </summary>
+    Private Class Maghta
+        Public tType As TextBox, comboname As ComboBox, DG1, DG2 As DataGridView, modeR As Object
+        Public Sub New(ByVal draw3 As Boolean)
+            If draw3 Then
+                tType = section.tType : comboname = section.comboname : DG1 = section.DG1 : DG2 = section.DG2
+                modeR = section.comboR.SelectedIndex
+            Else
+                tType = sectionkomaki.tType : comboname = sectionkomaki.comboname : DG1 = sectionkomaki.DG1 : DG2 = sectionkomaki.DG2
+                modeR = sectionkomaki.TxtR.Text
+            End If
+        End Sub
+    End Class
 
     ' For draw3 (Mvolume.Surf_Left/Surf_Right): the array the areas go back in, Nothing when the
     ' halves are computed for sectionkomaki, and the ground of the half being drawn.

@@ -13,8 +13,8 @@ Partial Module Mvolumekomaki
     ''' </summary>
     Public Sub Surf_Right_komaki(Optional ByVal A() As Single = Nothing)
         ' Below, sectionkomaki stands for the form that holds the station: section for draw3.
-        Dim sectionkomaki As Object = If(A Is Nothing, My.Forms.sectionkomaki, CObj(section))
-        Dim modeR As Object = If(A Is Nothing, sectionkomaki.TxtR.Text, section.comboR.SelectedIndex)
+        Dim sectionkomaki As New Maghta(A IsNot Nothing)
+        Dim modeR As Object = sectionkomaki.modeR
         rasmA = A
         Dim sb1, sb2 As String
         Dim comSel As String

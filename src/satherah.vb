@@ -39,14 +39,19 @@ Public Class satherah
             DG1.Rows.Add(r)
         Loop
         FileClose(f)
+        If DG1.RowCount > 0 Then Neshan(0)
     End Sub
 
     Private Sub DG1_SelectionChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles DG1.SelectionChanged
-        If DG1.CurrentRow Is Nothing Then Exit Sub
+        If DG1.CurrentRow IsNot Nothing Then Neshan(DG1.CurrentRow.Index)
+    End Sub
+
+    ''' <summary>Shows the type of row n in the text boxes.</summary>
+    Private Sub Neshan(ByVal n As Integer)
         Dim k As Integer
-        txtname.Text = CStr(DG1.CurrentRow.Cells(0).Value)
+        txtname.Text = CStr(DG1.Rows(n).Cells(0).Value)
         For k = 1 To 16
-            Kadrha()(k - 1).Text = CStr(DG1.CurrentRow.Cells(k).Value)
+            Kadrha()(k - 1).Text = CStr(DG1.Rows(n).Cells(k).Value)
         Next
     End Sub
 

@@ -1,0 +1,151 @@
+''' <summary>
+''' The earthwork data forms (profil, projectelev, satherah, section_print) and the cross section
+''' of section/draw3 (Surf_Left/Surf_Right), on a small project in a temp folder.
+''' </summary>
+Public Class EarthworkFormTests
+
+    ''' <summary>
+    ''' Makes a project of three stations 20 m apart: S1 in fill, S2 in cut, S3 across the ground,
+    ''' with two ground points a side and section type typ ("" = none; type T1 is then not in
+    ''' _vol3.dat either). Sets masirs.masir1 to it and gives its path.
+    ''' </summary>
+    Private Shared Function NewProject(Optional ByVal typ As String = "T1") As String
+        Dim d As String = Path.Combine(Path.GetTempPath(), "fbx" & Guid.NewGuid().ToString("N"))
+        Directory.CreateDirectory(d)
+        Dim p As String = Path.Combine(d, "p.kam")
+        File.WriteAllLines(p & "_vol1.dat", {"""S1"",0,100,102", """S2"",20,100,98", """S3"",40,100.2,100"})
+        ' Height mode then the points: S3 gives its elevations over the centre ground (mode 2).
+        Dim g() As String = {"0,5,99.8,5,99.8,30,99.3,30,99.3", "0,5,100.1,5,100.1,30,100.6,30,100.6", "2,5,0.3,5,-0.5,30,2.8,30,-3"}
+        File.WriteAllLines(p & "_vol2.dat", Enumerable.Range(0, 3).Select(Function(i) String.Format("""S{0}"",""{1}"","""","""","""",{2}", i + 1, typ, g(i)) & String.Concat(Enumerable.Repeat(",""""", 192))))
+        File.WriteAllText(p & "_vol3.dat", If(typ = "", "", """T1"",3,3.5,1,1.5,2,2.5,1.5,2,2,3,1,0.5,0.5,0.6,4,5" & vbCrLf))
+        File.WriteAllText(p & "_vol4.dat", """0"",""berm"",1,2,1.5,1.5,2,"""","""","""",""0"",""shib1"",2,1.5,2,1,3,0.5,"""",0.3" & vbCrLf)
+        For Each s As String In {"_Berm.dat", "_Shib.dat", "_Bridg.dat", "_Proje.dat", "_Lock.dat"}
+            File.WriteAllText(p & s, "")
+        Next
+        ' main's Load takes the command line as the project path, so it runs first.
+        Ui.Forms.main.Show()
+        Ui.Forms.masirs.masir1.Text = p
+        Return p
+    End Function
+
+    <Fact>
+    Public Sub ProfilWritesGroundLevels()
+        Child.Run("EarthworkFormTests.ProfilBody")
+    End Sub
+
+    Public Shared Sub ProfilBody()
+        Dim p As String = NewProject()
+        Dim f = Ui.Forms.profil
+        f.Show()
+        f.DG1.Rows(0).Cells(2).Value = "100.25"
+        f.DG1.Rows(2).Cells(2).Value = "97.5"
+        f.Button1.PerformClick()
+        Assert.Equal({"""S1"",0,100.25,102", """S2"",20,100,98", """S3"",40,97.5,100"}, File.ReadAllLines(p & "_vol1.dat"))
+    End Sub
+
+    <Fact>
+    Public Sub ProjectLineGivesStationLevels()
+        Child.Run("EarthworkFormTests.ProjectLineBody")
+    End Sub
+
+    Public Shared Sub ProjectLineBody()
+        Dim p As String = NewProject()
+        Dim f = Ui.Forms.projectelev
+        ' No project line yet: the levels in _vol1.dat stay.
+        f.ErtEfaeProjE()
+        Assert.Equal("""S2"",20,100,98", File.ReadAllLines(p & "_vol1.dat")(1))
+        f.Show()
+        Assert.Equal("0", f.LblN.Text)
+        ' Grades +2 % and -2 % with a 40 m curve at 100 (80 to 120), and stations before the
+        ' first point, on the curve and on the second grade.
+        File.WriteAllLines(p & "_vol1.dat", {"""S1"",0,100,0", """S2"",90,100,0", """S3"",150,100.2,0"})
+        f.DG1.Rows.Add("20", "100.4", "0")
+        f.DG1.Rows.Add("100", "102", "40")
+        f.DG1.Rows.Add("200", "100", "0")
+        f.Button1.PerformClick()
+        Assert.Equal({"20,100.4,0", "100,102,40", "200,100,0"}, File.ReadAllLines(p & "_Proje.dat"))
+        Assert.Equal({"""S1"",0,100,100", """S2"",90,100,101.75", """S3"",150,100.2,101"}, File.ReadAllLines(p & "_vol1.dat"))
+    End Sub
+
+    <Fact>
+    Public Sub SatherahTypeIsAssignedAndUsedBySection()
+        Child.Run("EarthworkFormTests.SatherahBody")
+    End Sub
+
+    Public Shared Sub SatherahBody()
+        Dim p As String = NewProject("")
+        Dim s = Ui.Forms.satherah
+        s.Show()
+        s.txtname.Text = "T1"
+        Dim boxes() As TextBox = {s.txt1, s.txt1r, s.txt2, s.txt2r, s.txt33, s.txt3, s.txt8, s.txt8r, s.txt7, s.txt7r, s.txt4, s.txt4r, s.txt6, s.txt6r, s.txt5, s.txt5r}
+        Dim v() As String = {"3", "3.5", "1", "1.5", "2", "2.5", "4", "5", "0.5", "0.6", "2", "3", "1", "0.5", "1.5", "2"}
+        For i As Integer = 0 To 15
+            boxes(i).Text = v(i)
+        Next
+        s.Button3.PerformClick()
+        s.Button3.PerformClick()
+        Assert.Equal(1, s.DG1.RowCount)
+        s.Button1.PerformClick()
+        Assert.Equal("""T1"",3,3.5,1,1.5,2,2.5,1.5,2,2,3,1,0.5,0.5,0.6,4,5", File.ReadAllText(p & "_vol3.dat").Trim())
+
+        Dim t = Ui.Forms.type
+        t.Show()
+        Assert.Equal({"T1"}, t.ComboT.Items.Cast(Of Object)().Select(Function(o) CStr(o)).ToArray())
+        t.Button3.PerformClick()
+        t.Button1.PerformClick()
+
+        Dim sec = Ui.Forms.section
+        sec.Show()
+        Assert.Equal("T1", sec.tType.Text)
+        ' Fill on both sides down the ditch slopes to the ground: 12.644 left, 16.782 right.
+        Assert.InRange(Val(sec.lblfill.Text), 29.416, 29.436)
+        Assert.Equal("0", sec.lblcut.Text)
+        Assert.Equal("A", sec.txttype.Text)
+    End Sub
+
+    <Fact>
+    Public Sub SatherahChangesAndDeletesTypes()
+        Child.Run("EarthworkFormTests.SatherahEditBody")
+    End Sub
+
+    Public Shared Sub SatherahEditBody()
+        Dim p As String = NewProject()
+        Dim s = Ui.Forms.satherah
+        s.Show()
+        ' T1 is loaded into the boxes; T2 is added from them with another carriageway width.
+        s.txtname.Text = "T2"
+        s.txt1.Text = "4"
+        s.Button3.PerformClick()
+        s.DG1.CurrentCell = s.DG1.Rows(0).Cells(0)
+        s.Button5.PerformClick()
+        s.txt6r.Text = "0.8"
+        s.Button4.PerformClick()
+        s.Button1.PerformClick()
+        Assert.Equal("""T2"",4,3.5,1,1.5,2,2.5,1.5,2,2,3,1,0.8,0.5,0.6,4,5", File.ReadAllText(p & "_vol3.dat").Trim())
+    End Sub
+
+    <Fact>
+    Public Sub SectionAreasAgreeWithTotalVolume()
+        Child.Run("EarthworkFormTests.SectionAreasBody")
+    End Sub
+
+    Public Shared Sub SectionAreasBody()
+        NewProject()
+        Dim sec = Ui.Forms.section
+        sec.Show()
+        Dim shown As New List(Of String)
+        For i As Integer = 0 To 2
+            sec.comboname.SelectedIndex = i
+            shown.Add(sec.txttype.Text & " " & sec.lblcut.Text & " " & sec.lblfill.Text)
+        Next
+        Dim tv = Ui.Forms.totalvolume
+        tv.Show()
+        For i As Integer = 0 To 2
+            Dim r As DataGridViewRow = tv.DG1.Rows(2 * i)
+            Assert.Equal(shown(i), r.Cells(3).Value & " " & r.Cells(4).Value & " " & r.Cells(5).Value)
+        Next
+        Assert.StartsWith("A 0 ", shown(0))
+        Assert.StartsWith("B ", shown(1))
+        Assert.StartsWith("C ", shown(2))
+    End Sub
+End Class
