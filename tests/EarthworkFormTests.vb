@@ -19,13 +19,17 @@ Public Class EarthworkFormTests
         File.WriteAllLines(p & "_vol2.dat", Enumerable.Range(0, 3).Select(Function(i) String.Format("""S{0}"",""{1}"","""","""","""",{2}", i + 1, typ, g(i)) & String.Concat(Enumerable.Repeat(",""""", 192))))
         File.WriteAllText(p & "_vol3.dat", If(typ = "", "", """T1"",3,3.5,1,1.5,2,2.5,1.5,2,2,3,1,0.5,0.5,0.6,4,5" & vbCrLf))
         File.WriteAllText(p & "_vol4.dat", """0"",""berm"",1,2,1.5,1.5,2,"""","""","""",""0"",""shib1"",2,1.5,2,1,3,0.5,"""",0.3" & vbCrLf)
-        For Each s As String In {"_Berm.dat", "_Shib.dat", "_Bridg.dat", "_Proje.dat", "_Lock.dat"}
+        For Each s As String In {"_Berm.dat", "_Shib.dat", "_Bridg.dat", "_Proje.dat", "_Lock.dat", "_HorSide.mpg"}
             File.WriteAllText(p & s, "")
         Next
         ' main's Load takes the command line as the project path, so it runs first.
         Ui.Forms.main.Show()
         Ui.Forms.masirs.masir1.Text = p
         Return p
+    End Function
+
+    Private Shared Function Entities(ByVal hDwg As Integer) As List(Of FendeBex.CadEntity)
+        Return FendeBex.CadDrawing.Find(Of FendeBex.CadDrawing)(hDwg).Entities
     End Function
 
     <Fact>
@@ -65,6 +69,16 @@ Public Class EarthworkFormTests
         f.Button1.PerformClick()
         Assert.Equal({"20,100.4,0", "100,102,40", "200,100,0"}, File.ReadAllLines(p & "_Proje.dat"))
         Assert.Equal({"""S1"",0,100,100", """S2"",90,100,101.75", """S3"",150,100.2,101"}, File.ReadAllLines(p & "_vol1.dat"))
+        ' Results > Drawing > Project Level: the points at (chainage, 10 x elevation), and the
+        ' design line through the station levels.
+        FendeBex.language.menu_ena()
+        Ui.Forms.main.JToolStripMenuItem10.PerformClick()
+        Dim e = Entities(Ui.Forms.draw1.hDwg)
+        Dim pl = e.Single(Function(x) x.Kind = "POLYLINE" And x.Color = 5)
+        Assert.Equal({20.0, 100, 200}, pl.X)
+        Assert.Equal({1004.0, 1020, 1000}, pl.Y)
+        Dim dl = e.Single(Function(x) x.Kind = "POLYLINE" And x.Width > 0)
+        Assert.Equal(1017.5, dl.Y(dl.X.IndexOf(90)), 2)
     End Sub
 
     <Fact>
@@ -147,5 +161,62 @@ Public Class EarthworkFormTests
         Assert.StartsWith("A 0 ", shown(0))
         Assert.StartsWith("B ", shown(1))
         Assert.StartsWith("C ", shown(2))
+    End Sub
+
+    <Fact>
+    Public Sub Draw3DrawsGroundTemplateAndHatches()
+        Child.Run("EarthworkFormTests.Draw3Body")
+    End Sub
+
+    Public Shared Sub Draw3Body()
+        NewProject()
+        Dim sec = Ui.Forms.section
+        Dim d3 = Ui.Forms.draw3
+        Dim r = Ui.Forms.rasmeghos1
+        sec.Show()
+        ' S1 in fill: the ground each side, the template from the centre out to both catch points
+        ' (four edges a side) and a fill hatch a side with the areas of the section.
+        Dim e = Entities(d3.hDwg)
+        Assert.Equal(2, e.Where(Function(x) x.Kind = "POLYLINE" And x.Color = 3).Count())
+        Dim lines = e.Where(Function(x) x.Kind = "LINE" And x.Color = 2).ToList()
+        Assert.Equal(8, lines.Count)
+        Dim ends = lines.SelectMany(Function(x) {Math.Round(x.X(0), 3) & " " & Math.Round(x.Y(0), 3), Math.Round(x.X(1), 3) & " " & Math.Round(x.Y(1), 3)}).ToList()
+        Assert.Contains("0 102", ends)
+        Assert.Equal("-8.332 99.733 11.501 99.67", r.TTLx.Text & " " & r.TTLy.Text & " " & r.TTRx.Text & " " & r.TTRy.Text)
+        Assert.Contains("-8.332 99.733", ends)
+        Assert.Contains("11.501 99.67", ends)
+        Dim hatches = e.Where(Function(x) x.Kind = "HATCH").ToList()
+        Assert.All(hatches, Sub(h) Assert.Equal("khatch", h.Layer.Name))
+        Assert.Equal({61, 61}, hatches.Select(Function(h) h.Color))
+        Dim area = hatches.Sum(Function(h) Math.Abs(Enumerable.Range(0, h.X.Count - 1).Sum(Function(i) h.X(i) * h.Y(i + 1) - h.X(i + 1) * h.Y(i))) / 2)
+        Assert.Equal(Val(sec.lblfill.Text), area, 2)
+        ' S3: cut on the left; on the right cut up to where the ground crosses the platform,
+        ' fill beyond.
+        sec.comboname.SelectedIndex = 2
+        Assert.Equal({31, 31, 61}, Entities(d3.hDwg).Where(Function(x) x.Kind = "HATCH").Select(Function(h) h.Color))
+        ' Without Colorful Drawing there are no hatches, the rest stays.
+        d3.ToolColor.Checked = False
+        sec.comboname.SelectedIndex = 1
+        e = Entities(d3.hDwg)
+        Assert.Empty(e.Where(Function(x) x.Kind = "HATCH"))
+        Assert.Equal(2, e.Where(Function(x) x.Kind = "POLYLINE" And x.Color = 3).Count())
+        Assert.NotEmpty(e.Where(Function(x) x.Kind = "LINE" And x.Color = 2))
+    End Sub
+
+    <Fact>
+    Public Sub SectionSheetHasAFramePerStation()
+        Child.Run("EarthworkFormTests.SectionSheetBody")
+    End Sub
+
+    Public Shared Sub SectionSheetBody()
+        NewProject()
+        Dim sp = Ui.Forms.section_print
+        sp.Show()
+        sp.Button1.PerformClick()
+        ' One page of one section across for each station (rbh, combon "1"): 58 apart, level.
+        Dim names = Entities(Ui.Forms.draw1.hDwg).Where(Function(x) x.Kind = "TEXT" AndAlso x.Text.StartsWith("Section Name: ")).ToList()
+        Assert.Equal({"Section Name: S1", "Section Name: S2", "Section Name: S3"}, names.Select(Function(x) x.Text))
+        Assert.Equal({0.0, 58, 116}, names.Select(Function(x) Math.Round(x.X(0) - names(0).X(0), 3)))
+        Assert.Single(names.Select(Function(x) Math.Round(x.Y(0), 3)).Distinct())
     End Sub
 End Class
