@@ -10,7 +10,9 @@ Public Class EarthworkFormTests
     ''' _vol3.dat either). Sets masirs.masir1 to it and gives its path.
     ''' </summary>
     Private Shared Function NewProject(Optional ByVal typ As String = "T1") As String
-        Dim d As String = Path.Combine(Path.GetTempPath(), "fbx" & Guid.NewGuid().ToString("N"))
+        ' One folder, emptied each time, so runs leave at most the last project behind.
+        Dim d As String = Path.Combine(Path.GetTempPath(), "fbx-earthwork")
+        If Directory.Exists(d) Then Directory.Delete(d, True)
         Directory.CreateDirectory(d)
         Dim p As String = Path.Combine(d, "p.kam")
         File.WriteAllLines(p & "_vol1.dat", {"""S1"",0,100,102", """S2"",20,100,98", """S3"",40,100.2,100"})
