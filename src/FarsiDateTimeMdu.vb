@@ -1,6 +1,6 @@
 Option Explicit On 
 ''' <summary>
-''' Every function reads the current clock. None takes a date argument.
+''' Every function reads the current clock; only FarsiDate can be given another date.
 ''' </summary>
 Module FarsiDateTimeMdu
 
@@ -266,10 +266,17 @@ Module FarsiDateTimeMdu
         End If
     End Function
 
-    Function FarsiDate(ByRef MonthAppearance As DateAppearance, ByRef Appearance As ReturnAppearance) As String
+    ''' <summary>
+    ''' Gives today's date, or the date passed as Today (which then stands in for the clock). The
+    ''' Shamsi leap years are taken as every fourth year (1375, 1379, ...) and Nowruz as 20 March
+    ''' only in Gregorian leap years, which holds from 1375 to 1407 (March 1996 to March 2029); in
+    ''' 1408 (2029-30), 1412, 1416 and so on the Shamsi date comes out one day behind.
+    ''' </summary>
+    Function FarsiDate(ByRef MonthAppearance As DateAppearance, ByRef Appearance As ReturnAppearance, Optional ByVal Today As Date = Nothing) As String
         ' A runtime error skips only the failing statement. If that is one of the final
         ' assignments, the function returns Nothing.
         On Error Resume Next
+        If Today = Nothing Then Today = DateAndTime.Today
         Dim Add As Object
         Dim Add2 As Integer
         Dim FarsiMonth As Object
@@ -387,7 +394,7 @@ Module FarsiDateTimeMdu
                 End If
 
             Case 3
-                If DayInt < 20 - Add Then
+                If DayInt < 21 - Add Then
                     FarsiMonth = 12
                     FarsiDayOfMonth = DayInt + 9 + Add + Add3
                 Else
