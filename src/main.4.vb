@@ -364,13 +364,13 @@ Partial Public Class main
                 variable = FreeFile()
                 FileOpen(variable, masirs.masir1.Text, OpenMode.Input)
                 ' Input reads field by field, so read ends with the last field in the file. A
-                ' project file is accepted only when that last field is exactly "{sytalin
-                ' velvato}".
+                ' project file is accepted only when that last field is exactly "{darius
+                ' farahani}", the mark nazme_file puts at the end of every project it writes.
                 While Not EOF(variable)
                     Input(variable, read)
                 End While
                 FileClose()
-                If read = "{sytalin velvato}" Then
+                If read = "{darius farahani}" Then
 
                     'code file load
                     masirs.Show()

@@ -122,8 +122,10 @@ y:
         Else
             MsgBox("فایل مورد نظر یافت نشد ", 16, "خطا")
         End If
-        ' Resetting to the placeholder makes the check at 7 return without loading anything.
+        ' Resetting to the placeholder makes the check at 7 return without loading anything, and
+        ' the project menus are turned off as for no project.
         masirs.masir1.Text = "FendeBex"
+        Call menu_dis()
 5:
 
 7:
@@ -204,6 +206,7 @@ y:
             MsgBox("فایل مورد نظر یافت نشد ", 16, "خطا")
         End If
         masirs.masir1.Text = "FendeBex"
+        Call menu_dis()
 5:
 
 
@@ -283,6 +286,7 @@ y:
             MsgBox("فایل مورد نظر یافت نشد ", 16, "خطا")
         End If
         masirs.masir1.Text = "FendeBex"
+        Call menu_dis()
 5:
 7:
         If masirs.masir1.Text = "" Or masirs.masir1.Text = "FendeBex" Then
@@ -361,6 +365,7 @@ y:
             MsgBox("فایل مورد نظر یافت نشد ", 16, "خطا")
         End If
         masirs.masir1.Text = "FendeBex"
+        Call menu_dis()
 5:
 7:
         If masirs.masir1.Text = "" Or masirs.masir1.Text = "FendeBex" Then
