@@ -5,7 +5,9 @@ Partial Public Class main
         ' Any error while opening the help file jumps to 554, which shows the wait form instead.
         ' On success, 555 skips it.
         On Error GoTo 554
-
+        ' Help.ShowHelp raises no error for a missing file (Mono's does nothing at all), so that
+        ' case is sent to 554 here.
+        If Not System.IO.File.Exists("Help.chm") Then GoTo 554
         Help.ShowHelp(Me, "Help.chm", HelpNavigator.Topic)
         GoTo 555
 554:

@@ -1,0 +1,270 @@
+''' <summary>
+''' The main window's File, Language, Help and Tables jobs, each driven through main in a child
+''' process (main_Load reads the command line, and Exit ends the process), on projects in a temp
+''' folder.
+''' </summary>
+Public Class MainWindowTests
+    Private Const Key As String = "SOFTWARE\SYTALIN\FendeBex"
+
+    ''' <summary>The project path of a test, the same in the test and in its child.</summary>
+    Private Shared Function Spot(ByVal name As String) As String
+        Return Path.Combine(Path.GetTempPath(), "FendeBexTests", name, "road.kam")
+    End Function
+
+    ''' <summary>Empties the test's folder and gives its project path.</summary>
+    Private Shared Function Fresh(ByVal name As String) As String
+        Dim dir As String = Path.GetDirectoryName(Spot(name))
+        If Directory.Exists(dir) Then Directory.Delete(dir, True)
+        Directory.CreateDirectory(dir)
+        Return Spot(name)
+    End Function
+
+    ''' <summary>
+    ''' Answers the next file dialog with a path, or "Cancel". (Ui.Answer looks for a form type named
+    ''' FileDialogForm with a FileDialog field; Mono 6.8's is CommonDialog+DialogForm, whose owner
+    ''' field is typed CommonDialog.)
+    ''' </summary>
+    Private Shared Sub AnswerFile(ByVal reply As String)
+        Dim flags = Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance
+        Dim t As New Timer With {.Interval = 50}
+        AddHandler t.Tick, Sub()
+                               Dim f = Application.OpenForms.Cast(Of Form)().FirstOrDefault(Function(x) x.Visible AndAlso x.GetType().Name = "DialogForm")
+                               If f Is Nothing Then Return
+                               t.Stop()
+                               Dim owner = f.GetType().GetField("owner", flags).GetValue(f)
+                               If reply <> "Cancel" Then CType(GetType(FileDialog).GetField("fileNameComboBox", flags).GetValue(owner), Control).Text = reply
+                               CType(GetType(FileDialog).GetField(If(reply = "Cancel", "cancelButton", "openSaveButton"), flags).GetValue(owner), Button).PerformClick()
+                           End Sub
+        t.Start()
+    End Sub
+
+    ''' <summary>Shows main and makes a new project at p with File > New.</summary>
+    Private Shared Function NewProject(ByVal p As String) As FendeBex.main
+        Dim main = Ui.Forms.main
+        main.Show()
+        AnswerFile(p)
+        main.NewToolStripMenuItem.PerformClick()
+        Return main
+    End Function
+
+    ''' <summary>Adds a station record to _vol1.dat as the station form writes it.</summary>
+    Private Shared Sub AddStation(ByVal p As String, ByVal name As String, ByVal ch As Double, ByVal ground As Double, ByVal level As Double)
+        Dim f As Integer = FreeFile()
+        FileOpen(f, p & "_vol1.dat", OpenMode.Append)
+        WriteLine(f, name, ch, ground, level)
+        FileClose(f)
+    End Sub
+
+    Private Shared Function Packed(ByVal p As String) As String
+        Return File.ReadAllText(p)
+    End Function
+
+    ''' <summary>The fields of a part file, read with Input as the program reads them.</summary>
+    Private Shared Function Fields(ByVal part As String) As List(Of String)
+        Dim all As New List(Of String)
+        Dim s As String = ""
+        Dim f As Integer = FreeFile()
+        FileOpen(f, part, OpenMode.Input)
+        Do While Not EOF(f)
+            Input(f, s)
+            all.Add(s)
+        Loop
+        FileClose(f)
+        Return all
+    End Function
+
+    ''' <summary>Runs a child that ends through End, and checks it failed nowhere before.</summary>
+    Private Shared Sub RunToEnd(ByVal body As String)
+        Dim output As String = Child.Start(body)
+        Assert.DoesNotContain("CHILD-FAIL", output)
+        Assert.DoesNotContain("CHILD-OK", output)
+    End Sub
+
+    <Fact>
+    Public Sub NewProjectCreatesPartsAndEnablesMenus()
+        Fresh("new")
+        Child.Run("MainWindowTests.MakeNewProject")
+    End Sub
+
+    Public Shared Sub MakeNewProject()
+        Dim p As String = Spot("new")
+        Dim main = NewProject("Cancel")
+        Assert.Equal("FendeBex (FendeBex)", main.Text)
+        Assert.False(main.SaveToolStripMenuItem.Enabled)
+        AnswerFile(p)
+        main.NewToolStripMenuItem.PerformClick()
+        Assert.StartsWith("FendeBex (" & p & ")", main.Text)
+        Assert.True(main.SaveToolStripMenuItem.Enabled)
+        Assert.True(main.JToolStripMenuItem6.Enabled)
+        For Each part As String In {"_vol1.dat", "_vol2.dat", "_Proje.dat", "_RLCurves.js", "_horizontal1.mpg", "_Lock.dat"}
+            Assert.True(File.Exists(p & part), part)
+        Next
+    End Sub
+
+    <Fact>
+    Public Sub SavedStationSurvivesExitAndCommandLineOpen()
+        Dim p As String = Fresh("save")
+        RunToEnd("MainWindowTests.SaveThenExitNo")
+        Assert.Contains("S1", Packed(p))
+        Assert.DoesNotContain("S2", Packed(p))
+        Assert.False(File.Exists(p & "_vol1.dat"))
+        Child.Run("MainWindowTests.ReopenFromCommandLine", p)
+    End Sub
+
+    Public Shared Sub SaveThenExitNo()
+        Dim p As String = Spot("save")
+        Dim main = NewProject(p)
+        AddStation(p, "S1", 1250, 100.5, 98.25)
+        main.SaveToolStripMenuItem.PerformClick()
+        AddStation(p, "S2", 1270, 101, 98.5)
+        Ui.Answer("No")
+        main.Close()
+    End Sub
+
+    Public Shared Sub ReopenFromCommandLine()
+        Dim p As String = Spot("save")
+        Dim main = Ui.Forms.main
+        main.Show()
+        Assert.StartsWith("FendeBex (" & p & ")", main.Text)
+        Assert.True(main.SaveToolStripMenuItem.Enabled)
+        Assert.Equal({"S1", "1250", "100.5", "98.25"}, Fields(p & "_vol1.dat"))
+    End Sub
+
+    <Fact>
+    Public Sub ExitWithYesPacksTheChanges()
+        Dim p As String = Fresh("exit")
+        RunToEnd("MainWindowTests.ChangeThenExitYes")
+        Assert.Contains("S1", Packed(p))
+        Assert.EndsWith("{darius farahani}", Packed(p).TrimEnd())
+        Assert.False(File.Exists(p & "_vol1.dat"))
+        Assert.False(File.Exists(p & "_Lock.dat"))
+    End Sub
+
+    Public Shared Sub ChangeThenExitYes()
+        Dim p As String = Spot("exit")
+        Dim main = NewProject(p)
+        AddStation(p, "S1", 1250, 100.5, 98.25)
+        Ui.Answer("Yes")
+        main.Close()
+    End Sub
+
+    <Fact>
+    Public Sub RecentReopensNewestAndMissingFileDisablesMenus()
+        Fresh("recent")
+        Child.Run("MainWindowTests.ReopenRecent")
+    End Sub
+
+    Public Shared Sub ReopenRecent()
+        Dim p As String = Spot("recent")
+        Dim main = NewProject(p)
+        AddStation(p, "S1", 1250, 100.5, 98.25)
+        ' Yes packs the open project before the newest entry, this same project, is reopened.
+        Ui.Answer("Yes")
+        main.recent1.PerformClick()
+        Assert.Equal(p, Ui.Forms.masirs.masir1.Text)
+        Assert.Equal({"S1", "1250", "100.5", "98.25"}, Fields(p & "_vol1.dat"))
+        Assert.True(main.SaveToolStripMenuItem.Enabled)
+        Dim f As Integer = FreeFile()
+        FileOpen(f, FendeBex.My.MyProject.Application.Info.DirectoryPath & "\Recent.txt", OpenMode.Append)
+        PrintLine(f, p & "-missing.kam")
+        FileClose(f)
+        Ui.Answer("No", "OK")
+        main.recent1.PerformClick()
+        Assert.Equal("FendeBex", Ui.Forms.masirs.masir1.Text)
+        Assert.False(main.SaveToolStripMenuItem.Enabled)
+        Assert.False(main.JToolStripMenuItem6.Enabled)
+    End Sub
+
+    <Fact>
+    Public Sub LanguageEnglishSwitchesCaptionsAndPersianWritesValue()
+        Try
+            Child.Run("MainWindowTests.SwitchLanguage")
+        Finally
+            FendeBex.registry.SetKeyValue(FendeBex.registry.HKEY_CURRENT_USER, Key, "Language", "Persian", FendeBex.registry.REG_SZ)
+        End Try
+    End Sub
+
+    Public Shared Sub SwitchLanguage()
+        Dim main = Ui.Forms.main
+        main.Show()
+        main.EnglishToolStripMenuItem.PerformClick()
+        Assert.Equal("English", FendeBex.registry.QueryValue(FendeBex.registry.HKEY_CURRENT_USER, Key, "Language"))
+        Assert.Equal("Plan", main.ToolStripMenuItem5.Text)
+        Assert.Equal("Input Data", main.JToolStripMenuItem6.Text)
+        Assert.Equal("Radius of curve", Ui.Forms.Form2.Text)
+        Assert.Equal("Tow Layer theory", Ui.Forms.dolaye.Text)
+        Assert.True(main.EnglishToolStripMenuItem.Checked)
+        main.SdToolStripMenuItem.PerformClick()
+        Assert.Equal("Persian", FendeBex.registry.QueryValue(FendeBex.registry.HKEY_CURRENT_USER, Key, "Language"))
+        Assert.True(main.SdToolStripMenuItem.Checked)
+        Assert.Single(Ui.Messages)
+    End Sub
+
+    <Fact>
+    Public Sub HelpContentsWithoutHelpFileShowsWait()
+        Child.Run("MainWindowTests.OpenHelp")
+    End Sub
+
+    Public Shared Sub OpenHelp()
+        Dim main = Ui.Forms.main
+        main.Show()
+        main.ContentsToolStripMenuItem.PerformClick()
+        Assert.True(Ui.Forms.wait.Visible)
+    End Sub
+
+    <Fact>
+    Public Sub AboutShowsTitleAndVersion()
+        Child.Run("MainWindowTests.OpenAbout")
+    End Sub
+
+    Public Shared Sub OpenAbout()
+        Dim main = Ui.Forms.main
+        main.Show()
+        Dim seen As String = Nothing
+        Dim closer As New Timer With {.Interval = 100}
+        AddHandler closer.Tick, Sub()
+                                    Dim about = Ui.Forms.frmA
+                                    If Not about.Visible Then Return
+                                    closer.Stop()
+                                    seen = about.ApplicationTitle.Text & "|" & about.Version.Text
+                                    about.OKButton.PerformClick()
+                                End Sub
+        closer.Start()
+        main.AboutToolStripMenuItem.PerformClick()
+        Dim info = FendeBex.My.MyProject.Application.Info
+        Assert.Equal(info.Title & "|Version " & info.Version.Major & "." & info.Version.Minor.ToString("00"), seen)
+    End Sub
+
+    <Fact>
+    Public Sub TablesShowInputAndOutputOfSmallProject()
+        Fresh("tables")
+        Child.Run("MainWindowTests.ShowTables")
+    End Sub
+
+    Public Shared Sub ShowTables()
+        Dim p As String = Spot("tables")
+        Dim main = NewProject(p)
+        AddStation(p, "S1", 1250, 100.5, 98.25)
+        AddStation(p, "S2", 1270, 101, 98.5)
+        Dim f As Integer = FreeFile()
+        FileOpen(f, p & "_vol2.dat", OpenMode.Append)
+        For Each s As String In {"S1", "S2"}
+            WriteLine(f, s, "T1", "", "", "", "")
+            For k As Integer = 1 To 200
+                WriteLine(f, "")
+            Next
+        Next
+        FileClose(f)
+        main.JToolStripMenuItem6.PerformClick()
+        Dim t = Ui.Forms.print1.DG1
+        Assert.Equal(2, t.RowCount)
+        Assert.Equal({"S2", "1 + 270", "101", "98.5", "T1"}, Enumerable.Range(0, 5).Select(Function(c) CStr(t.Rows(1).Cells(c).Value)))
+        main.JToolStripMenuItem7.PerformClick()
+        Dim v = Ui.Forms.print1.DG1
+        Assert.Equal("S2", v.Rows(2).Cells(0).Value)
+        Assert.Equal("20", v.Rows(1).Cells(6).Value)
+        Assert.Equal("SUM", v.Rows(3).HeaderCell.Value)
+        Assert.Equal("1270", v.Rows(3).Cells(6).Value)
+        Assert.Empty(Application.OpenForms.OfType(Of FendeBex.totalvolume)())
+    End Sub
+End Class
