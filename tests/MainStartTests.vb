@@ -57,6 +57,27 @@ Public Class MainStartTests
         Assert.False(Application.OpenForms.OfType(Of FendeBex.seting)().Any())
     End Sub
 
+    <Fact>
+    Public Sub SetingWritesTheChosenLanguage()
+        Try
+            Child.Run("MainStartTests.ChooseEnglish")
+            Assert.Equal("English", Setting("Language"))
+        Finally
+            FendeBex.registry.SetKeyValue(FendeBex.registry.HKEY_CURRENT_USER, Key, "Language", "Persian", FendeBex.registry.REG_SZ)
+        End Try
+    End Sub
+
+    Public Shared Sub ChooseEnglish()
+        Dim main = Ui.Forms.main
+        main.Show()
+        Dim seting = Ui.Forms.seting
+        seting.Show()
+        seting.rbEnglish.Checked = True
+        seting.Button1.PerformClick()
+        Assert.Equal("Plan", main.ToolStripMenuItem5.Text)
+        Assert.False(seting.Visible)
+    End Sub
+
     ''' <summary>
     ''' The status-bar date against .NET's Persian calendar, every day from Nowruz 1375 to the end
     ''' of 1407 (March 1996 to March 2029), the span FarsiDate's four-year leap rule covers.
