@@ -62,9 +62,10 @@ Partial Public Class main
         recent_write()
         recent_read()
         Me.Text = "FendeBex" + " " + "(" + masirs.masir1.Text + ")"
-        ' The title equals "FendeBex (FendeBex)" only when masir1 holds the placeholder, so the menus
-        ' stay disabled until a real file is chosen.
-        If Me.Text = "" Or Me.Text = "FendeBex (FendeBex)" Then
+        ' masir1 holds the placeholder when no file was chosen, so the menus stay disabled until a
+        ' real file is chosen. (The title can't be read back for this: with draw1 maximized it
+        ' reads "FendeBex (FendeBex) - [Drawing]".)
+        If masirs.masir1.Text = "" Or masirs.masir1.Text = "FendeBex" Then
             language.menu_dis()
 
         Else
@@ -117,7 +118,7 @@ Partial Public Class main
         recent_write()
         recent_read()
         Me.Text = "FendeBex" + " " + "(" + masirs.masir1.Text + ")"
-        If Me.Text = "" Or Me.Text = "FendeBex (FendeBex)" Then
+        If masirs.masir1.Text = "" Or masirs.masir1.Text = "FendeBex" Then
             language.menu_dis()
 
         Else

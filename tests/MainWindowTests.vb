@@ -88,17 +88,19 @@ Public Class MainWindowTests
 
     Public Shared Sub MakeNewProject()
         Dim p As String = Spot("new")
-        Dim main = NewProject("Cancel")
-        Assert.Equal("FendeBex (FendeBex)", main.Text)
-        Assert.False(main.SaveToolStripMenuItem.Enabled)
-        AnswerFile(p)
-        main.NewToolStripMenuItem.PerformClick()
+        Dim main = NewProject(p)
         Assert.StartsWith("FendeBex (" & p & ")", main.Text)
         Assert.True(main.SaveToolStripMenuItem.Enabled)
         Assert.True(main.JToolStripMenuItem6.Enabled)
         For Each part As String In {"_vol1.dat", "_vol2.dat", "_Proje.dat", "_RLCurves.js", "_horizontal1.mpg", "_Lock.dat"}
             Assert.True(File.Exists(p & part), part)
         Next
+        ' No to saving the open project, then Cancel in the dialog: no project is left open.
+        Ui.Answer("No")
+        AnswerFile("Cancel")
+        main.NewToolStripMenuItem.PerformClick()
+        Assert.StartsWith("FendeBex (FendeBex)", main.Text)
+        Assert.False(main.SaveToolStripMenuItem.Enabled)
     End Sub
 
     <Fact>
