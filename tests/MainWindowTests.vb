@@ -104,13 +104,13 @@ Public Class MainWindowTests
     End Sub
 
     <Fact>
-    Public Sub SavedStationSurvivesExitAndCommandLineOpen()
+    Public Sub SavedStationSurvivesExitAndReopen()
         Dim p As String = Fresh("save")
         RunToEnd("MainWindowTests.SaveThenExitNo")
         Assert.Contains("S1", Packed(p))
         Assert.DoesNotContain("S2", Packed(p))
         Assert.False(File.Exists(p & "_vol1.dat"))
-        Child.Run("MainWindowTests.ReopenFromCommandLine", p)
+        Child.Run("MainWindowTests.Reopen", p)
     End Sub
 
     Public Shared Sub SaveThenExitNo()
@@ -123,12 +123,18 @@ Public Class MainWindowTests
         main.Close()
     End Sub
 
-    Public Shared Sub ReopenFromCommandLine()
+    Public Shared Sub Reopen()
         Dim p As String = Spot("save")
         Dim main = Ui.Forms.main
         main.Show()
         Assert.StartsWith("FendeBex (" & p & ")", main.Text)
         Assert.True(main.SaveToolStripMenuItem.Enabled)
+        Assert.Equal({"S1", "1250", "100.5", "98.25"}, Fields(p & "_vol1.dat"))
+        ' File > Open of the same project, after No to saving it.
+        Ui.Answer("No")
+        AnswerFile(p)
+        main.OpenToolStripMenuItem.PerformClick()
+        Assert.StartsWith("FendeBex (" & p & ")", main.Text)
         Assert.Equal({"S1", "1250", "100.5", "98.25"}, Fields(p & "_vol1.dat"))
     End Sub
 
