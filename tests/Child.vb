@@ -24,9 +24,9 @@ Public Module Child
         psi.EnvironmentVariables("FENDEBEX_CHILD") = body
         Using p As Process = Process.Start(psi)
             Dim err = p.StandardError.ReadToEndAsync()
-            Dim out As String = p.StandardOutput.ReadToEnd()
+            Dim out = p.StandardOutput.ReadToEndAsync()
             If Not p.WaitForExit(180000) Then p.Kill()
-            Return out & err.Result
+            Return out.Result & err.Result
         End Using
     End Function
 

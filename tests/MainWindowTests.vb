@@ -19,30 +19,11 @@ Public Class MainWindowTests
         Return Spot(name)
     End Function
 
-    ''' <summary>
-    ''' Answers the next file dialog with a path, or "Cancel". (Ui.Answer looks for a form type named
-    ''' FileDialogForm with a FileDialog field; Mono 6.8's is CommonDialog+DialogForm, whose owner
-    ''' field is typed CommonDialog.)
-    ''' </summary>
-    Private Shared Sub AnswerFile(ByVal reply As String)
-        Dim flags = Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance
-        Dim t As New Timer With {.Interval = 50}
-        AddHandler t.Tick, Sub()
-                               Dim f = Application.OpenForms.Cast(Of Form)().FirstOrDefault(Function(x) x.Visible AndAlso x.GetType().Name = "DialogForm")
-                               If f Is Nothing Then Return
-                               t.Stop()
-                               Dim owner = f.GetType().GetField("owner", flags).GetValue(f)
-                               If reply <> "Cancel" Then CType(GetType(FileDialog).GetField("fileNameComboBox", flags).GetValue(owner), Control).Text = reply
-                               CType(GetType(FileDialog).GetField(If(reply = "Cancel", "cancelButton", "openSaveButton"), flags).GetValue(owner), Button).PerformClick()
-                           End Sub
-        t.Start()
-    End Sub
-
     ''' <summary>Shows main and makes a new project at p with File > New.</summary>
     Private Shared Function NewProject(ByVal p As String) As FendeBex.main
         Dim main = Ui.Forms.main
         main.Show()
-        AnswerFile(p)
+        Ui.Answer(p)
         main.NewToolStripMenuItem.PerformClick()
         Return main
     End Function
@@ -97,7 +78,7 @@ Public Class MainWindowTests
         Next
         ' No to saving the open project, then Cancel in the dialog: no project is left open.
         Ui.Answer("No")
-        AnswerFile("Cancel")
+        Ui.Answer("Cancel")
         main.NewToolStripMenuItem.PerformClick()
         Assert.StartsWith("FendeBex (FendeBex)", main.Text)
         Assert.False(main.SaveToolStripMenuItem.Enabled)
@@ -132,7 +113,7 @@ Public Class MainWindowTests
         Assert.Equal({"S1", "1250", "100.5", "98.25"}, Fields(p & "_vol1.dat"))
         ' File > Open of the same project, after No to saving it.
         Ui.Answer("No")
-        AnswerFile(p)
+        Ui.Answer(p)
         main.OpenToolStripMenuItem.PerformClick()
         Assert.StartsWith("FendeBex (" & p & ")", main.Text)
         Assert.Equal({"S1", "1250", "100.5", "98.25"}, Fields(p & "_vol1.dat"))

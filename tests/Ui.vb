@@ -94,7 +94,7 @@ Public Module Ui
                 f.DialogResult = DialogResult.Cancel
                 f.Close()
                 Return
-            ElseIf kind = "FileDialogForm" Then
+            ElseIf kind = "DialogForm" Then
                 Dim reply As String = If(answers.Count > 0, answers.Dequeue(), "Cancel")
                 AnswerFileDialog(f, reply)
                 Return
@@ -110,19 +110,9 @@ Public Module Ui
 
     Private Sub AnswerFileDialog(ByVal f As Form, ByVal reply As String)
         Dim flags = Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance
-        Dim owner As Object = Nothing
-        For Each fi In f.GetType().GetFields(flags)
-            If GetType(FileDialog).IsAssignableFrom(fi.FieldType) Then owner = fi.GetValue(f)
-        Next
-        If reply = "Cancel" OrElse owner Is Nothing Then
-            f.DialogResult = DialogResult.Cancel
-            f.Close()
-            Return
-        End If
-        Dim combo = owner.GetType().GetField("fileNameComboBox", flags).GetValue(owner)
-        CType(combo, Control).Text = reply
-        Dim ok = CType(owner.GetType().GetField("openSaveButton", flags).GetValue(owner), Button)
-        ok.PerformClick()
+        Dim owner As Object = f.GetType().GetField("owner", flags).GetValue(f)
+        If reply <> "Cancel" Then CType(GetType(FileDialog).GetField("fileNameComboBox", flags).GetValue(owner), Control).Text = reply
+        CType(GetType(FileDialog).GetField(If(reply = "Cancel", "cancelButton", "openSaveButton"), flags).GetValue(owner), Button).PerformClick()
     End Sub
 
     Private Iterator Function AllControls(ByVal parent As Control) As IEnumerable(Of Control)
