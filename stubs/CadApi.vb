@@ -637,7 +637,8 @@ Friend NotInheritable Class CadDrawing
         Dim lines = File.ReadAllLines(path)
         Dim pairs As New List(Of KeyValuePair(Of Integer, String))
         For i = 0 To lines.Length - 2 Step 2
-            pairs.Add(New KeyValuePair(Of Integer, String)(CInt(lines(i).Trim()), lines(i + 1).Trim()))
+            Dim code = CInt(lines(i).Trim())
+            pairs.Add(New KeyValuePair(Of Integer, String)(code, If(code = 1, lines(i + 1), lines(i + 1).Trim())))
         Next
         Dim section = "", poly As CadEntity = Nothing, k = 0
         While k < pairs.Count
@@ -803,6 +804,11 @@ Friend NotInheritable Class CadView
             Next
             If menu.Items.Count > 0 Then menu.Show(Me, e.Location)
         End If
+    End Sub
+
+    Protected Overrides Sub Dispose(ByVal disposing As Boolean)
+        Dwg.Views.Remove(Me)
+        MyBase.Dispose(disposing)
     End Sub
 
     Private Sub EndCommand()
