@@ -5,7 +5,9 @@ Partial Public Class main
         ' Any error while opening the help file jumps to 554, which shows the wait form instead.
         ' On success, 555 skips it.
         On Error GoTo 554
-
+        ' Help.ShowHelp raises no error for a missing file (Mono's does nothing at all), so that
+        ' case is sent to 554 here.
+        If Not System.IO.File.Exists("Help.chm") Then GoTo 554
         Help.ShowHelp(Me, "Help.chm", HelpNavigator.Topic)
         GoTo 555
 554:
@@ -122,8 +124,10 @@ y:
         Else
             MsgBox("فایل مورد نظر یافت نشد ", 16, "خطا")
         End If
-        ' Resetting to the placeholder makes the check at 7 return without loading anything.
+        ' Resetting to the placeholder makes the check at 7 return without loading anything, and
+        ' the project menus are turned off as for no project.
         masirs.masir1.Text = "FendeBex"
+        Call menu_dis()
 5:
 
 7:
@@ -204,6 +208,7 @@ y:
             MsgBox("فایل مورد نظر یافت نشد ", 16, "خطا")
         End If
         masirs.masir1.Text = "FendeBex"
+        Call menu_dis()
 5:
 
 
@@ -283,6 +288,7 @@ y:
             MsgBox("فایل مورد نظر یافت نشد ", 16, "خطا")
         End If
         masirs.masir1.Text = "FendeBex"
+        Call menu_dis()
 5:
 7:
         If masirs.masir1.Text = "" Or masirs.masir1.Text = "FendeBex" Then
@@ -361,6 +367,7 @@ y:
             MsgBox("فایل مورد نظر یافت نشد ", 16, "خطا")
         End If
         masirs.masir1.Text = "FendeBex"
+        Call menu_dis()
 5:
 7:
         If masirs.masir1.Text = "" Or masirs.masir1.Text = "FendeBex" Then
