@@ -4,13 +4,19 @@
 ''' </summary>
 Public Class EarthworkSlipTests
 
-    ''' <summary>Shows main, then makes a project of the given (suffix, text) part files.</summary>
+    ''' <summary>
+    ''' Shows main, then makes a project of the given (suffix, text) part files over empty ones and
+    ''' section type T (no berm, no slope range).
+    ''' </summary>
     Private Shared Function NewProject(ByVal ParamArray parts() As String) As String
         Ui.Forms.main.Show()
         Dim p As String = Path.Combine(Path.GetTempPath(), Path.GetRandomFileName(), "p")
         Directory.CreateDirectory(Path.GetDirectoryName(p))
-        For k As Integer = 0 To parts.Length - 1 Step 2
-            File.WriteAllText(p & parts(k), parts(k + 1))
+        Dim all = {"_vol3.dat", """T"",3.5,3.5,1.5,1.5,2,2,2,2,2,2,1,1,0.5,0.5,4,4" & vbCrLf,
+                   "_vol4.dat", """0"",""berm"",0,0,0,0,0,"""","""","""",""0"",""shib1"",0,0,0,0,0,0,"""",0" & vbCrLf,
+                   "_Berm.dat", "", "_Shib.dat", "", "_Bridg.dat", "", "_Lock.dat", "", "_HorSide.mpg", ""}.Concat(parts).ToArray()
+        For k As Integer = 0 To all.Length - 1 Step 2
+            File.WriteAllText(p & all(k), all(k + 1))
         Next
         Ui.Forms.masirs.masir1.Text = p
         Return p
@@ -22,24 +28,6 @@ Public Class EarthworkSlipTests
         Do While f.Count < 200 : f.Add("") : Loop
         Return """" & name & """,""" & type & ""","""","""","""",0," & String.Join(",", f.Select(Function(s) """" & s & """")) & vbCrLf
     End Function
-
-    ''' <summary>
-    ''' Answers the next file dialog with a path (Ui.Answer looks for "FileDialogForm"; Mono here
-    ''' shows a CommonDialog+DialogForm whose owner field is typed CommonDialog).
-    ''' </summary>
-    Private Shared Sub AnswerFile(ByVal file As String)
-        Dim tm As New System.Windows.Forms.Timer With {.Interval = 50}
-        AddHandler tm.Tick, Sub()
-                                Dim fl = Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance
-                                For Each fo In Application.OpenForms.Cast(Of Form)().Where(Function(x) x.Modal AndAlso x.GetType().Name = "DialogForm").ToList()
-                                    tm.Stop()
-                                    Dim owner = fo.GetType().GetField("owner", fl).GetValue(fo)
-                                    CType(GetType(FileDialog).GetField("fileNameComboBox", fl).GetValue(owner), Control).Text = file
-                                    CType(GetType(FileDialog).GetField("openSaveButton", fl).GetValue(owner), Button).PerformClick()
-                                Next
-                            End Sub
-        tm.Start()
-    End Sub
 
     ''' <summary>All fields of a part file, in order.</summary>
     Private Shared Function Fields(ByVal file As String) As List(Of String)
@@ -83,7 +71,7 @@ Public Class EarthworkSlipTests
         Dim p = NewProject("_vol1.dat", """S1"",0,0,0" & vbCrLf & """S2"",20,0,0" & vbCrLf, ".txt", "S1,4,101,5,102" & vbCrLf & "S2,3,99,6,98" & vbCrLf)
         Dim f = Ui.Forms.elevimport
         f.Show()
-        AnswerFile(p & ".txt")
+        Ui.Answer(p & ".txt")
         f.Button5.PerformClick()
         f.Button3.PerformClick()
         Ui.Answer("Yes")
@@ -133,7 +121,7 @@ Public Class EarthworkSlipTests
 
     Public Shared Sub GradeBreak()
         NewProject("_vol1.dat", """S1"",0,100,0" & vbCrLf & """S2"",100,100,0" & vbCrLf & """S3"",200,100,0" & vbCrLf,
-                   "_Proje.dat", "0,100,0" & vbCrLf & "100,102,0" & vbCrLf & "200,101,0" & vbCrLf, "_Lock.dat", "", "_Bridg.dat", "", "_HorSide.mpg", "")
+                   "_Proje.dat", "0,100,0" & vbCrLf & "100,102,0" & vbCrLf & "200,101,0" & vbCrLf)
         FendeBex.Mvolume.drawproject1()
         Dim line = Drawn().Single(Function(e) e.Kind = "POLYLINE" AndAlso e.Width = 0.4)
         Assert.Equal({1000.0, 1020.0, 1015.0, 1010.0}, {0, 50, 75, 100}.Select(Function(k) Math.Round(line.Y(k), 3)))
@@ -214,13 +202,11 @@ Public Class EarthworkSlipTests
 
     ' ---- volume run (8, 9) ----
 
-    ''' <summary>Three stations 20 m apart, section type T, ground 100 and project 101 at the centre.</summary>
-    Private Shared Function VolumeProject(ByVal vol2 As String, ByVal bridg As String) As String
-        Dim t = """T"",3.5,3.5,1.5,1.5,2,2,2,2,2,2,1,1,0.5,0.5,4,4" & vbCrLf
-        Dim v4 = """0"",""berm"",0,0,0,0,0,"""","""","""",""0"",""shib1"",0,0,0,0,0,0,"""",0" & vbCrLf
-        Return NewProject("_vol1.dat", """S1"",0,100,101" & vbCrLf & """S2"",20,100,101" & vbCrLf & """S3"",40,100,101" & vbCrLf,
-                          "_vol2.dat", vol2, "_vol3.dat", t, "_vol4.dat", v4, "_Berm.dat", "", "_Shib.dat", "", "_Bridg.dat", bridg)
-    End Function
+    ''' <summary>Three stations 20 m apart, ground 100 and project 101 at the centre.</summary>
+    Private Shared Sub VolumeProject(ByVal vol2 As String, ByVal bridg As String)
+        NewProject("_vol1.dat", """S1"",0,100,101" & vbCrLf & """S2"",20,100,101" & vbCrLf & """S3"",40,100,101" & vbCrLf,
+                   "_vol2.dat", vol2, "_Bridg.dat", bridg)
+    End Sub
 
     Private Shared ReadOnly Flat As String() = {"20", "100", "20", "100"}
 
