@@ -1,6 +1,6 @@
 ''' <summary>
 ''' Slips on the station, section and volume jobs (issue 9). Each body runs in a child process,
-''' because the forms show main, on a small project in a temp folder.
+''' because the forms show main, on a small project in one temp folder, emptied each time.
 ''' </summary>
 Public Class EarthworkSlipTests
 
@@ -10,7 +10,8 @@ Public Class EarthworkSlipTests
     ''' </summary>
     Private Shared Function NewProject(ByVal ParamArray parts() As String) As String
         Ui.Forms.main.Show()
-        Dim p As String = Path.Combine(Path.GetTempPath(), Path.GetRandomFileName(), "p")
+        Dim p As String = Path.Combine(Path.GetTempPath(), "fendebex-slips", "p")
+        If Directory.Exists(Path.GetDirectoryName(p)) Then Directory.Delete(Path.GetDirectoryName(p), True)
         Directory.CreateDirectory(Path.GetDirectoryName(p))
         Dim all = {"_vol3.dat", """T"",3.5,3.5,1.5,1.5,2,2,2,2,2,2,1,1,0.5,0.5,4,4" & vbCrLf,
                    "_vol4.dat", """0"",""berm"",0,0,0,0,0,"""","""","""",""0"",""shib1"",0,0,0,0,0,0,"""",0" & vbCrLf,
