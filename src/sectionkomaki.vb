@@ -87,27 +87,26 @@ Public Class sectionkomaki
                 ' i is reused as a row counter. This only works because the loop exits straight
                 ' after the match.
                 i = 1
-                ' Each column takes every fourth value, 49 in all (1, 5, …, 193), so B(197) to
-                ' B(200) are never shown and DG1 rows 49 and 50 stay empty.
-                For j = 1 To 196 Step 4
+                ' Each column takes every fourth value, 50 in all (1, 5, …, 197).
+                For j = 1 To 200 Step 4
                     DG1.Rows(i - 1).Cells(0).Value = B(j)
                     i = i + 1
                 Next
 
                 i = 1
-                For j = 2 To 196 Step 4
+                For j = 2 To 200 Step 4
                     DG1.Rows(i - 1).Cells(1).Value = B(j)
                     i = i + 1
                 Next
 
                 i = 1
-                For j = 3 To 196 Step 4
+                For j = 3 To 200 Step 4
                     DG1.Rows(i - 1).Cells(2).Value = B(j)
                     i = i + 1
                 Next
 
                 i = 1
-                For j = 4 To 196 Step 4
+                For j = 4 To 200 Step 4
                     DG1.Rows(i - 1).Cells(3).Value = B(j)
                     i = i + 1
                 Next

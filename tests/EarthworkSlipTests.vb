@@ -159,7 +159,8 @@ Public Class EarthworkSlipTests
         Assert.Equal({"S1", "4", "111", "S2", "3", "91"}, {v(0), v(6), v(7), v(206), v(212), v(213)})
     End Sub
 
-    ' 6. All 50 stored rows come back, so none is left over from the previous station.
+    ' 6. All 50 stored rows come back (in section and in the volume run's sectionkomaki), so none
+    ' is left over from the previous station.
     <Fact>
     Public Sub SectionGridShowsAllFiftyRows()
         Child.Run("EarthworkSlipTests.SectionFiftyRows")
@@ -173,6 +174,11 @@ Public Class EarthworkSlipTests
         Assert.Equal("50", s.DG1.Rows(49).Cells(0).Value)
         s.comboname.SelectedIndex = 1
         Assert.Equal("", s.DG1.Rows(49).Cells(0).Value)
+        ' The volume run reads the stations back the same way.
+        Dim k = Ui.Forms.sectionkomaki
+        k.Show()
+        k.comboname.SelectedIndex = 0
+        Assert.Equal("50", k.DG1.Rows(49).Cells(0).Value)
     End Sub
 
     ' 7. A one-station project: OK saves the edits, and Draw All Sections draws it.
