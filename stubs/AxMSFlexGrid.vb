@@ -2,7 +2,6 @@
 ' COM control and can't be had here. A plain grid control with the members the program calls:
 ' cells addressed through Row/Col/Text, fixed header rows and columns, AddItem, Clear, and the
 ' ClickEvent/MouseDownEvent events raised by a click on a cell.
-Option Strict On
 Namespace Global.AxMSFlexGridLib
 
     Public Class DMSFlexGridEvents_MouseDownEvent

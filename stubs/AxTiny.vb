@@ -1,6 +1,5 @@
 ' Stand-in for the Tiny hardware licence key (the Tiny.ocx ActiveX, AxTINYLib.AxTiny) and its
 ' TINYMODULE error codes. No key can be had here: it always answers that no key is present.
-Option Strict On
 Namespace Global.AxTINYLib
 
     Public Class AxTiny

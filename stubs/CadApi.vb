@@ -1,5 +1,5 @@
-' Stand-in for the CAD drawing engine DLL (the CadApi / CadApi2 functions of a VeCAD-style
-' engine) that draw1, draw2 and draw3 draw through. The DLL can't be had here, so this is a plain
+' Stand-in for the CAD drawing engine DLL (the CadApi / CadApi2 functions of the engine)
+' that draw1, draw2 and draw3 draw through. The DLL can't be had here, so this is a plain
 ' in-memory stand-in: drawings hold layers and entities (line, arc, circle, point, polyline, text,
 ' hatch), a child window paints them, and files are saved and read as ASCII DXF. Only the
 ' functions the program calls exist; undo, snapping, dialogs and the like are left out.

@@ -1,7 +1,6 @@
 ' Stand-in for the parts of the VB6 compatibility library (Microsoft.VisualBasic.Compatibility)
 ' that the program calls; the library is not to be had here. LabelArray keeps the labels of a
 ' VB6 control array by index; the twip conversions use 15 twips a pixel.
-Option Strict On
 Namespace Global.Microsoft.VisualBasic.Compatibility.VB6
 
     Public Class LabelArray
