@@ -4,23 +4,13 @@
 ''' </summary>
 Public Class CadTests
 
-    ''' <summary>A new project path in a fresh temp folder, set as the open project.</summary>
-    Private Shared Function NewProject() As String
-        Dim dir = Path.Combine(Path.GetTempPath(), "cad" & Guid.NewGuid().ToString("N"))
-        Directory.CreateDirectory(dir)
-        Dim p = Path.Combine(dir, "p")
-        Ui.Forms.main.Show()
-        Ui.Forms.masirs.masir1.Text = p
-        Return p
-    End Function
-
     <Fact>
     Public Sub GroundProfileIsDrawnAndSavedAsDxf()
         Child.Run("CadTests.GroundProfile")
     End Sub
 
     Public Shared Sub GroundProfile()
-        Dim p = NewProject()
+        Dim p = Ui.NewProject()
         File.WriteAllText(p & "_vol1.dat", """A"",0,100,0" & vbCrLf & """B"",20,102.5,0" & vbCrLf & """C"",40,101,0" & vbCrLf)
         ' Results > Drawing > Ground line, then Save Drawing.
         FendeBex.language.menu_ena()
@@ -54,7 +44,7 @@ Public Class CadTests
     End Sub
 
     Public Shared Sub ProjectLineByClicks()
-        NewProject()
+        Ui.NewProject()
         FendeBex.language.menu_ena()
         Dim main = Ui.Forms.main
         ' With the curve table empty, the menu starts the polyline command on layer PL_Kh.

@@ -23,9 +23,7 @@ Public Class CompoundCurveTests
 
     ''' <summary>A fresh project, the form (made before the path is set) shown on the tab with Draw Curve checked.</summary>
     Private Shared Function Open(Of T As Form)(ByVal f As T, ByVal tab As Integer) As T
-        Dim dir As String = Path.Combine(Path.GetTempPath(), Path.GetRandomFileName())
-        Directory.CreateDirectory(dir)
-        Ui.Forms.masirs.masir1.Text = Path.Combine(dir, "p")
+        Ui.NewProject()
         f.Show()
         Dim o As Object = f
         o.SSTab1.SelectedIndex = tab
@@ -59,7 +57,7 @@ Public Class CompoundCurveTests
     End Function
 
     Private Shared Function Drawn() As List(Of FendeBex.CadEntity)
-        Return FendeBex.CadDrawing.Find(Of FendeBex.CadDrawing)(Ui.Forms.draw2.hDwg).Entities
+        Return Ui.Entities(Ui.Forms.draw2.hDwg)
     End Function
 
     Private Shared Sub At(ByVal p() As Double, ByVal q() As Double)

@@ -7,15 +7,6 @@ Imports System.Reflection
 ''' </summary>
 Public Class CurveTests
 
-    ''' <summary>Shows main (its Load resets masir1), then opens a project in a fresh temp folder.</summary>
-    Private Shared Function NewProject() As String
-        Ui.Forms.main.Show()
-        Dim dir As String = Path.Combine(Path.GetTempPath(), Path.GetRandomFileName())
-        Directory.CreateDirectory(dir)
-        Ui.Forms.masirs.masir1.Text = Path.Combine(dir, "p")
-        Return Ui.Forms.masirs.masir1.Text
-    End Function
-
     ''' <summary>"Label=  value" list lines by label.</summary>
     Private Shared Function Values(ByVal items As IEnumerable) As Dictionary(Of String, String)
         Dim d As New Dictionary(Of String, String)
@@ -56,7 +47,7 @@ Public Class CurveTests
     End Sub
 
     Public Shared Sub Form2RadiusGoesToForm3Body()
-        NewProject()
+        Ui.NewProject()
         Dim f2 = Ui.Forms.Form2
         f2.Show()
         f2.txt1.Text = "80"
@@ -77,7 +68,7 @@ Public Class CurveTests
     End Sub
 
     Public Shared Sub Form3JobBody()
-        Dim file As String = NewProject() & "_SCCurves.js"
+        Dim file As String = Ui.NewProject() & "_SCCurves.js"
         Dim f = Ui.Forms.Form3
         f.Show()
         f.chk1.Checked = True
@@ -108,7 +99,7 @@ Public Class CurveTests
     End Sub
 
     Public Shared Sub Form3ResultsBody()
-        NewProject()
+        Ui.NewProject()
         Dim f = Ui.Forms.Form3
         f.Show()
         f.chdraw.Checked = True
@@ -132,7 +123,7 @@ Public Class CurveTests
     End Sub
 
     Public Shared Sub Form3AllBody()
-        NewProject()
+        Ui.NewProject()
         Dim f = Ui.Forms.Form3
         f.Show()
         For Each c In {({"a", "100", "60"}), ({"b", "250", "30"})}
@@ -169,7 +160,7 @@ Public Class CurveTests
     End Function
 
     Public Shared Sub Form7JobBody()
-        Dim file As String = NewProject() & "_RLCurves.js"
+        Dim file As String = Ui.NewProject() & "_RLCurves.js"
         Dim f = Form7With("s1")
         f.Command1.PerformClick()
         Dim v = Values(f.List1.Items)
@@ -197,7 +188,7 @@ Public Class CurveTests
     End Sub
 
     Public Shared Sub Form7RefusesBody()
-        NewProject()
+        Ui.NewProject()
         Dim f = Form7With("s1")
         f.txt3.Text = ""
         f.Command1.PerformClick()
@@ -212,7 +203,7 @@ Public Class CurveTests
     End Sub
 
     Public Shared Sub Form7ResultsBody()
-        NewProject()
+        Ui.NewProject()
         Dim f = Form7With("s1")
         f.Command1.PerformClick()
         f.Command12.PerformClick()
@@ -231,7 +222,7 @@ Public Class CurveTests
     End Sub
 
     Public Shared Sub Form7AllBody()
-        NewProject()
+        Ui.NewProject()
         Dim f = Form7With("s1")
         f.Command11.PerformClick()
         Form7With("s2").Command11.PerformClick()
@@ -266,7 +257,7 @@ Public Class CurveTests
     End Sub
 
     Public Shared Sub Form8JobBody()
-        Dim file As String = NewProject() & "_SpiralCurves.js"
+        Dim file As String = Ui.NewProject() & "_SpiralCurves.js"
         Dim f = Form8With("s1")
         f.Button2.PerformClick()
         Dim v = Values(f.List1.Items)
@@ -295,7 +286,7 @@ Public Class CurveTests
     End Sub
 
     Public Shared Sub Form8AllBody()
-        NewProject()
+        Ui.NewProject()
         Dim f = Form8With("s1")
         f.Command11.PerformClick()
         f.Command66.PerformClick()
@@ -329,10 +320,6 @@ Public Class CurveTests
 
     ' ---- drawings ----
 
-    Private Shared Function Drawn(ByVal hDwg As Integer) As List(Of FendeBex.CadEntity)
-        Return FendeBex.CadDrawing.Find(Of FendeBex.CadDrawing)(hDwg).Entities
-    End Function
-
     Private Shared Function Kinds(ByVal es As IEnumerable(Of FendeBex.CadEntity)) As String
         Return String.Join(",", es.Select(Function(e) e.Kind).OrderBy(Function(k) k))
     End Function
@@ -353,14 +340,14 @@ Public Class CurveTests
     End Sub
 
     Public Shared Sub Form3DrawBody()
-        NewProject()
+        Ui.NewProject()
         Dim f = Ui.Forms.Form3
         f.Show()
         f.chdraw.Checked = True
         f.txt1.Text = "100"
         f.txt2.Text = "60"
         f.cmd2.PerformClick()
-        Dim es = Drawn(Ui.Forms.draw2.hDwg)
+        Dim es = Ui.Entities(Ui.Forms.draw2.hDwg)
         Assert.Equal("ARC,LINE,LINE,LINE,LINE", Kinds(es))
         ' Tangent points at T = 57.735 from the PI, 30° below the x axis; centre R/cos30° below the PI.
         At(0, 0, es(0), 0)
@@ -379,11 +366,11 @@ Public Class CurveTests
     End Sub
 
     Public Shared Sub Form7DrawBody()
-        NewProject()
+        Ui.NewProject()
         Dim f = Form7With("s1")
         f.chdraw.Checked = True
         f.Command1.PerformClick()
-        Dim es = Drawn(Ui.Forms.draw2.hDwg)
+        Dim es = Ui.Entities(Ui.Forms.draw2.hDwg)
         Assert.Equal("ARC,ARC,ARC,LINE,LINE,LINE,LINE", Kinds(es))
         Dim lines = es.Where(Function(e) e.Kind = "LINE").ToList()
         Dim arcs = es.Where(Function(e) e.Kind = "ARC").OrderBy(Function(e) e.X(0)).ToList()
@@ -410,11 +397,11 @@ Public Class CurveTests
     End Sub
 
     Public Shared Sub Form8DrawBody()
-        NewProject()
+        Ui.NewProject()
         Dim f = Form8With("s1")
         f.chdraw.Checked = True
         f.Button2.PerformClick()
-        Dim es = Drawn(Ui.Forms.draw2.hDwg)
+        Dim es = Ui.Entities(Ui.Forms.draw2.hDwg)
         Assert.Equal("ARC,LINE,LINE,LINE,LINE,POLYLINE,POLYLINE", Kinds(es))
         Dim tangents = es.Take(2).ToList()
         Dim spirals = es.Where(Function(e) e.Kind = "POLYLINE").ToList()
@@ -435,13 +422,13 @@ Public Class CurveTests
     End Function
 
     Public Shared Sub AlignmentBody()
-        Dim p As String = NewProject()
+        Dim p As String = Ui.NewProject()
         ' Start, a simple curve turning 60° (R 100), a serpentine turning 120° (R 50, R2 30, m 20), end.
         IO.File.WriteAllLines(p & "_horizontal1.mpg", {Vertex("P1", "0", "0"), Vertex("P2", "300", "0", "C1", "100", "60"),
             Vertex("P3", "500", "346.41", "C4", "50", "120", "", "", "", "", "", "30", "20"), Vertex("P4", "200", "346.41")})
         FendeBex.language.menu_ena()
         Ui.Forms.main.JToolStripMenuItem8.PerformClick()
-        Dim es = Drawn(Ui.Forms.draw1.hDwg)
+        Dim es = Ui.Entities(Ui.Forms.draw1.hDwg)
         Assert.Equal(5 + 7 + 1, es.Count)
         ' Each curve's tangents run from its vertex along the alignment, T = 57.735 and 76.811.
         Dim ends = es.Where(Function(e) e.Kind = "LINE" AndAlso e.Color = 5).ToList()

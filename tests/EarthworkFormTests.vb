@@ -7,14 +7,10 @@ Public Class EarthworkFormTests
     ''' <summary>
     ''' Makes a project of three stations 20 m apart: S1 in fill, S2 in cut, S3 across the ground,
     ''' with two ground points a side and section type typ ("" = none; type T1 is then not in
-    ''' _vol3.dat either). Sets masirs.masir1 to it and gives its path.
+    ''' _vol3.dat either). Opens it and gives its path.
     ''' </summary>
     Private Shared Function NewProject(Optional ByVal typ As String = "T1") As String
-        ' One folder, emptied each time, so runs leave at most the last project behind.
-        Dim d As String = Path.Combine(Path.GetTempPath(), "fbx-earthwork")
-        If Directory.Exists(d) Then Directory.Delete(d, True)
-        Directory.CreateDirectory(d)
-        Dim p As String = Path.Combine(d, "p.kam")
+        Dim p As String = Ui.NewProject()
         File.WriteAllLines(p & "_vol1.dat", {"""S1"",0,100,102", """S2"",20,100,98", """S3"",40,100.2,100"})
         ' Height mode then the points: S3 gives its elevations over the centre ground (mode 2).
         Dim g() As String = {"0,5,99.8,5,99.8,30,99.3,30,99.3", "0,5,100.1,5,100.1,30,100.6,30,100.6", "2,5,0.3,5,-0.5,30,2.8,30,-3"}
@@ -24,14 +20,7 @@ Public Class EarthworkFormTests
         For Each s As String In {"_Berm.dat", "_Shib.dat", "_Bridg.dat", "_Proje.dat", "_Lock.dat", "_HorSide.mpg"}
             File.WriteAllText(p & s, "")
         Next
-        ' main's Load takes the command line as the project path, so it runs first.
-        Ui.Forms.main.Show()
-        Ui.Forms.masirs.masir1.Text = p
         Return p
-    End Function
-
-    Private Shared Function Entities(ByVal hDwg As Integer) As List(Of FendeBex.CadEntity)
-        Return FendeBex.CadDrawing.Find(Of FendeBex.CadDrawing)(hDwg).Entities
     End Function
 
     <Fact>
@@ -75,7 +64,7 @@ Public Class EarthworkFormTests
         ' design line through the station levels.
         FendeBex.language.menu_ena()
         Ui.Forms.main.JToolStripMenuItem10.PerformClick()
-        Dim e = Entities(Ui.Forms.draw1.hDwg)
+        Dim e = Ui.Entities(Ui.Forms.draw1.hDwg)
         Dim pl = e.Single(Function(x) x.Kind = "POLYLINE" And x.Color = 5)
         Assert.Equal({20.0, 100, 200}, pl.X)
         Assert.Equal({1004.0, 1020, 1000}, pl.Y)
@@ -178,7 +167,7 @@ Public Class EarthworkFormTests
         sec.Show()
         ' S1 in fill: the ground each side, the template from the centre out to both catch points
         ' (four edges a side) and a fill hatch a side with the areas of the section.
-        Dim e = Entities(d3.hDwg)
+        Dim e = Ui.Entities(d3.hDwg)
         Assert.Equal(2, e.Where(Function(x) x.Kind = "POLYLINE" And x.Color = 3).Count())
         Dim lines = e.Where(Function(x) x.Kind = "LINE" And x.Color = 2).ToList()
         Assert.Equal(8, lines.Count)
@@ -195,11 +184,11 @@ Public Class EarthworkFormTests
         ' S3: cut on the left; on the right cut up to where the ground crosses the platform,
         ' fill beyond.
         sec.comboname.SelectedIndex = 2
-        Assert.Equal({31, 31, 61}, Entities(d3.hDwg).Where(Function(x) x.Kind = "HATCH").Select(Function(h) h.Color))
+        Assert.Equal({31, 31, 61}, Ui.Entities(d3.hDwg).Where(Function(x) x.Kind = "HATCH").Select(Function(h) h.Color))
         ' Without Colorful Drawing there are no hatches, the rest stays.
         d3.ToolColor.Checked = False
         sec.comboname.SelectedIndex = 1
-        e = Entities(d3.hDwg)
+        e = Ui.Entities(d3.hDwg)
         Assert.Empty(e.Where(Function(x) x.Kind = "HATCH"))
         Assert.Equal(2, e.Where(Function(x) x.Kind = "POLYLINE" And x.Color = 3).Count())
         Assert.NotEmpty(e.Where(Function(x) x.Kind = "LINE" And x.Color = 2))
@@ -216,7 +205,7 @@ Public Class EarthworkFormTests
         sp.Show()
         sp.Button1.PerformClick()
         ' One page of one section across for each station (rbh, combon "1"): 58 apart, level.
-        Dim names = Entities(Ui.Forms.draw1.hDwg).Where(Function(x) x.Kind = "TEXT" AndAlso x.Text.StartsWith("Section Name: ")).ToList()
+        Dim names = Ui.Entities(Ui.Forms.draw1.hDwg).Where(Function(x) x.Kind = "TEXT" AndAlso x.Text.StartsWith("Section Name: ")).ToList()
         Assert.Equal({"Section Name: S1", "Section Name: S2", "Section Name: S3"}, names.Select(Function(x) x.Text))
         Assert.Equal({0.0, 58, 116}, names.Select(Function(x) Math.Round(x.X(0) - names(0).X(0), 3)))
         Assert.Single(names.Select(Function(x) Math.Round(x.Y(0), 3)).Distinct())

@@ -9,17 +9,13 @@ Public Class EarthworkSlipTests
     ''' section type T (no berm, no slope range).
     ''' </summary>
     Private Shared Function NewProject(ByVal ParamArray parts() As String) As String
-        Ui.Forms.main.Show()
-        Dim p As String = Path.Combine(Path.GetTempPath(), "fendebex-slips", "p")
-        If Directory.Exists(Path.GetDirectoryName(p)) Then Directory.Delete(Path.GetDirectoryName(p), True)
-        Directory.CreateDirectory(Path.GetDirectoryName(p))
+        Dim p As String = Ui.NewProject()
         Dim all = {"_vol3.dat", """T"",3.5,3.5,1.5,1.5,2,2,2,2,2,2,1,1,0.5,0.5,4,4" & vbCrLf,
                    "_vol4.dat", """0"",""berm"",0,0,0,0,0,"""","""","""",""0"",""shib1"",0,0,0,0,0,0,"""",0" & vbCrLf,
                    "_Berm.dat", "", "_Shib.dat", "", "_Bridg.dat", "", "_Lock.dat", "", "_HorSide.mpg", ""}.Concat(parts).ToArray()
         For k As Integer = 0 To all.Length - 1 Step 2
             File.WriteAllText(p & all(k), all(k + 1))
         Next
-        Ui.Forms.masirs.masir1.Text = p
         Return p
     End Function
 
@@ -28,18 +24,6 @@ Public Class EarthworkSlipTests
         Dim f As New List(Of String)(v)
         Do While f.Count < 200 : f.Add("") : Loop
         Return """" & name & """,""" & type & ""","""","""","""",0," & String.Join(",", f.Select(Function(s) """" & s & """")) & vbCrLf
-    End Function
-
-    ''' <summary>All fields of a part file, in order.</summary>
-    Private Shared Function Fields(ByVal file As String) As List(Of String)
-        Dim all As New List(Of String)
-        Using r As New FileIO.TextFieldParser(file)
-            r.SetDelimiters(",")
-            Do Until r.EndOfData
-                all.AddRange(r.ReadFields())
-            Loop
-        End Using
-        Return all
     End Function
 
     ' 1. Auto stations stop at the last one not beyond the end.
@@ -77,7 +61,7 @@ Public Class EarthworkSlipTests
         f.Button3.PerformClick()
         Ui.Answer("Yes")
         f.Button1.PerformClick()
-        Dim v = Fields(p & "_vol2.dat")
+        Dim v = Ui.Fields(p & "_vol2.dat")
         Assert.Equal({"S1", "", "", "", "", "", "4", "101", "5", "102", ""}, v.Take(11))
         Assert.Equal({"S2", "", "", "", "", "", "3", "99", "6", "98", ""}, v.Skip(206).Take(11))
     End Sub
@@ -98,7 +82,7 @@ Public Class EarthworkSlipTests
     End Sub
 
     Private Shared Function Drawn() As List(Of FendeBex.CadEntity)
-        Return FendeBex.CadDrawing.Find(Of FendeBex.CadDrawing)(Ui.Forms.draw1.hDwg).Entities
+        Return Ui.Entities(Ui.Forms.draw1.hDwg)
     End Function
 
     ' 3. The same in the Station Location row of the profile band (Mvolume.kadr_Project).
@@ -155,7 +139,7 @@ Public Class EarthworkSlipTests
         Ui.Forms.draw3.ToolStripButton2.PerformClick()
         Assert.Equal("S2", s.comboname.Text)
         s.Button1.PerformClick()
-        Dim v = Fields(p & "_vol2.dat")
+        Dim v = Ui.Fields(p & "_vol2.dat")
         Assert.Equal({"S1", "4", "111", "S2", "3", "91"}, {v(0), v(6), v(7), v(206), v(212), v(213)})
     End Sub
 
@@ -192,7 +176,7 @@ Public Class EarthworkSlipTests
         Ui.Forms.section.Show()
         Edit(0, 1, "111")
         Ui.Forms.section.Button1.PerformClick()
-        Assert.Equal("111", Fields(p & "_vol2.dat")(7))
+        Assert.Equal("111", Ui.Fields(p & "_vol2.dat")(7))
     End Sub
 
     <Fact>

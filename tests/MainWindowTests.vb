@@ -40,20 +40,6 @@ Public Class MainWindowTests
         Return File.ReadAllText(p)
     End Function
 
-    ''' <summary>The fields of a part file, read with Input as the program reads them.</summary>
-    Private Shared Function Fields(ByVal part As String) As List(Of String)
-        Dim all As New List(Of String)
-        Dim s As String = ""
-        Dim f As Integer = FreeFile()
-        FileOpen(f, part, OpenMode.Input)
-        Do While Not EOF(f)
-            Input(f, s)
-            all.Add(s)
-        Loop
-        FileClose(f)
-        Return all
-    End Function
-
     ''' <summary>Runs a child that ends through End, and checks it failed nowhere before.</summary>
     Private Shared Sub RunToEnd(ByVal body As String)
         Dim output As String = Child.Start(body)
@@ -110,13 +96,13 @@ Public Class MainWindowTests
         main.Show()
         Assert.StartsWith("FendeBex (" & p & ")", main.Text)
         Assert.True(main.SaveToolStripMenuItem.Enabled)
-        Assert.Equal({"S1", "1250", "100.5", "98.25"}, Fields(p & "_vol1.dat"))
+        Assert.Equal({"S1", "1250", "100.5", "98.25"}, Ui.Fields(p & "_vol1.dat"))
         ' File > Open of the same project, after No to saving it.
         Ui.Answer("No")
         Ui.Answer(p)
         main.OpenToolStripMenuItem.PerformClick()
         Assert.StartsWith("FendeBex (" & p & ")", main.Text)
-        Assert.Equal({"S1", "1250", "100.5", "98.25"}, Fields(p & "_vol1.dat"))
+        Assert.Equal({"S1", "1250", "100.5", "98.25"}, Ui.Fields(p & "_vol1.dat"))
     End Sub
 
     <Fact>
@@ -151,7 +137,7 @@ Public Class MainWindowTests
         Ui.Answer("Yes")
         main.recent1.PerformClick()
         Assert.Equal(p, Ui.Forms.masirs.masir1.Text)
-        Assert.Equal({"S1", "1250", "100.5", "98.25"}, Fields(p & "_vol1.dat"))
+        Assert.Equal({"S1", "1250", "100.5", "98.25"}, Ui.Fields(p & "_vol1.dat"))
         Assert.True(main.SaveToolStripMenuItem.Enabled)
         Dim f As Integer = FreeFile()
         FileOpen(f, FendeBex.My.MyProject.Application.Info.DirectoryPath & "\Recent.txt", OpenMode.Append)

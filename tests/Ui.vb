@@ -71,6 +71,38 @@ Public Module Ui
         Next
     End Sub
 
+    ''' <summary>
+    ''' Shows main (its Load takes the command line as the project path), then makes the project
+    ''' "p" in a fresh temp folder the open one and gives its path; part files are that path plus
+    ''' their suffix.
+    ''' </summary>
+    Public Function NewProject() As String
+        Forms.main.Show()
+        Dim dir As String = Path.Combine(Path.GetTempPath(), Path.GetRandomFileName())
+        Directory.CreateDirectory(dir)
+        Forms.masirs.masir1.Text = Path.Combine(dir, "p")
+        Return Forms.masirs.masir1.Text
+    End Function
+
+    ''' <summary>The fields of a part file, read with Input as the program reads them.</summary>
+    Public Function Fields(ByVal part As String) As List(Of String)
+        Dim all As New List(Of String)
+        Dim s As String = ""
+        Dim f As Integer = FreeFile()
+        FileOpen(f, part, OpenMode.Input)
+        Do While Not EOF(f)
+            Input(f, s)
+            all.Add(s)
+        Loop
+        FileClose(f)
+        Return all
+    End Function
+
+    ''' <summary>The entities of a drawing held by the CAD stand-in.</summary>
+    Friend Function Entities(ByVal hDwg As Integer) As List(Of FendeBex.CadEntity)
+        Return FendeBex.CadDrawing.Find(Of FendeBex.CadDrawing)(hDwg).Entities
+    End Function
+
     ''' <summary>Lets the forms handle their pending messages.</summary>
     Public Sub Pump()
         For k As Integer = 1 To 5
