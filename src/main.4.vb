@@ -390,9 +390,11 @@ Partial Public Class main
 
 
                 Else
-                    ' A file without the marker shows a message and leaves the sub. recent_write
-                    ' below is then skipped, so that path is never added to the recent list.
+                    ' A file without the marker shows a message and leaves the sub with no project
+                    ' open. recent_write below is then skipped, so that path is never added to the
+                    ' recent list.
                     MsgBox("این فایل متعلق به راهکار نمی باشد")
+                    masirs.masir1.Text = "FendeBex"
                     Exit Sub
                 End If
 

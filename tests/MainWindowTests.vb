@@ -41,8 +41,8 @@ Public Class MainWindowTests
     End Function
 
     ''' <summary>Runs a child that ends through End, and checks it failed nowhere before.</summary>
-    Private Shared Sub RunToEnd(ByVal body As String)
-        Dim output As String = Child.Start(body)
+    Private Shared Sub RunToEnd(ByVal body As String, Optional ByVal commandLine As String = "")
+        Dim output As String = Child.Start(body, commandLine)
         Assert.DoesNotContain("CHILD-FAIL", output)
         Assert.DoesNotContain("CHILD-OK", output)
     End Sub
@@ -121,6 +121,23 @@ Public Class MainWindowTests
         AddStation(p, "S1", 1250, 100.5, 98.25)
         Ui.Answer("Yes")
         main.Close()
+    End Sub
+
+    <Fact>
+    Public Sub FileRefusedAtStartIsLeftAsItWasOnExit()
+        Dim p As String = Fresh("refused")
+        File.WriteAllText(p, "notes, not a project" & vbCrLf)
+        RunToEnd("MainWindowTests.ExitAfterRefusedFile", p)
+        Assert.Equal("notes, not a project" & vbCrLf, Packed(p))
+        Assert.Single(Directory.GetFiles(Path.GetDirectoryName(p)))
+    End Sub
+
+    Public Shared Sub ExitAfterRefusedFile()
+        Dim main = Ui.Forms.main
+        main.Show()
+        Assert.Equal("FendeBex", Ui.Forms.masirs.masir1.Text)
+        Ui.Answer("No")
+        main.ExitToolStripMenuItem.PerformClick()
     End Sub
 
     <Fact>
