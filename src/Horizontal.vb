@@ -213,7 +213,7 @@ Public Class Horizontal
         Dim Sh As Integer
         For I = 1 To DG1.RowCount - 1
 
-            DG1.Rows(I - 1).HeaderCell.Value = I
+            DG1.Rows(I - 1).HeaderCell.Value = CStr(I)
             Sh = 1
             Sh += 2
         Next
@@ -461,6 +461,9 @@ Public Class Horizontal
                 T1 = Val(DG1.Rows(i).Cells(1).Value)
 
                 T3 = Val(DG1.Rows(i + 1).Cells(1).Value)
+                ' A next vertex of the same X lies on the +X side, as the slope nudge above puts it
+                ' (by 1, since 0.00001 is lost in a Single of a few hundred).
+                If T3 = T1 Then T3 = T1 + 1
 
                 ' Alpha_i and Alpha_l are the acute angles, 0 to 90 degrees, that the incoming and
                 ' outgoing segments make with the X axis. The sign of each slope is kept
@@ -474,8 +477,8 @@ Public Class Horizontal
                 ' The branches use whether X rises or falls into and out of the vertex, and the
                 ' slope signs, to turn the two acute angles into the deflection. For example, with
                 ' (0,0), (100,0), (100,100): T(1) ≈ 0 and T(2) is very large, so Alpha_i ≈ 0 and
-                ' Alpha_l ≈ 90. Since 0 <= 100 and 100 <= 100 with both slopes positive, the
-                ' result is 180 - 90 + 0 = 90 degrees.
+                ' Alpha_l ≈ 90. Since 0 <= 100 and the next X is nudged past 100, with both slopes
+                ' positive the result is 90 - 0 = 90 degrees.
                 If T2 <= T1 Then
                     If T3 <= T1 Then
 
@@ -615,6 +618,7 @@ Public Class Horizontal
                 T1 = Val(DG1.Rows(i).Cells(1).Value)
 
                 T3 = Val(DG1.Rows(i + 1).Cells(1).Value)
+                If T3 = T1 Then T3 = T1 + 1
                 Alpha_i = Abs(Math.Atan(T(i))) * (180 / Math.PI)
                 Alpha_l = Abs(Math.Atan(T(i + 1))) * (180 / Math.PI)
                 A1 = T(i)

@@ -113,6 +113,9 @@ hor1:
             a3 = Val(st(i - 1))
             a4 = Val(st(i))
             a7 = Val(st(i + 1))
+            ' A next point of the same X lies on the +X side, as the slope nudge above puts it (by
+            ' 1, since 0.00001 is lost in a Single of a few hundred).
+            If a7 = a4 Then a7 = a4 + 1
             ' a6 and rad1 are the unsigned angles of the incoming and outgoing tangents, each
             ' between 0 and PI / 2. q11 and q22 keep the signed slopes for the branch tests.
             a6 = Math.Abs(Math.Atan(k(i - 1)))
@@ -249,6 +252,7 @@ hor2:
             a3 = Val(st(i - 1))
             a4 = Val(st(i))
             a7 = Val(st(i + 1))
+            If a7 = a4 Then a7 = a4 + 1
             a6 = Math.Abs(Math.Atan(k(i - 1)))
             rad1 = Math.Abs(Math.Atan(k(i)))
             q11 = k(i - 1)
@@ -373,6 +377,7 @@ hor3:
             a3 = Val(st(i - 1))
             a4 = Val(st(i))
             a7 = Val(st(i + 1))
+            If a7 = a4 Then a7 = a4 + 1
             a6 = Math.Abs(Math.Atan(k(i - 1)))
             rad1 = Math.Abs(Math.Atan(k(i)))
             q11 = k(i - 1)
@@ -497,6 +502,7 @@ hor4:
             a3 = Val(st(i - 1))
             a4 = Val(st(i))
             a7 = Val(st(i + 1))
+            If a7 = a4 Then a7 = a4 + 1
             a6 = Math.Abs(Math.Atan(k(i - 1)))
             rad1 = Math.Abs(Math.Atan(k(i)))
             q11 = k(i - 1)
@@ -622,6 +628,7 @@ hor5:
             a3 = Val(st(i - 1))
             a4 = Val(st(i))
             a7 = Val(st(i + 1))
+            If a7 = a4 Then a7 = a4 + 1
             a6 = Math.Abs(Math.Atan(k(i - 1)))
             rad1 = Math.Abs(Math.Atan(k(i)))
             q11 = k(i - 1)

@@ -439,4 +439,61 @@ Public Class CurveTests
         ' The serpentine's main curve is centred on its vertex.
         Assert.Contains(es, Function(e) e.Kind = "ARC" AndAlso Math.Abs(e.Radius - 50) < 0.01 AndAlso Math.Abs(e.X(0) - 500) + Math.Abs(e.Y(0) - 346.41) < 0.05)
     End Sub
+
+    <Fact>
+    Public Sub SavedAlignmentTableOpensAgainWithItsRows()
+        Child.Run("CurveTests.TableReopensBody")
+    End Sub
+
+    Public Shared Sub TableReopensBody()
+        Dim p As String = Ui.NewProject()
+        IO.File.WriteAllLines(p & "_horizontal1.mpg", {Vertex("P1", "0", "0"), Vertex("P2", "250", "50", "C1", "150", "44.47"), Vertex("P3", "420", "300")})
+        FendeBex.language.menu_ena()
+        ' Plan > the alignment table, and Plan > drawing the variants, each open the saved table.
+        For Each item In {Ui.Forms.main.ToolStripMenuItem20, Ui.Forms.main.ToolStripMenuItem28}
+            item.PerformClick()
+            Dim h = Ui.Forms.Horizontal
+            Assert.Equal({"P1", "P2", "P3"}, Enumerable.Range(0, 3).Select(Function(i) h.DG1(0, i).Value))
+            Assert.Equal("150", h.DG1(5, 1).Value)
+            Assert.False(h.DG1.Columns(17).Visible)
+            Assert.NotNull(h.DG1.ContextMenuStrip)
+            h.Close()
+        Next
+    End Sub
+
+    <Fact>
+    Public Sub DueNorthAndSouthTangentsGiveTheTrueDeltaAndCentre()
+        Child.Run("CurveTests.DueNorthBody")
+    End Sub
+
+    Public Shared Sub DueNorthBody()
+        Ui.NewProject()
+        FendeBex.language.menu_ena()
+        For Each s As Integer In {1, -1}
+            ' (0,0), (300,200) R 100, (300,500) R 100, (600,600), and its mirror running due south.
+            Ui.Forms.main.ToolStripMenuItem20.PerformClick()
+            Dim h = Ui.Forms.Horizontal
+            Dim g = h.DG1
+            g.RowCount = 5
+            Dim xy = {0, 0, 300, 200, 300, 500, 600, 600}
+            For i As Integer = 0 To 3
+                g(1, i).Value = CStr(xy(2 * i))
+                g(2, i).Value = CStr(s * xy(2 * i + 1))
+                If i = 1 Or i = 2 Then
+                    g(3, i).Value = h.Column5.Items(0)
+                    g(4, i).Value = h.Column5.Items(0)
+                    g(5, i).Value = "100"
+                End If
+            Next
+            ' Ending an edit of an X cell recomputes the deflection column.
+            g.CurrentCell = g(1, 0)
+            g.BeginEdit(False)
+            g.EndEdit()
+            Assert.Equal(56.31, CDbl(g(6, 1).Value), 2)
+            h.Button1.PerformClick()
+            Ui.Forms.main.JToolStripMenuItem8.PerformClick()
+            ' T = 100 tan(28.155°) = 53.518 north (south) of P2, the centre 100 to its west.
+            Assert.Contains(Ui.Entities(Ui.Forms.draw1.hDwg), Function(e) e.Kind = "ARC" AndAlso Math.Abs(e.X(0) - 200) + Math.Abs(e.Y(0) - s * 253.518) < 0.05)
+        Next
+    End Sub
 End Class
