@@ -36,7 +36,7 @@ Partial Module Mvolume
     ''' Indexes 0 to 20, so each holds 21 entries.
     ''' </summary>
     Private Sh(20) As String, Be(20) As String
-	Public nberm As Integer
+	Public nberm As Integer = 5
     ''' <summary>
     ''' Never returns: ss is set to 2 on every pass, so the GoTo always jumps back and Beep repeats
     ''' on the calling thread.

@@ -30,9 +30,6 @@ Partial Module Mvolumekomaki
         Dim Field, i, L, card, segC, segE, segE2, segF, segT, fn1, fn2 As Integer
         Dim Lc, Ld, Le, Le2, Lf, Lt As Boolean
 
-        ' An empty berm-count box sets nberm to 5. Otherwise nberm keeps the value it already
-        ' holds in Mvolume.
-        If berm.Txtn.Text = "" Then Mvolume.nberm = 5
         txt = "" : FG1 = "" : FL1 = "" : S1 = "" : ti1 = "" : TB1 = "" : ix1 = "" : Rs2 = "" : HH1 = ""
         TS1 = "" : txt1 = "" : txt2 = "" : txt3 = "" : txt4 = "" : txt5 = "" : txt6 = "" : txt7 = ""
         tp = sectionkomaki.tType.Text
@@ -557,7 +554,7 @@ case5Area:
                     L_CL = 0 : L_FL = P1x : L_FR = 0 : Rasm3(X0, Y0, L, False)
                 Else
                     For Field = segC + 1 To segE2 : X0(L) = xa(Field) : Y0(L) = ha(Field) : L = L + 1 : Next
-                    X0(L) = xc1 : Y0(L) = yc1
+                    X0(L) = xc3 : Y0(L) = yc3
                     P1x = 0
                     For i = 1 To L - 1 - 1 : P1x = P1x + (X0(i) * Y0(i + 1) - X0(i + 1) * Y0(i)) / 2 : Next
                     P1x = P1x + (X0(L - 1) * Y0(1) - X0(1) * Y0(L - 1)) / 2
@@ -683,7 +680,7 @@ case6Area:
                     L_CL = 0 : L_FL = P1x : L_FR = 0 : Rasm3(X0, Y0, L, False)
                 Else
                     For Field = segC + 1 To segE2 : X0(L) = xa(Field) : Y0(L) = ha(Field) : L = L + 1 : Next
-                    X0(L) = xc1 : Y0(L) = yc1
+                    X0(L) = xc3 : Y0(L) = yc3
                     P1x = 0
                     For i = 1 To L - 1 - 1 : P1x = P1x + (X0(i) * Y0(i + 1) - X0(i + 1) * Y0(i)) / 2 : Next
                     P1x = P1x + (X0(L - 1) * Y0(1) - X0(1) * Y0(L - 1)) / 2

@@ -101,6 +101,7 @@ Public Class draw3
             Surf_Right()
             kind()
         End If
+        CadApi.CadExecute(hDwg, hVecWnd, 102)
 
     End Sub
 

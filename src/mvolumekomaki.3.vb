@@ -29,9 +29,6 @@ Partial Module Mvolumekomaki
         Dim J1, J2, J3, J4, J5, N3, N4, N5, JJ As Integer
         Dim fileNo, fileNo2 As Integer
 
-        ' A blank count box sets five bench steps; otherwise nberm keeps the value it already
-        ' holds.
-        If berm.Txtn.Text = "" Then nberm = 5
         Dim Com1 As String = ""
         Dim apbl As String = ""
         Dim Spc1 As String = ""
@@ -549,7 +546,7 @@ tagh:
                 For N4 = J1 + 1 To J3
                     u(N3) = xc(N4) : uu(N3) = yc(N4) : N3 = N3 + 1
                 Next N4
-                u(N3) = tx0 : uu(N3) = ty0
+                u(N3) = tx2b : uu(N3) = ty2b
                 yyy = 0
                 For N5 = 1 To N3 - 2
                     yyy = yyy + (u(N5) * uu(N5 + 1) - u(N5 + 1) * uu(N5)) / 2
@@ -677,7 +674,7 @@ tagh:
                 For N4 = J1 + 1 To J3
                     u(N3) = xc(N4) : uu(N3) = yc(N4) : N3 = N3 + 1
                 Next N4
-                u(N3) = tx0 : uu(N3) = ty0
+                u(N3) = tx2b : uu(N3) = ty2b
                 yyy = 0
                 For N5 = 1 To N3 - 2
                     yyy = yyy + (u(N5) * uu(N5 + 1) - u(N5 + 1) * uu(N5)) / 2

@@ -805,12 +805,12 @@ Public Class section
         If CheckBox1.Checked = True Then draw3.stcut.Text = lblcut.Text
     End Sub
 
-    Private Sub Button3_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button3.Click
+    Friend Sub Button3_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button3.Click
 
         draw1.Show()
 
-        If Val(LblN.Text) > 1 Then draw3.stname.SelectedIndex = 1
         CheckBox1.Checked = True
+        If Val(LblN.Text) > 1 Then draw3.stname.SelectedIndex = 1
         draw3.ToolColor.Checked = False
 
         CadApi.CadFileNew(draw1.hDwg, draw1.hVecWnd)

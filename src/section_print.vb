@@ -8,10 +8,10 @@ Public Class section_print
     Private Sub Button1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button1.Click
         If section.Visible = False Then
             section.Show()
-            section.Button3.PerformClick()
+            section.Button3_Click(Nothing, Nothing)
             section.Close()
         Else
-            section.Button3.PerformClick()
+            section.Button3_Click(Nothing, Nothing)
         End If
         Me.Close()
     End Sub
