@@ -32,15 +32,15 @@ Partial Module CadApi
         If d IsNot Nothing Then d.Clear()
     End Sub
 
-    Public Sub CadFileOpen(ByVal hDwg As Integer, ByVal hVecWnd As Integer, ByVal name As String)
+    ''' <summary>1 when the file was read; 0, with the drawing kept, on Cancel or a file that isn't DXF.</summary>
+    Public Function CadFileOpen(ByVal hDwg As Integer, ByVal hVecWnd As Integer, ByVal name As String) As Integer
         Dim d = CadDrawing.Find(Of CadDrawing)(hDwg)
-        If d Is Nothing Then Return
+        If d Is Nothing Then Return 0
         If name = "" Then name = CadDrawing.AskFile(New OpenFileDialog())
-        If name = "" Then Return
-        d.Clear()
-        d.ReadDxf(name)
+        If name = "" OrElse Not d.ReadDxf(name, True) Then Return 0
         d.Refresh()
-    End Sub
+        Return 1
+    End Function
 
     Public Sub CadFileSaveAs(ByVal hDwg As Integer, ByVal hVecWnd As Integer, ByVal name As String)
         Dim d = CadDrawing.Find(Of CadDrawing)(hDwg)
@@ -632,14 +632,19 @@ Friend NotInheritable Class CadDrawing
         File.WriteAllText(path, w.ToString(), New System.Text.UTF8Encoding(False))
     End Sub
 
-    ''' <summary>Adds the layers and entities of a DXF file (LINE, ARC, CIRCLE, POINT, TEXT, POLYLINE, LWPOLYLINE).</summary>
-    Public Sub ReadDxf(ByVal path As String)
+    ''' <summary>
+    ''' Adds the layers and entities of a DXF file (LINE, ARC, CIRCLE, POINT, TEXT, POLYLINE, LWPOLYLINE),
+    ''' after emptying the drawing when replace is set. False, with the drawing kept, for a file that isn't DXF.
+    ''' </summary>
+    Public Function ReadDxf(ByVal path As String, ByVal replace As Boolean) As Boolean
         Dim lines = File.ReadAllLines(path)
         Dim pairs As New List(Of KeyValuePair(Of Integer, String))
         For i = 0 To lines.Length - 2 Step 2
-            Dim code = CInt(lines(i).Trim())
+            Dim code As Integer
+            If Not Integer.TryParse(lines(i).Trim(), code) Then Return False
             pairs.Add(New KeyValuePair(Of Integer, String)(code, If(code = 1, lines(i + 1), lines(i + 1).Trim())))
         Next
+        If replace Then Clear()
         Dim section = "", poly As CadEntity = Nothing, k = 0
         While k < pairs.Count
             ' An object runs from its code-0 pair to the next one.
@@ -683,7 +688,8 @@ Friend NotInheritable Class CadDrawing
                 Add(e)
             End If
         End While
-    End Sub
+        Return True
+    End Function
 End Class
 
 ''' <summary>
@@ -699,7 +705,7 @@ Friend NotInheritable Class CadView
     Public Cx, Cy As Double
     Public Zoom As Double = 1
     Private ReadOnly previous As New Stack(Of Double())
-    ''' <summary>The interactive command under way (201, 205, 209 or 952) and its clicked points.</summary>
+    ''' <summary>The interactive command under way (106, 111, 201, 205, 209 or 952) and its clicked points.</summary>
     Private command As Integer
     Private ReadOnly picks As New List(Of Double())
     Private ReadOnly menu As New ContextMenuStrip()
@@ -744,14 +750,14 @@ Friend NotInheritable Class CadView
                     Cx = v(0) : Cy = v(1) : Zoom = v(2)
                     Invalidate()
                 End If
-            Case 201, 205, 209, 952
+            Case 106, 111, 201, 205, 209, 952
                 command = cmd
                 picks.Clear()
                 Cursor = Cursors.Cross
                 Focus()
             Case 252
                 Dim name = CadDrawing.AskFile(New OpenFileDialog())
-                If name <> "" Then Dwg.ReadDxf(name) : Dwg.Refresh()
+                If name <> "" AndAlso Dwg.ReadDxf(name, False) Then Dwg.Refresh()
             Case 901
                 Using doc = NewDocument(), dlg As New PrintDialog With {.Document = doc}
                     If dlg.ShowDialog() = DialogResult.OK Then doc.Print()
@@ -787,6 +793,9 @@ Friend NotInheritable Class CadView
             Dim n = picks.Count
             If command = 201 Then Dwg.Add(New CadEntity("POINT", {p(0)}, {p(1)}, {0.0}))
             If command = 205 AndAlso n > 1 Then Dwg.Add(New CadEntity("LINE", {picks(n - 2)(0), p(0)}, {picks(n - 2)(1), p(1)}, {0.0, 0.0}))
+            ' Zoom Window fits the view to the two clicks' rectangle; Pan moves the first click's point to the second.
+            If command = 106 AndAlso n = 2 Then EndCommand() : SetView((picks(0)(0) + p(0)) / 2, (picks(0)(1) + p(1)) / 2, Math.Min(Width / Math.Max(Math.Abs(p(0) - picks(0)(0)), 0.000001), Height / Math.Max(Math.Abs(p(1) - picks(0)(1)), 0.000001)))
+            If command = 111 AndAlso n = 2 Then EndCommand() : SetView(Cx + picks(0)(0) - p(0), Cy + picks(0)(1) - p(1), Zoom)
             If command = 952 AndAlso n = 2 Then
                 EndCommand()
                 MsgBox("Distance = " & Math.Sqrt((picks(1)(0) - picks(0)(0)) ^ 2 + (picks(1)(1) - picks(0)(1)) ^ 2).ToString("0.###"))

@@ -228,7 +228,7 @@ Public Class MainWindowTests
     End Sub
 
     <Fact>
-    Public Sub TablesShowInputAndOutputOfSmallProject()
+    Public Sub TablesShowAndPreviewInputAndOutputOfSmallProject()
         Fresh("tables")
         Child.Run("MainWindowTests.ShowTables")
     End Sub
@@ -258,5 +258,7 @@ Public Class MainWindowTests
         Assert.Equal("SUM", v.Rows(3).HeaderCell.Value)
         Assert.Equal("1270", v.Rows(3).Cells(6).Value)
         Assert.Empty(Application.OpenForms.OfType(Of FendeBex.totalvolume)())
+        ' Print previews the table on the default printer's pages.
+        Assert.True(Ui.PreviewPages(AddressOf Ui.Forms.print1.Button1.PerformClick) > 0)
     End Sub
 End Class

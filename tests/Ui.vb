@@ -103,6 +103,30 @@ Public Module Ui
         Return FendeBex.CadDrawing.Find(Of FendeBex.CadDrawing)(hDwg).Entities
     End Function
 
+    ''' <summary>
+    ''' Runs show, which opens a print preview, and gives the pages the preview renders of its
+    ''' document once shown; the preview is then closed.
+    ''' </summary>
+    Public Function PreviewPages(ByVal show As Action) As Integer
+        Dim pages As Integer = -1
+        Dim closer As New System.Windows.Forms.Timer With {.Interval = 100}
+        AddHandler closer.Tick, Sub()
+                                    Dim dlg = Application.OpenForms.OfType(Of PrintPreviewDialog)().FirstOrDefault(Function(f) f.Visible)
+                                    If dlg Is Nothing Then Return
+                                    If pages < 0 Then
+                                        pages = 0
+                                        AddHandler dlg.Document.PrintPage, Sub() pages += 1
+                                        dlg.PrintPreviewControl.InvalidatePreview()
+                                        dlg.PrintPreviewControl.Refresh()
+                                    End If
+                                    dlg.Close()
+                                End Sub
+        closer.Start()
+        show()
+        closer.Dispose()
+        Return pages
+    End Function
+
     ''' <summary>Lets the forms handle their pending messages.</summary>
     Public Sub Pump()
         For k As Integer = 1 To 5
@@ -111,7 +135,8 @@ Public Module Ui
     End Sub
 
     Private Sub AnswerDialogs(ByVal sender As Object, ByVal e As EventArgs)
-        For Each f As Form In Application.OpenForms.Cast(Of Form)().ToList()
+        ' The last opened first: a dialog opened over another one is answered first.
+        For Each f As Form In Application.OpenForms.Cast(Of Form)().Reverse()
             If Not f.Modal OrElse Not f.Visible Then Continue For
             Dim kind As String = f.GetType().Name
             If kind = "MessageBoxForm" Then
