@@ -248,9 +248,9 @@ L1:
 
 		'''بازگشت از بالا
 		On Error GoTo L1
-		' The two partial angles must add up exactly to the total Delta, e.g. 20 + 30 = 50.
+		' The two partial angles must add up to the total Delta as decimal values, e.g. 20 + 30 = 50.
 		' Otherwise nothing is computed or shown.
-		If CDbl(Val(txt23.Text)) + CDbl(Val(txt24.Text)) <> CDbl(Val(txt22.Text)) Then Exit Sub
+		If CDec(Val(txt23.Text)) + CDec(Val(txt24.Text)) <> CDec(Val(txt22.Text)) Then Exit Sub
 		''اگرانحراف زاویه ای درنظرمنفی بود آنگاه  
 		If CDbl(Val(txt21.Text)) <= 0 Or CDbl(Val(txt22.Text)) <= 0 Then GoTo L1
 		On Error GoTo L1

@@ -68,9 +68,9 @@ Partial Friend Class Form4
 		' Command12 stays disabled until a calculation succeeds, so only a checked result can be
 		' saved.
 		Command12.Enabled = False
-		' The typed angles are compared exactly. When the sum differs, execution falls through to
-		' the English-only message at label 3.
-		If Val(txt23.Text) + Val(txt24.Text) = Val(txt22.Text) Then
+		' The typed angles are compared as decimal values. When the sum differs, execution falls
+		' through to the English-only message at label 3.
+		If CDec(Val(txt23.Text)) + CDec(Val(txt24.Text)) = CDec(Val(txt22.Text)) Then
             If Val(txt21.Text) <= 0 Or Val(txt22.Text) <= 0 Then GoTo 2
             On Error GoTo 2
             radius1 = CSng(Val(txt21.Text))

@@ -180,6 +180,12 @@ Public Class CompoundCurveTests
         Near(40, Result("Delta2"))
         Near(t(0), Result("T1"))
         SaveListReopenDelete(Ui.Forms.masirs.masir1.Text & "_2CCCurves3.js", f.Command888, f.Command6666, f.Command9999, f.txt25, f.Text2, Redraw(f.Combo3, f.Button3, tp2), f.txt21, f.txt22, f.txt23, f.txt24)
+        ' Decimal angles whose sum is exact only in decimals: 10.1 + 20.2 = 30.3.
+        f.txt21.Text = "100" : f.txt22.Text = "30.3" : f.txt23.Text = "10.1"
+        f.Command5.PerformClick()
+        f.Command12.PerformClick()
+        Near(20.2, Result("Delta2"))
+        Assert.Empty(Ui.Messages)
     End Sub
 
     ''' <summary>
