@@ -252,7 +252,7 @@ L1:
 		' Otherwise nothing is computed or shown.
 		If CDec(Val(txt23.Text)) + CDec(Val(txt24.Text)) <> CDec(Val(txt22.Text)) Then Exit Sub
 		''اگرانحراف زاویه ای درنظرمنفی بود آنگاه  
-		If CDbl(Val(txt21.Text)) <= 0 Or CDbl(Val(txt22.Text)) <= 0 Then GoTo L1
+		If CDbl(Val(txt21.Text)) <= 0 Or CDbl(Val(txt22.Text)) <= 0 Or CDbl(Val(txt23.Text)) < 0 Or CDbl(Val(txt24.Text)) < 0 Then GoTo L1
 		On Error GoTo L1
 ''''''        تعریف متغیر های   فازر        '''''''''''''''
 		'    تعریف رادیوس  فازر

@@ -71,7 +71,7 @@ Partial Friend Class Form4
 		' The typed angles are compared as decimal values. When the sum differs, execution falls
 		' through to the English-only message at label 3.
 		If CDec(Val(txt23.Text)) + CDec(Val(txt24.Text)) = CDec(Val(txt22.Text)) Then
-            If Val(txt21.Text) <= 0 Or Val(txt22.Text) <= 0 Then GoTo 2
+            If Val(txt21.Text) <= 0 Or Val(txt22.Text) <= 0 Or Val(txt23.Text) < 0 Or Val(txt24.Text) < 0 Then GoTo 2
             On Error GoTo 2
             radius1 = CSng(Val(txt21.Text))
             Rad = CSng(Val(txt22.Text))

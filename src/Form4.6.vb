@@ -70,7 +70,7 @@ Partial Friend Class Form4
                 Exit Sub
             End If
 
-            t1 = Math.Round(t1, 3)
+            t1 = Math.Round(d1r, 3)
             t2 = Math.Round(t2, 3)
             del1 = Math.Round(del1, 3)
             del2 = Math.Round(del2, 3)
@@ -119,11 +119,11 @@ Partial Friend Class Form4
         ' it disabled.
         Command12.Enabled = False
         Dim temp As String
-        ' Delta1 + Delta2 must equal Delta exactly as parsed. This check runs before the
+        ' Delta1 + Delta2 must equal Delta, compared as decimal values. This check runs before the
         ' positivity check.
-        If Val(txt23.Text) + Val(txt24.Text) <> Val(txt22.Text) Then
+        If CDec(Val(txt23.Text)) + CDec(Val(txt24.Text)) <> CDec(Val(txt22.Text)) Then
             GoTo 3
-        ElseIf Val(txt21.Text) <= 0 Or Val(txt22.Text) <= 0 Then
+        ElseIf Val(txt21.Text) <= 0 Or Val(txt22.Text) <= 0 Or Val(txt23.Text) < 0 Or Val(txt24.Text) < 0 Then
             GoTo 2
 
         End If
@@ -320,6 +320,7 @@ Partial Friend Class Form4
         ' Recompute first, because the lines below convert the shared del1 and del2 to radians in
         ' place. del1 is turned back to degrees for davaran_1, but del2 is left in radians.
         Command6.PerformClick()
+        If Not Command11.Enabled Then Exit Sub
         Dim temp As String
         Dim xm, ym, x1, y1, x2, y2, x3, y3 As Single
         Dim xt, yt, xn, yn, xm1, ym1 As Single

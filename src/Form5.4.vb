@@ -382,8 +382,6 @@ Partial Friend Class Form5
 			.Items.Add("Delta1(degree)=  " & del1)
 			.Items.Add("Delta2(degree)=  " & del2)
 			.Items.Add("Delta3(degree)=  " & del3)
-			' The list takes T1 and T2 from t1x and t2x, while the grid rows above take them from
-			' t1 and t2.
 			.Items.Add("T1=  " & t1x)
 			.Items.Add("T2=  " & t2x)
 			.Items.Add("p1=  " & p1)

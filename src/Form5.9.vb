@@ -93,6 +93,7 @@ Partial Friend Class Form5
         ' Command5's click handlers run first, so any fields they set are in place before the
         ' computation below.
         Command5.PerformClick()
+        If Not Command13.Enabled Then Exit Sub
 
         Dim x1, y1, x2, y2 As Single
         Dim ID As String

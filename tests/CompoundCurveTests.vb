@@ -155,10 +155,11 @@ Public Class CompoundCurveTests
         Near(r2, Item(f.List2, "R2="), 0.01)
         Near(d1 / Rad, Item(f.List2, "Delta1(degree)="))
         Near(60 - d1 / Rad, Item(f.List2, "Delta2(degree)="))
-        Near(Tangents2(100, r2, d1, d - d1)(0), Item(f.List2, "T1="), 0.01)
-        ' The drawing takes the typed tangents.
+        Dim t1 As Double = Tangents2(100, r2, d1, d - d1)(0)
+        Near(t1, Item(f.List2, "T1="), 0.01)
+        ' The drawing takes the listed T1 and the typed T2, so the arcs meet both tangent points.
         Dim tp2 = {108.5 * Cos(d - d1), -108.5 * Sin(d - d1)}
-        CheckDrawing({-85 * Cos(d1), -85 * Sin(d1)}, tp2, False, 100, r2)
+        CheckDrawing({-t1 * Cos(d1), -t1 * Sin(d1)}, tp2, True, 100, r2)
         f.Command11.PerformClick()
         Near(60 - d1 / Rad, Result("Delta2"))
         Near(108.5, Result("T2"))
@@ -223,10 +224,10 @@ Public Class CompoundCurveTests
         f.Command5.PerformClick()
         ' 0.11 and 0.23 rad are the first 0.01-rad steps whose T1x and T2x lie within 5 of 73 and
         ' within 1 of 70.2; then R1 = p1 / (1 - cos Delta1) + R2 and R3 likewise. The drawing takes
-        ' the typed tangents.
+        ' the listed tangents.
         Dim d1 As Double = 0.11, d3 As Double = 0.23
         Dim r3 As Double = 1.5 / (1 - Cos(d3)) + 100
-        Check3(f.List2, 1 / (1 - Cos(d1)) + 100, r3, d1, d3, 0.05, {73, 70.2})
+        Check3(f.List2, 1 / (1 - Cos(d1)) + 100, r3, d1, d3, 0.05)
         f.Command13.PerformClick()
         Near(60, Result("Delta"))
         Near(r3, Result("R3"), 0.01)
