@@ -98,6 +98,7 @@ Partial Friend Class Form5
 		n2 = R3 - R2
 		' Same arccos form for the R3 side, with n2 = R3 - R2 and offset p2.
 		del3r = System.Math.Atan(-(1 - (p2 / n2)) / System.Math.Sqrt(1 - (1 - (p2 / n2)) * (1 - (p2 / n2)))) + (2 * System.Math.Atan(1))
+		If Double.IsNaN(del1r) Or Double.IsNaN(del3r) Then GoTo L1
 		' The middle arc gets what the two outer arcs leave of the total deflection, so it must
 		' stay positive.
 		del2r = delr - (del1r + del3r)

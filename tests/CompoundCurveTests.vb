@@ -216,6 +216,11 @@ Public Class CompoundCurveTests
         Near(60, Result("Delta"))
         Near(200, Result("R1"))
         SaveListReopenDelete(Ui.Forms.masirs.masir1.Text & "_3CCCurves1.js", f.Command2, f.Command66, f.Command99, f.txt7, f.Text2, Nothing, f.txt1, f.txt2, f.txt3, f.txt4, f.txt5, f.txt6)
+        ' Outer radii equal to the middle one leave no outer arcs: refused, nothing listed.
+        f.txt1.Text = "100" : f.txt2.Text = "60" : f.txt5.Text = "1"
+        f.Command1.PerformClick()
+        Assert.False(f.Command12.Enabled)
+        Assert.Single(Ui.Messages)
     End Sub
 
     Public Shared Sub Form5Tab2()
