@@ -260,10 +260,10 @@ Partial Friend Class Form5
 			formlist.List1.Items.Add("T2=  " & t2)
 			formlist.List1.Items.Add("p1=  " & p1)
 			formlist.List1.Items.Add("p2=  " & p2)
-			List1.Items.Add("L1=  " & l1)
-			List1.Items.Add("L2=  " & l2)
-			List1.Items.Add("L3=  " & l3)
-			List1.Items.Add("L=  " & L)
+			formlist.List1.Items.Add("L1=  " & l1)
+			formlist.List1.Items.Add("L2=  " & l2)
+			formlist.List1.Items.Add("L3=  " & l3)
+			formlist.List1.Items.Add("L=  " & L)
 			
 		End If
 		
