@@ -29,9 +29,9 @@ Partial Friend Class Form5
         del3 = Val(txt45.Text)
 
 
-        ' The three part angles must add up to Delta exactly. If not, label 4 reports it and
-        ' nothing is listed.
-        If del <> (del1 + del2 + del3) Then GoTo 4
+        ' The three part angles must add up to Delta, both sides rounded to 3 decimals. If not,
+        ' label 4 reports it and nothing is listed.
+        If Math.Round(del, 3) <> Math.Round(del1 + del2 + del3, 3) Then GoTo 4
         ' Degrees to radians (pi / 180). For example, 30 degrees becomes 0.5236 rad.
         del1r = del1 * 0.017453292F
         del2r = del2 * 0.017453292F

@@ -22,9 +22,9 @@ Partial Friend Class Form5
         del3 = Val(txt35.Text)
         p1 = Val(txt36.Text)
         p2 = Val(txt37.Text)
-        ' The three partial angles must add up exactly to the total angle. The sum is compared
-        ' with plain equality and no tolerance, so a mismatch jumps to label 4.
-        If del <> del1 + del2 + del3 Then GoTo 4
+        ' The three partial angles must add up to the total angle. The sum is compared after
+        ' rounding both sides to 3 decimals, so a mismatch jumps to label 4.
+        If Math.Round(del, 3) <> Math.Round(del1 + del2 + del3, 3) Then GoTo 4
         ' 0.017453292 is pi / 180, which converts degrees to radians: 30 degrees gives 0.5236.
         del1r = del1 * 0.017453292
         del2r = del2 * 0.017453292

@@ -250,6 +250,11 @@ Public Class CompoundCurveTests
         Near(60, Result("Delta"))
         Near(35, Result("Delta2"))
         SaveListReopenDelete(Ui.Forms.masirs.masir1.Text & "_3CCCurves3.js", f.Command888, f.Command6666, f.Command9999, f.txt38, f.Text2, Nothing, f.txt31, f.txt32, f.txt33, f.txt34, f.txt35, f.txt36, f.txt37)
+        ' Decimal angles whose sum is exact only in decimals: 10.1 + 10.1 + 10.1 = 30.3.
+        f.txt31.Text = "100" : f.txt32.Text = "30.3" : f.txt33.Text = "10.1" : f.txt34.Text = "10.1" : f.txt36.Text = "1"
+        f.Command7.PerformClick()
+        Near(10.1, Item(f.List3, "Delta3(degree)="))
+        Assert.Empty(Ui.Messages)
     End Sub
 
     Public Shared Sub Form5Tab4()
