@@ -7,7 +7,7 @@ Partial Friend Class Form8
         ' cm0's handler runs before On Error is set, so an error raised inside it is not caught by
         ' L0 and propagates to the caller.
         cm0_Click(cm0, New System.EventArgs())
-        ' From here any error jumps to L0, which does nothing. The list keeps the lines already
+        ' From here any error jumps to L0, which shows the error message. The list keeps the lines already
         ' added, and entities drawn so far stay in the drawing.
         On Error GoTo L0
         Dim dx, x2, y2, x3, y3, x4, y4, x5, y5, x6, y6, x7, y7, x8, y8, x9, y9, x10, y10, x11, y11, tx1, ty1 As Single
@@ -24,10 +24,9 @@ Partial Friend Class Form8
         List1.Items.Add("tou =  " & CStr(tou))
         '---------------------- محاسبه مختصات- x1,y1--------------------------
         N = Val(Text2.Text)
-        ' N comes from Text2, but exactly 11 points are computed, so x11 reaches Ls only when
-        ' Text2 holds 11. Val gives 0 for non-numeric text, and Single division by zero yields
-        ' Infinity or NaN rather than an error, so L0 is not reached.
-        dx = Ls / N
+        ' N comes from Text2, but exactly 11 points are computed, so the step is Ls / 11
+        ' whatever Text2 holds.
+        dx = Ls / 11
         x1 = dx
         ' y comes from the unrounded x on the cubic y = x^3/(6A^2). For example, A=100 and x=60
         ' give 216000/60000 = 3.6.
@@ -195,6 +194,7 @@ Partial Friend Class Form8
 
         Exit Sub
 L0:
+        MsgBox(Err.Description)
     End Sub
     ''' <summary>
     ''' This is the same procedure as cm11_Click, with a twelfth point. The end point and the centre
@@ -217,9 +217,8 @@ L0:
         List1.Items.Add("tou =  " & CStr(tou))
         '---------------------- محاسبه مختصات- x1,y1--------------------------
         N = Val(Text2.Text)
-        ' Only Text2 = 12 makes x12 land at Ls. A value of 0 or non-numeric text gives an infinite
-        ' or NaN step instead of an error.
-        dx = Ls / N
+        ' Exactly 12 points are computed, so the step is Ls / 12 whatever Text2 holds.
+        dx = Ls / 12
         x1 = dx
         y1 = (x1 ^ 3) / (6 * a ^ 2)
         ' The rounded x1 is the step from x3 on, so the error builds up. With Ls=50 and N=12,
@@ -391,6 +390,7 @@ L0:
         CadUpdate(draw2.hDwg)
         Exit Sub
 L0:
+        MsgBox(Err.Description)
     End Sub
 
 End Class

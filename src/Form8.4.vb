@@ -20,7 +20,7 @@ Partial Friend Class Form8
         List1.Items.Add("T=  " & CStr(T))
         List1.Items.Add("A=  " & CStr(a))
         List1.Items.Add("tou =  " & CStr(tou))
-        N = Val(Text2.Text)
+        N = 13
 
 
 
@@ -31,9 +31,7 @@ Partial Friend Class Form8
         Dim v As Single
 
 
-        ' Val returns 0 for non-numeric text, so v becomes infinite instead of raising an error.
-        ' Exactly 13 points are produced whatever N is. For example, with Ls=60 and N=12, v=5 and
-        ' x13 ends at 65 rather than 60.
+        ' Exactly 13 points are produced, so x13 ends at Ls.
         v = Ls / N
         x1 = v
         ' Offset of the cubic-parabola spiral, y = x³/(6A²). With A=100 and x=10, y = 1000/60000 =

@@ -135,10 +135,8 @@ err_Renamed:
         List1.Items.Add("T=  " & CStr(T))
         List1.Items.Add("A=  " & CStr(a))
         List1.Items.Add("tou =  " & CStr(tou))
-        ' Val gives 0 for empty or non-numeric text, which makes h an infinite Single instead of
-        ' raising an error. This handler always builds five points, so x5 lands on Ls only when
-        ' Text2 holds 5.
-        N = Val(Text2.Text)
+        ' This handler always builds five points, so x5 lands on Ls.
+        N = 5
         Dim h As Single
         Dim a1 As String
         Dim z As Single
@@ -257,9 +255,8 @@ err_Renamed:
         List1.Items.Add("T=  " & CStr(T))
         List1.Items.Add("A=  " & CStr(a))
         List1.Items.Add("tou =  " & CStr(tou))
-        ' Val gives 0 for empty or non-numeric text, which makes h an infinite Single. This
-        ' handler always builds six points, so x6 lands on Ls only when Text2 holds 6.
-        N = Val(Text2.Text)
+        ' This handler always builds six points, so x6 lands on Ls.
+        N = 6
         Dim h As Single
         Dim a1 As String
         Dim z As Single

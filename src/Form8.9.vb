@@ -24,9 +24,9 @@ Partial Friend Class Form8
 		List1.Items.Add("A=  " & A)
 		List1.Items.Add("tou =  " & tou)
 		
-		' This routine draws exactly nine spiral points, so N from Text2 is only used for the
-		' step. With Ls = 90 and N = 9, h = 10 and x1..x9 = 10..90.
-		N = Val(Text2.Text)
+		' This routine draws exactly nine spiral points. With Ls = 90 and N = 9, h = 10 and
+		' x1..x9 = 10..90.
+		N = 9
 		Dim h, x2, y2, x, y As Single
 		Dim x3, x4, x5, x6, x7, x8, x9 As Single
 		Dim y3, y4, y5, y6, y7, y8, y9 As Single

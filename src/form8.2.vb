@@ -71,7 +71,7 @@ Partial Friend Class Form8
         List1.Items.Add("A=  " & a)
         List1.Items.Add("tou =  " & tou)
 
-        N = Val(Text2.Text)
+        N = 10
 
 
         Dim x2, x3, x4, x5, x6, x7, x8, x9, x10 As Single
@@ -80,7 +80,7 @@ Partial Friend Class Form8
         ' as Me.r.
         Dim r As Single
 
-        ' Points are Ls/N apart and exactly ten are produced, so x10 = 10·Ls/N.
+        ' Points are Ls/N apart and exactly ten are produced, so x10 = Ls.
         r = Ls / N
         x1 = r
         ' Cubic offset y = x³ / (6 A²).

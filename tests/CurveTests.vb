@@ -281,6 +281,24 @@ Public Class CurveTests
     End Sub
 
     <Fact>
+    Public Sub Form8SpiralOfAFractionalPointCountEndsAtLs()
+        Child.Run("CurveTests.Form8FractionBody")
+    End Sub
+
+    Public Shared Sub Form8FractionBody()
+        Ui.NewProject()
+        Dim f = Form8With("s1")
+        Dim ls As Double = Math.Max(80 ^ 3 / (28 * 250), 13.65 * 80 * 0.08)
+        ' n is rounded to pick the routine with that many points; their last one lies at Ls.
+        For Each n As String In {"5.4", "6.4", "7.4", "8.4", "9.4", "10.4", "11.4", "12.4", "13.4", "14.4", "14.6"}
+            f.Text2.Text = n
+            f.Button2.PerformClick()
+            Dim x = Values(f.List1.Items)("x" & Math.Round(Val(n)))
+            Assert.InRange(Val(x), ls - 0.01, ls + 0.01)
+        Next
+    End Sub
+
+    <Fact>
     Public Sub Form8AllListsTheSavedCurves()
         Child.Run("CurveTests.Form8AllBody")
     End Sub
