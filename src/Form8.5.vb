@@ -11,8 +11,8 @@ Partial Friend Class Form8
         ' Runs first so the values listed and used below (Ls, DR, t1, T, a, tou, r) come from the
         ' current inputs. It sits before On Error, so a failure inside it is not routed to er.
         cm0_Click(cm0, New System.EventArgs())
-        ' Any runtime error from here jumps to er with no message, which can leave the list and
-        ' the drawing half built.
+        ' Any runtime error from here jumps to er, which shows its message; the list and the
+        ' drawing may be left half built.
         On Error GoTo er
 
 
@@ -26,10 +26,10 @@ Partial Friend Class Form8
         List1.Items.Add("A=  " & CStr(a))
         List1.Items.Add("tou =  " & CStr(tou))
         ' Val gives 0 for text that is not a number. Only fourteen points are ever produced, so
-        ' x14 = 14·Ls/N reaches Ls only when N is 14. For example, Ls=70 and N=10 give x14=98.
+        ' the step is Ls/14 and x14 reaches Ls whatever N is.
         N = Val(Text2.Text)
 
-        dx = Ls / N
+        dx = Ls / 14
         x1 = dx
         ' Cubic spiral offset y = x³/(6A²). For example, x=5 and A=50 give 125/15000 ≈ 0.008.
         y1 = (x1 ^ 3) / (6 * a ^ 2)
@@ -240,7 +240,8 @@ Partial Friend Class Form8
         CadApi.CadEntityPutColor(s, 3)
         CadApi.CadAddArcCSE(draw2.hDwg, x0 - T, y0, 0, x14 - T, y14, c, d, -1)
         CadApi2.CadUpdate(draw2.hDwg)
-
+        Exit Sub
 er:
+        MsgBox(Err.Description)
     End Sub
 End Class
