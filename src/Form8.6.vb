@@ -24,11 +24,10 @@ Partial Friend Class Form8
 		List1.Items.Add("T=  " & T)
 		List1.Items.Add("A=  " & a)
 		List1.Items.Add("tou =  " & tou)
-		N = Val(Text2.Text)
+		N = 15
 		Dim xi, xii, xiii As Single
 		Dim xiv As Single
-		' Fifteen points are always listed. They end at Ls only when Text2 is 15; otherwise the
-		' last lies at 15 * Ls / N.
+		' Fifteen points are always listed, and the last lies at Ls.
 		xi = Ls / N
 		x1 = xi
 		y1 = (x1 ^ 3) / (6 * (a ^ 2))
@@ -307,6 +306,7 @@ L0:
 		y1 = Round(y1, 3)
 
 		List1.Items.Add("x1=  " & x1 & "     y1=" & y1)
+		yi = y1
 		' li and yi leave the loop holding the last point, and X0 and Y0 build on it.
 		For k = 2 To N
 			li = li + x1 + (k - k)
