@@ -6,9 +6,9 @@ Partial Friend Class Form8
         ' Runs the cm0 handler before anything else. Ls, DR, t1, T, a and tou are read only after
         ' it returns.
         cm0_Click(cm0, New System.EventArgs())
-        ' Errors raised here jump to the end with no message. List rows and vertices added before
-        ' the error stay in place. Errors inside the cm0 handler called above are not covered by
-        ' this handler.
+        ' Errors raised here jump to the end, which shows their message. List rows and vertices
+        ' added before the error stay in place. Errors inside the cm0 handler called above are not
+        ' covered by this handler.
         On Error GoTo aha
 
         List1.Items.Add("Name=  " & Text1.Text)
@@ -252,6 +252,7 @@ Partial Friend Class Form8
 
 
 aha:
+        If Err.Number <> 0 Then MsgBox(Err.Description)
 
 
     End Sub

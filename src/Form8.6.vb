@@ -9,7 +9,7 @@ Partial Friend Class Form8
 	''' </summary>
 	Private Sub cm15_Click(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles cm15.Click
 		Call cm0_Click(cm0, New System.EventArgs())
-		' Any error from here on ends the handler with no message, and entities already added stay
+		' Any error from here on ends the handler with its message, and entities already added stay
 		' in the drawing.
 		On Error GoTo L0
 
@@ -240,6 +240,7 @@ Partial Friend Class Form8
 		CadApi2.CadUpdate(draw2.hDwg)
 
 L0:
+		If Err.Number <> 0 Then MsgBox(Err.Description)
 
 	End Sub
 	Private Sub cm16_Click(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles cm16.Click
@@ -419,5 +420,6 @@ L2:
 
 		CadApi2.CadUpdate(draw2.hDwg)
 L0:
+		If Err.Number <> 0 Then MsgBox(Err.Description)
 	End Sub
 End Class

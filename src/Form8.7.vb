@@ -8,7 +8,7 @@ Partial Friend Class Form8
         ' cm0_Click runs first, and Ls, DR, t1, T, a and tou are read from the form fields after
         ' it returns.
         Call cm0_Click(cm0, New System.EventArgs())
-        ' From here on, any error jumps to err_Renamed and leaves silently. List entries and
+        ' From here on, any error jumps to err_Renamed, which shows the error and leaves. List entries and
         ' drawing entities already added stay in place.
         On Error GoTo err_Renamed
         List1.Items.Add("Name=  " & Text1.Text)
@@ -121,6 +121,7 @@ Partial Friend Class Form8
         Call CadApi2.CadUpdate(My.Forms.draw2.hDwg)
         Exit Sub
 err_Renamed:
+        MsgBox(Err.Description)
 
     End Sub
     Private Sub cm5_Click(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles cm5.Click
@@ -239,6 +240,7 @@ err_Renamed:
         Call CadApi2.CadUpdate(My.Forms.draw2.hDwg)
         Exit Sub
 err_Renamed:
+        MsgBox(Err.Description)
 
     End Sub
 
@@ -372,6 +374,7 @@ err_Renamed:
         Call CadApi2.CadUpdate(My.Forms.draw2.hDwg)
         Exit Sub
 err_Renamed:
+        MsgBox(Err.Description)
 
     End Sub
 

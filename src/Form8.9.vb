@@ -11,8 +11,8 @@ Partial Friend Class Form8
 	''' </summary>
 	Private Sub cm9_Click(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles cm9.Click
 		cm0_Click(cm0, New System.EventArgs())
-		' From here on, any error jumps to er and simply ends the routine. The list and the
-		' drawing can be left half built.
+		' From here on, any error jumps to er, which shows it. The list and the drawing can be
+		' left half built.
 		On Error GoTo er
 		List1.Items.Add("Name=  " & Text1.Text)
 		List1.Items.Add("R=Rmin=  " & txt1.Text)
@@ -222,6 +222,7 @@ Partial Friend Class Form8
 		
 		CadApi2.CadUpdate(draw2.hDwg)
 er: 
+		If Err.Number <> 0 Then MsgBox(Err.Description)
 	End Sub
 	
 	Private Sub cmd1_Click(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles cmd1.Click

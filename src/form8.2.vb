@@ -59,7 +59,7 @@ Partial Friend Class Form8
         ' Recomputes the fields first, so the listing and drawing match the current inputs.
         cm0_Click(cm0, New System.EventArgs())
 
-        ' Any runtime error here ends the handler without a message.
+        ' Any runtime error here ends the handler with its message.
         On Error GoTo 3
         List1.Items.Add("Name=  " & Text1.Text)
         List1.Items.Add("R=Rmin=  " & txt1.Text)
@@ -234,5 +234,6 @@ Partial Friend Class Form8
         CadApi2.CadUpdate(draw2.hDwg)
 
 3:
+        If Err.Number <> 0 Then MsgBox(Err.Description)
     End Sub
 End Class
