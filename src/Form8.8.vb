@@ -12,10 +12,8 @@ Partial Friend Class Form8
         Dim cmd As String
         Dim x2, y2, x3, y3, x4, y4, x5, y5, x6, y6, x7, y7, xcc, ycc As Single
         Dim pline As Integer
-        ' Any error from here on jumps to finish silently. List entries and CAD entities added
-        ' before the error stay in place, and CadUpdate is skipped. Single division by zero does
-        ' not raise, so N = 0 (Val of an empty box) gives infinite or NaN coordinates instead of
-        ' jumping.
+        ' Any error from here on jumps to finish, where its message is shown. List entries and CAD
+        ' entities added before the error stay in place, and CadUpdate is skipped.
         On Error GoTo finish
 
         List1.Items.Add("Name=  " & Text1.Text)
@@ -37,7 +35,7 @@ Partial Friend Class Form8
         'محاسبه مختصات x,y نقاط كليدي
         '-----------------------------
         '--------------------------
-        N = Val(Text2.Text)
+        N = 7
         '------------------------------
         x1 = Ls / N
         ' Cubic parabola y = x³ / (6·A²), taken from the unrounded x. With Ls = 60, N = 6 and A² =
@@ -79,7 +77,7 @@ Partial Friend Class Form8
         List1.Items.Add("x6=  " & x6 & "     y6=  " & y6)
         '-------------------------
         x7 = x6 + x1
-        ' Seven points are always computed, so x7 ≈ 7·Ls/N, which equals Ls only when N is 7.
+        ' Seven points are always computed, so x7 ≈ Ls.
         y7 = (x7 ^ 3) / (6 * a ^ 2)
         x7 = System.Math.Round(x7, 3)
         y7 = System.Math.Round(y7, 3)
@@ -167,10 +165,10 @@ Partial Friend Class Form8
 
 ' Reached both on success and on error.
 finish:
+        If Err.Number <> 0 Then MsgBox(Err.Description)
     End Sub
     ''' <summary>
-    ''' Same steps as cm7_Click but with eight points, so x8 ≈ 8·Ls/N, which equals Ls only when N
-    ''' is 8.
+    ''' Same steps as cm7_Click but with eight points, so x8 ≈ Ls.
     ''' </summary>
     Private Sub cm8_Click(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles cm8.Click
         cm0_Click(cm0, New System.EventArgs())
@@ -199,7 +197,7 @@ finish:
         'محاسبه مختصات x,y نقاط كليدي
         '-----------------------------
         '--------------------------
-        N = Val(Text2.Text)
+        N = 8
         '------------------------------
         x1 = Ls / N
         y1 = (x1 ^ 3) / (6 * a ^ 2)
@@ -326,6 +324,7 @@ finish:
         CadApi.CadAddArcCSE(draw2.hDwg, x0 - T, y0, 0.0#, x8 - T, y8, xcc, ycc, -1)
         CadApi2.CadUpdate(draw2.hDwg)
 finish:
+        If Err.Number <> 0 Then MsgBox(Err.Description)
 
     End Sub
 End Class
