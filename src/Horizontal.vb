@@ -902,8 +902,8 @@ Public Class Horizontal
             DG1.Rows(I - 1).HeaderCell.Value = CStr(I)
             ' A vertex cell holding <NEW> is replaced by its 1-based row number, for example 3 for
             ' the third row. A blank vertex cell is replaced only when the cell below it is also
-            ' blank.
-            If (CStr(DG1.Rows(I - 1).Cells(0).Value) = "" Or CStr(DG1.Rows(I - 1).Cells(0).Value) = "<NEW>") And (CStr(DG1.Rows(I).Cells(0).Value) = "" Or CStr(DG1.Rows(I - 1).Cells(0).Value) = "<NEW>") Then
+            ' blank or is the new row.
+            If (CStr(DG1.Rows(I - 1).Cells(0).Value) = "" Or CStr(DG1.Rows(I - 1).Cells(0).Value) = "<NEW>") And (CStr(DG1.Rows(I).Cells(0).Value) = "" Or CStr(DG1.Rows(I).Cells(0).Value) = "<NEW>") Then
                 DG1.Rows(I - 1).Cells(0).Value = I
             End If
         Next
@@ -1198,8 +1198,8 @@ Public Class Horizontal
             ' Field order must match the Input sequence in Horizontal_Load. X, Y and R go through
             ' Val, so "12.5m" is saved as 12.5 and non-numeric text as 0. Column 4 is not written,
             ' because column 3 holds the same kind.
-            WriteLine(Nf, CStr(DG1.Rows(i).Cells(0).Value), CStr(Val(DG1.Rows(i).Cells(1).Value)), CStr(Val(DG1.Rows(i).Cells(2).Value)), _
-            CStr(DG1.Rows(i).Cells(3).Value), CStr(Val(DG1.Rows(i).Cells(5).Value)), CStr(DG1.Rows(i).Cells(6).Value), CStr(DG1.Rows(i).Cells(7).Value), CStr(DG1.Rows(i).Cells(8).Value), CStr(DG1.Rows(i).Cells(9).Value), _
+            WriteLine(Nf, CStr(DG1.Rows(i).Cells(0).Value), Val(DG1.Rows(i).Cells(1).Value).ToString(System.Globalization.CultureInfo.InvariantCulture), Val(DG1.Rows(i).Cells(2).Value).ToString(System.Globalization.CultureInfo.InvariantCulture), _
+            CStr(DG1.Rows(i).Cells(3).Value), Val(DG1.Rows(i).Cells(5).Value).ToString(System.Globalization.CultureInfo.InvariantCulture), Convert.ToString(DG1.Rows(i).Cells(6).Value, System.Globalization.CultureInfo.InvariantCulture), CStr(DG1.Rows(i).Cells(7).Value), CStr(DG1.Rows(i).Cells(8).Value), CStr(DG1.Rows(i).Cells(9).Value), _
             CStr(DG1.Rows(i).Cells(10).Value), CStr(DG1.Rows(i).Cells(11).Value), CStr(DG1.Rows(i).Cells(12).Value), CStr(DG1.Rows(i).Cells(13).Value), CStr(DG1.Rows(i).Cells(14).Value), _
             CStr(DG1.Rows(i).Cells(15).Value), CStr(DG1.Rows(i).Cells(16).Value), CStr(DG1.Rows(i).Cells(17).Value))
 

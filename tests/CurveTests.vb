@@ -480,6 +480,22 @@ Public Class CurveTests
     End Sub
 
     <Fact>
+    Public Sub AlignmentTableSavesPointDecimalsUnderACommaLocale()
+        Child.Run("CurveTests.CommaLocaleBody")
+    End Sub
+
+    Public Shared Sub CommaLocaleBody()
+        Dim p As String = Ui.NewProject()
+        IO.File.WriteAllLines(p & "_horizontal1.mpg", {Vertex("P1", "0", "0"), Vertex("P2", "250.5", "50", "C1", "150.5", "44.47"), Vertex("P3", "420", "300")})
+        FendeBex.language.menu_ena()
+        Threading.Thread.CurrentThread.CurrentCulture = New Globalization.CultureInfo("de-DE")
+        Ui.Forms.main.ToolStripMenuItem20.PerformClick()
+        Ui.Forms.Horizontal.Button1.PerformClick()
+        ' Val reads the saved numbers back, so they keep the point whatever the locale.
+        Assert.Contains("""P2"",""250.5"",""50"",""C1"",""150.5""", IO.File.ReadAllText(p & "_horizontal1.mpg"))
+    End Sub
+
+    <Fact>
     Public Sub DueNorthAndSouthTangentsGiveTheTrueDeltaAndCentre()
         Child.Run("CurveTests.DueNorthBody")
     End Sub
