@@ -48,11 +48,13 @@ Partial Module Mmasahat
             x13 = -Val(hajm.t15.Text)
             y13 = Val(hajm.t16.Text)
 
-            ' The 13 set above is replaced here, so the count never goes past 11. The checks run
-            ' from point 11 down to point 4, and the last true one wins, so the earliest all-zero
+            ' The count starts again at 13 here. The checks run
+            ' from point 13 down to point 4, and the last true one wins, so the earliest all-zero
             ' point fixes the count.
-            nchap1 = 11
+            nchap1 = 13
             ' A point that really lies at exactly 0,0 also ends the polygon at that point.
+            If x13 = 0 And y13 = 0 Then nchap1 = 12
+            If x12 = 0 And y12 = 0 Then nchap1 = 11
             If x11 = 0 And y11 = 0 Then nchap1 = 10
             If x10 = 0 And y10 = 0 Then nchap1 = 9
             If x9 = 0 And y9 = 0 Then nchap1 = 8

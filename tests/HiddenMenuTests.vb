@@ -95,16 +95,7 @@ Public Class HiddenMenuTests
     ''' a 1:2 fill slope: each half is 23.157 m² of fill (type A, case 1).
     ''' </summary>
     Public Shared Sub ComputeFillSection()
-        Ui.Forms.main.Show()
-        Ui.Pump()
-        Dim s = Ui.Forms.satherah
-        s.txt1.Text = "3.5" : s.txt1r.Text = "3.5"
-        s.txt2.Text = "1.5" : s.txt2r.Text = "1.5"
-        s.txt33.Text = "1.1458" : s.txt3.Text = "1.1458"
-        s.txt4.Text = "26.565" : s.txt4r.Text = "26.565"
-        s.txt5.Text = "45" : s.txt5r.Text = "45"
-        s.txt6.Text = "1" : s.txt6r.Text = "1"
-        s.txt7.Text = "0.5" : s.txt7r.Text = "0.5"
+        Template()
         Dim h = Ui.Forms.hajm
         h.txt1.Text = "1" : h.txt4.Text = "100" : h.txt5.Text = "97"
         h.txt6.Text = "2" : h.txt7.Text = "2"
@@ -115,5 +106,54 @@ Public Class HiddenMenuTests
         Assert.Equal(46.314, Val(h.txtfill.Text), 2)
         Assert.Equal(0.0, Val(h.txtcut.Text))
         Assert.Equal(New String() {"1", "halat=  A", "Fill=  " & h.txtfill.Text, "Cut=  0"}, h.List1.Items.Cast(Of String)().ToArray())
+    End Sub
+
+    ''' <summary>
+    ''' Shows main and gives both sides a 3.5 m lane and a 1.5 m shoulder at 2 %, a 1:2 slope, a
+    ''' ditch 0.5 m deep and 1 m wide, and a 45° back-slope.
+    ''' </summary>
+    Private Shared Sub Template()
+        Ui.Forms.main.Show()
+        Ui.Pump()
+        Dim s = Ui.Forms.satherah
+        s.txt1.Text = "3.5" : s.txt1r.Text = "3.5"
+        s.txt2.Text = "1.5" : s.txt2r.Text = "1.5"
+        s.txt33.Text = "1.1458" : s.txt3.Text = "1.1458"
+        s.txt4.Text = "26.565" : s.txt4r.Text = "26.565"
+        s.txt5.Text = "45" : s.txt5r.Text = "45"
+        s.txt6.Text = "1" : s.txt6r.Text = "1"
+        s.txt7.Text = "0.5" : s.txt7r.Text = "0.5"
+    End Sub
+
+    ''' <summary>Puts the offset/level pairs into hajm's boxes t1..t16 or tt1..tt16.</summary>
+    Private Shared Sub Ground(ByVal box As String, ByVal ParamArray xy() As String)
+        For k As Integer = 1 To 16
+            Ui.Forms.hajm.Controls.Find(box & k, True)(0).Text = If(k <= xy.Length, xy(k - 1), "")
+        Next
+    End Sub
+
+    <Fact>
+    Public Sub HajmC2TakesAllEightGroundPointsOfAMixedSection()
+        Child.Run("HiddenMenuTests.ComputeMixedSection")
+    End Sub
+
+    ''' <summary>
+    ''' Project 100 over ground 99 at the centreline. On the left, eight ground points rise to
+    ''' 99.36 at 3 m, dip to 99.1 at 3.5 m and reach 99.3 at 4 m; the fill slope meets the
+    ''' extension of the last segment between shoulder and ditch (case 7, type C). Its fill runs
+    ''' through all eight points, 3.517 m², to which the flat right side at 99 adds 5.559 m²; the
+    ''' ditch beyond is 2.179 m² of cut.
+    ''' </summary>
+    Public Shared Sub ComputeMixedSection()
+        Template()
+        Dim h = Ui.Forms.hajm
+        Dim rising() As String = {"0.5", "99.06", "1", "99.12", "1.5", "99.18", "2", "99.24", "2.5", "99.3", "3", "99.36", "3.5", "99.1", "4", "99.3"}
+        h.txt1.Text = "1" : h.txt4.Text = "100" : h.txt5.Text = "99"
+        Ground("t", rising) : h.txt6.Text = "8"
+        Ground("tt", "5", "99", "30", "99") : h.txt7.Text = "2"
+        Ui.Forms.main.FghToolStripMenuItem.PerformClick()
+        Assert.Equal("C", h.txttype.Text)
+        Assert.Equal(9.076, Val(h.txtfill.Text), 3)
+        Assert.Equal(2.179, Val(h.txtcut.Text), 3)
     End Sub
 End Class
