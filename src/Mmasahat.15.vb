@@ -44,7 +44,9 @@ Partial Module Mmasahat
             y13 = Val(hajm.tt16.Text)
             ' Val turns empty or non-numeric text into 0, so hajm fields left blank give (0,0)
             ' points. This block is the only one where such points shorten the count.
-            nrast1 = 11
+            nrast1 = 13
+            If x13 = 0 And y13 = 0 Then nrast1 = 12
+            If x12 = 0 And y12 = 0 Then nrast1 = 11
             If x11 = 0 And y11 = 0 Then nrast1 = 10
             If x10 = 0 And y10 = 0 Then nrast1 = 9
             If x9 = 0 And y9 = 0 Then nrast1 = 8

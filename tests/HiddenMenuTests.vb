@@ -133,8 +133,8 @@ Public Class HiddenMenuTests
     End Sub
 
     <Fact>
-    Public Sub HajmC2TakesAllEightGroundPointsOfAMixedSection()
-        Child.Run("HiddenMenuTests.ComputeMixedSection")
+    Public Sub HajmC2TakesAllEightGroundPointsOfMixedSections()
+        Child.Run("HiddenMenuTests.ComputeMixedSections")
     End Sub
 
     ''' <summary>
@@ -144,7 +144,7 @@ Public Class HiddenMenuTests
     ''' through all eight points, 3.517 m², to which the flat right side at 99 adds 5.559 m²; the
     ''' ditch beyond is 2.179 m² of cut.
     ''' </summary>
-    Public Shared Sub ComputeMixedSection()
+    Public Shared Sub ComputeMixedSections()
         Template()
         Dim h = Ui.Forms.hajm
         Dim rising() As String = {"0.5", "99.06", "1", "99.12", "1.5", "99.18", "2", "99.24", "2.5", "99.3", "3", "99.36", "3.5", "99.1", "4", "99.3"}
@@ -153,6 +153,13 @@ Public Class HiddenMenuTests
         Ground("tt", "5", "99", "30", "99") : h.txt7.Text = "2"
         Ui.Forms.main.FghToolStripMenuItem.PerformClick()
         Assert.Equal("C", h.txttype.Text)
+        Assert.Equal(9.076, Val(h.txtfill.Text), 3)
+        Assert.Equal(2.179, Val(h.txtcut.Text), 3)
+        ' The mirror image is case 8 (type D), with the same areas.
+        Ground("t", "5", "99", "30", "99") : h.txt6.Text = "2"
+        Ground("tt", rising) : h.txt7.Text = "8"
+        Ui.Forms.main.FghToolStripMenuItem.PerformClick()
+        Assert.Equal("D", h.txttype.Text)
         Assert.Equal(9.076, Val(h.txtfill.Text), 3)
         Assert.Equal(2.179, Val(h.txtcut.Text), 3)
     End Sub
