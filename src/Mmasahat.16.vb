@@ -26,11 +26,9 @@ Partial Module Mmasahat
         ' one of the two paths ever runs.
         If mokhtasat1.txt41h.Text = "" Then
 
-            ' The text is compared with a number, so it is converted to Double first: "1" and
-            ' "1.0" both match. Empty or non-numeric text in txt6 raises InvalidCastException
-            ' here, before any point is read. A value outside 1 to 8 matches no block and leaves
-            ' SFillchap unchanged.
-            If hajm.txt6.Text = 1 Then
+            ' Val reads the text as a number: "1" and "1.0" both match, and empty or non-numeric
+            ' text gives 0. A value outside 1 to 8 matches no block and leaves SFillchap unchanged.
+            If Val(hajm.txt6.Text) = 1 Then
                 ' One slope point: 4 fixed points + 1 + the closing point = 6 vertices. The count
                 ' goes into masahat.Text2 and equals the number of tx/ty pairs filled in below.
                 nchap1 = 6
@@ -83,7 +81,7 @@ Partial Module Mmasahat
             ' Two slope points give 7 vertices. The pairs are entered highest first, t3/t4 then
             ' t1/t2, so t1/t2 always sits just before the closing point. Swapping them changes the
             ' outline that masahat receives.
-            If hajm.txt6.Text = 2 Then
+            If Val(hajm.txt6.Text) = 2 Then
                 nchap1 = 7
                 x1 = mokhtasat1.txt1.Text
                 y1 = mokhtasat1.txt2.Text
@@ -121,7 +119,7 @@ Partial Module Mmasahat
                 SFillchap = masahat.Text1.Text
             End If
             ' Three slope points give 8 vertices, taken from t5/t6, t3/t4, t1/t2 in that order.
-            If hajm.txt6.Text = 3 Then
+            If Val(hajm.txt6.Text) = 3 Then
                 nchap1 = 8
                 x1 = mokhtasat1.txt1.Text
                 y1 = mokhtasat1.txt2.Text
@@ -163,7 +161,7 @@ Partial Module Mmasahat
                 SFillchap = masahat.Text1.Text
             End If
             ' Four slope points give 9 vertices: t7/t8 down to t1/t2, then txt19/txt20 as tx9/ty9.
-            If hajm.txt6.Text = 4 Then
+            If Val(hajm.txt6.Text) = 4 Then
                 nchap1 = 9
 
                 x1 = mokhtasat1.txt1.Text
@@ -211,7 +209,7 @@ Partial Module Mmasahat
             End If
             ' Five slope points give 10 vertices: t9/t10 down to t1/t2, then the closing point as
             ' tx10/ty10.
-            If hajm.txt6.Text = 5 Then
+            If Val(hajm.txt6.Text) = 5 Then
                 nchap1 = 10
 
                 x1 = mokhtasat1.txt1.Text
@@ -263,7 +261,7 @@ Partial Module Mmasahat
             End If
             ' Six slope points give 11 vertices: t11/t12 down to t1/t2, then the closing point as
             ' tx11/ty11.
-            If hajm.txt6.Text = 6 Then
+            If Val(hajm.txt6.Text) = 6 Then
                 nchap1 = 11
 
                 x1 = mokhtasat1.txt1.Text
@@ -319,7 +317,7 @@ Partial Module Mmasahat
             End If
             ' Seven slope points give 12 vertices: t13/t14 down to t1/t2, then the closing point
             ' as tx12/ty12.
-            If hajm.txt6.Text = 7 Then
+            If Val(hajm.txt6.Text) = 7 Then
                 nchap1 = 12
 
                 x1 = mokhtasat1.txt1.Text
@@ -379,7 +377,7 @@ Partial Module Mmasahat
             End If
             ' Eight slope points give 13 vertices, using t15/t16 down to t1/t2 and fields tx1 to
             ' tx13. This is the largest count the txt6 path handles.
-            If hajm.txt6.Text = 8 Then
+            If Val(hajm.txt6.Text) = 8 Then
                 nchap1 = 13
 
                 x1 = mokhtasat1.txt1.Text
@@ -448,9 +446,9 @@ Partial Module Mmasahat
         ' hajm.tt*.
         If mokhtasat1.txt51h.Text = "" Then
 
-            ' As with txt6, the text is converted to Double for the comparison. Empty or
-            ' non-numeric txt7 throws here. A value outside 1 to 8 leaves SFillrast unchanged.
-            If hajm.txt7.Text = 1 Then
+            ' As with txt6, Val reads the text as a number, and empty or non-numeric txt7 gives 0.
+            ' A value outside 1 to 8 leaves SFillrast unchanged.
+            If Val(hajm.txt7.Text) = 1 Then
                 ' One slope point: 4 + 1 + 1 = 6 vertices.
                 nrast1 = 6
                 x1 = mokhtasat1.txt1.Text
@@ -488,7 +486,7 @@ Partial Module Mmasahat
 
             End If
             ' Two slope points give 7 vertices, with tt3/tt4 entered before tt1/tt2.
-            If hajm.txt7.Text = 2 Then
+            If Val(hajm.txt7.Text) = 2 Then
                 nrast1 = 7
                 x1 = mokhtasat1.txt1.Text
                 y1 = mokhtasat1.txt2.Text
@@ -525,7 +523,7 @@ Partial Module Mmasahat
                 SFillrast = masahat.Text1.Text
             End If
             ' Three slope points give 8 vertices: tt5/tt6, tt3/tt4, tt1/tt2.
-            If hajm.txt7.Text = 3 Then
+            If Val(hajm.txt7.Text) = 3 Then
                 nrast1 = 8
                 x1 = mokhtasat1.txt1.Text
                 y1 = mokhtasat1.txt2.Text
@@ -566,7 +564,7 @@ Partial Module Mmasahat
                 SFillrast = masahat.Text1.Text
             End If
             ' Four slope points give 9 vertices.
-            If hajm.txt7.Text = 4 Then
+            If Val(hajm.txt7.Text) = 4 Then
                 nrast1 = 9
 
                 x1 = mokhtasat1.txt1.Text
@@ -612,7 +610,7 @@ Partial Module Mmasahat
                 SFillrast = masahat.Text1.Text
             End If
             ' Five slope points give 10 vertices.
-            If hajm.txt7.Text = 5 Then
+            If Val(hajm.txt7.Text) = 5 Then
                 nrast1 = 10
 
                 x1 = mokhtasat1.txt1.Text
@@ -662,7 +660,7 @@ Partial Module Mmasahat
                 SFillrast = masahat.Text1.Text
             End If
             ' Six slope points give 11 vertices.
-            If hajm.txt7.Text = 6 Then
+            If Val(hajm.txt7.Text) = 6 Then
                 nrast1 = 11
 
                 x1 = mokhtasat1.txt1.Text
@@ -716,7 +714,7 @@ Partial Module Mmasahat
                 SFillrast = masahat.Text1.Text
             End If
             ' Seven slope points give 12 vertices.
-            If hajm.txt7.Text = 7 Then
+            If Val(hajm.txt7.Text) = 7 Then
                 nrast1 = 12
 
                 x1 = mokhtasat1.txt1.Text
@@ -774,7 +772,7 @@ Partial Module Mmasahat
                 SFillrast = masahat.Text1.Text
             End If
             ' Eight slope points give 13 vertices, using tt15/tt16 down to tt1/tt2.
-            If hajm.txt7.Text = 8 Then
+            If Val(hajm.txt7.Text) = 8 Then
                 nrast1 = 13
 
                 x1 = mokhtasat1.txt1.Text

@@ -15,7 +15,7 @@ Partial Module Mmasahat
             ' Each hajm.txt6 test is its own If. The box holds one value, so at most one block
             ' runs. A value outside 1 to 8 runs no block, and SCutchap keeps whatever it held
             ' before.
-            If hajm.txt6.Text = 1 Then '  حجم سازه 1 -----------------------------------------------------------------------------hajm1 ptrn26  
+            If Val(hajm.txt6.Text) = 1 Then '  حجم سازه 1 -----------------------------------------------------------------------------hajm1 ptrn26  
                 ' The point count is 6 plot corners plus 1 step plus 1 closing point, giving 8. It
                 ' must equal the number of tx/ty pairs filled below.
                 nchap1 = 8 ' **************************
@@ -80,7 +80,7 @@ Partial Module Mmasahat
             End If
             ' Two steps give 6 + 2 + 1 = 9 points. Example: with t1=3, t2=10, t3=5, t4=20 the
             ' result is x7=-5, y7=20, x8=-3, y8=10, and then point 9 comes from txt19/txt20.
-            If hajm.txt6.Text = 2 Then '  حجم سازه 2 -----------------------------------------------------------------------------hajm2   ptrn27
+            If Val(hajm.txt6.Text) = 2 Then '  حجم سازه 2 -----------------------------------------------------------------------------hajm2   ptrn27
                 nchap1 = 9
                 x1 = mokhtasat1.txt1.Text
                 y1 = mokhtasat1.txt2.Text
@@ -195,7 +195,7 @@ Partial Module Mmasahat
 
             ' Four steps give 6 + 4 + 1 = 11 points. This is the same count as the three-step
             ' block, but here each step appears once.
-            If hajm.txt6.Text = 4 Then '  حجم سازه 4 -----------------------------------------------------------------------------hajm4      ptrn29
+            If Val(hajm.txt6.Text) = 4 Then '  حجم سازه 4 -----------------------------------------------------------------------------hajm4      ptrn29
                 nchap1 = 11
 
                 x1 = mokhtasat1.txt1.Text
@@ -252,7 +252,7 @@ Partial Module Mmasahat
                 SCutchap = masahat.Text1.Text           '--------------------------End of hajm 4
             End If
             ' Five steps give 6 + 5 + 1 = 12 points.
-            If hajm.txt6.Text = 5 Then '  حجم سازه 5 -----------------------------------------------------------------------------hajm5    ptrn30
+            If Val(hajm.txt6.Text) = 5 Then '  حجم سازه 5 -----------------------------------------------------------------------------hajm5    ptrn30
                 nchap1 = 12
 
                 x1 = mokhtasat1.txt1.Text
@@ -317,7 +317,7 @@ Partial Module Mmasahat
                 SCutchap = masahat.Text1.Text           '--------------------------End of hajm5
             End If
             ' Six steps give 6 + 6 + 1 = 13 points.
-            If hajm.txt6.Text = 6 Then '  حجم سازه 6 -----------------------------------------------------------------------مکعب با زاویه مایل چون طول زمین بلند تر بود      ptrn51
+            If Val(hajm.txt6.Text) = 6 Then '  حجم سازه 6 -----------------------------------------------------------------------مکعب با زاویه مایل چون طول زمین بلند تر بود      ptrn51
                 nchap1 = 13
                 x1 = mokhtasat1.txt1.Text
                 y1 = mokhtasat1.txt2.Text
@@ -384,7 +384,7 @@ Partial Module Mmasahat
             End If
 
             ' Seven steps give 6 + 7 + 1 = 14 points.
-            If hajm.txt6.Text = 7 Then '  حجم سازه 7 -----------------------------------------------------------------------مکعب با زاویه مایل چون طول زمین بلند تر بود      ptrn27
+            If Val(hajm.txt6.Text) = 7 Then '  حجم سازه 7 -----------------------------------------------------------------------مکعب با زاویه مایل چون طول زمین بلند تر بود      ptrn27
                 nchap1 = 14
 
                 x1 = mokhtasat1.txt1.Text
@@ -455,7 +455,7 @@ Partial Module Mmasahat
 
             ' Eight steps give 6 + 8 + 1 = 15 points. This is the largest outline here and fills
             ' tx15/ty15.
-            If hajm.txt6.Text = 8 Then '  حجم سازه 8 -----------------------------------------------------------------------مکعب با زاویه مایل چون طول زمین بلند تر بود      ptrn27
+            If Val(hajm.txt6.Text) = 8 Then '  حجم سازه 8 -----------------------------------------------------------------------مکعب با زاویه مایل چون طول زمین بلند تر بود      ptrn27
                 nchap1 = 15
 
                 x1 = mokhtasat1.txt1.Text

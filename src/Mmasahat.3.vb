@@ -11,10 +11,9 @@ Partial Module Mmasahat
 		' branch matches.
 		SFillrast = 0
 		If mokhtasat1.txt55h.Text = "" Then
-			' hajm.txt7 is compared as a number, not as text. Text that cannot be read as a
-			' number, empty text included, raises an InvalidCastException at this first test. A
+			' hajm.txt7 is read as a number through Val, so empty or non-numeric text gives 0. A
 			' count outside 1 to 8 runs no branch and leaves SCutrast unchanged.
-			If hajm.txt7.Text = 1 Then
+			If Val(hajm.txt7.Text) = 1 Then
 				' nrast1 is always 7 plus the count: six fixed points from mokhtasat1, the extra
 				' points from hajm, and one last point from txt19/txt20. A count of 1 gives 8, and
 				' a count of 8 gives 15.
@@ -76,7 +75,7 @@ Partial Module Mmasahat
 				' SCutrast is overwritten only inside a matching branch.
 				SCutrast = masahat.Text1.Text
 			End If
-			If hajm.txt7.Text = 2 Then
+			If Val(hajm.txt7.Text) = 2 Then
 				nrast1 = 9
 				x1 = mokhtasat1.txt1.Text
 				y1 = mokhtasat1.txt2.Text
@@ -125,7 +124,7 @@ Partial Module Mmasahat
 				masahat.draw1_masahat()
 				SCutrast = masahat.Text1.Text
 			End If
-			If hajm.txt7.Text = 3 Then
+			If Val(hajm.txt7.Text) = 3 Then
 				nrast1 = 10
 				x1 = mokhtasat1.txt1.Text
 				y1 = mokhtasat1.txt2.Text
@@ -173,7 +172,7 @@ Partial Module Mmasahat
 				masahat.draw1_masahat()
 				SCutrast = masahat.Text1.Text
 			End If
-			If hajm.txt7.Text = 4 Then
+			If Val(hajm.txt7.Text) = 4 Then
 				nrast1 = 11
 				x1 = mokhtasat1.txt1.Text
 				y1 = mokhtasat1.txt2.Text
@@ -225,7 +224,7 @@ Partial Module Mmasahat
 				masahat.draw1_masahat()
 				SCutrast = masahat.Text1.Text
 			End If
-			If hajm.txt7.Text = 5 Then
+			If Val(hajm.txt7.Text) = 5 Then
 				nrast1 = 12
 				x1 = mokhtasat1.txt1.Text
 				y1 = mokhtasat1.txt2.Text
@@ -281,7 +280,7 @@ Partial Module Mmasahat
 				masahat.draw1_masahat()
 				SCutrast = masahat.Text1.Text
 			End If
-			If hajm.txt7.Text = 6 Then
+			If Val(hajm.txt7.Text) = 6 Then
 				nrast1 = 13
 				x1 = mokhtasat1.txt1.Text
 				y1 = mokhtasat1.txt2.Text
@@ -341,7 +340,7 @@ Partial Module Mmasahat
 				masahat.draw1_masahat()
 				SCutrast = masahat.Text1.Text
 			End If
-			If hajm.txt7.Text = 7 Then
+			If Val(hajm.txt7.Text) = 7 Then
 				nrast1 = 14
 				x1 = mokhtasat1.txt1.Text
 				y1 = mokhtasat1.txt2.Text
@@ -407,7 +406,7 @@ Partial Module Mmasahat
 			End If
 			' A count of 8 is reachable only through hajm.txt7. It uses every pair from tt1/tt2 to
 			' tt15/tt16.
-			If hajm.txt7.Text = 8 Then
+			If Val(hajm.txt7.Text) = 8 Then
 				nrast1 = 15
 				x1 = mokhtasat1.txt1.Text
 				y1 = mokhtasat1.txt2.Text

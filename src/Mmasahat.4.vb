@@ -13,10 +13,9 @@ Partial Module Mmasahat
         ' whole branch, and the branch below handles only "1" to "7", so "8" or any other value
         ' there leaves SFillchap as it was.
         If mokhtasat1.txt41h.Text = "" Then
-            ' Text is compared with a number here, so VB converts the text to a number first. "1"
-            ' and "1.0" both match, while blank or non-numeric text cannot be converted and raises
-            ' an error instead of falling through to the next test.
-            If hajm.txt6.Text = 1 Then
+            ' Val reads the text as a number, so "1" and "1.0" both match, while blank or
+            ' non-numeric text gives 0 and runs no block.
+            If Val(hajm.txt6.Text) = 1 Then
                 ' nchap1 is the total point count written to the form: 4 corners, N extra points
                 ' and 1 closing point, so N + 5. With N = 1 that gives 6; with N = 8 it gives 13.
                 nchap1 = 6
@@ -63,7 +62,7 @@ Partial Module Mmasahat
                 ' as those calls left it.
                 SFillchap = masahat.Text1.Text
             End If
-            If hajm.txt6.Text = 2 Then
+            If Val(hajm.txt6.Text) = 2 Then
                 nchap1 = 7
                 x1 = mokhtasat1.txt1.Text
                 y1 = mokhtasat1.txt2.Text
@@ -103,7 +102,7 @@ Partial Module Mmasahat
                 kadr()
                 SFillchap = masahat.Text1.Text
             End If
-            If hajm.txt6.Text = 3 Then
+            If Val(hajm.txt6.Text) = 3 Then
                 nchap1 = 8
                 x1 = mokhtasat1.txt1.Text
                 y1 = mokhtasat1.txt2.Text
@@ -146,7 +145,7 @@ Partial Module Mmasahat
                 kadr()
                 SFillchap = masahat.Text1.Text
             End If
-            If hajm.txt6.Text = 4 Then
+            If Val(hajm.txt6.Text) = 4 Then
                 nchap1 = 9
                 x1 = mokhtasat1.txt1.Text
                 y1 = mokhtasat1.txt2.Text
@@ -194,7 +193,7 @@ Partial Module Mmasahat
             ' Each count N reads the boxes t1 through t(2N), so a larger count reaches further
             ' into the volume screen. Any of those x boxes left blank becomes a 0 coordinate
             ' through Val.
-            If hajm.txt6.Text = 5 Then
+            If Val(hajm.txt6.Text) = 5 Then
                 nchap1 = 10
                 x1 = mokhtasat1.txt1.Text
                 y1 = mokhtasat1.txt2.Text
@@ -243,7 +242,7 @@ Partial Module Mmasahat
                 kadr()
                 SFillchap = masahat.Text1.Text
             End If
-            If hajm.txt6.Text = 6 Then
+            If Val(hajm.txt6.Text) = 6 Then
                 nchap1 = 11
                 x1 = mokhtasat1.txt1.Text
                 y1 = mokhtasat1.txt2.Text
@@ -296,7 +295,7 @@ Partial Module Mmasahat
                 kadr()
                 SFillchap = masahat.Text1.Text
             End If
-            If hajm.txt6.Text = 7 Then
+            If Val(hajm.txt6.Text) = 7 Then
                 nchap1 = 12
                 x1 = mokhtasat1.txt1.Text
                 y1 = mokhtasat1.txt2.Text
@@ -353,7 +352,7 @@ Partial Module Mmasahat
                 kadr()
                 SFillchap = masahat.Text1.Text
             End If
-            If hajm.txt6.Text = 8 Then
+            If Val(hajm.txt6.Text) = 8 Then
                 nchap1 = 13
                 x1 = mokhtasat1.txt1.Text
                 y1 = mokhtasat1.txt2.Text

@@ -21,10 +21,10 @@ Partial Module Mmasahat
         ' only "1" to "7". Any other text, including "8", leaves SFillrast unchanged from before
         ' this call.
         If mokhtasat1.txt51h.Text = "" Then
-            ' With Option Strict Off, this compares the text to the number 1 as numbers, so text
-            ' such as "1.0" also matches. The string tests on txt51h below match only the exact
+            ' Val reads the text as a number, so text such as "1.0" also matches, and empty or
+            ' non-numeric text gives 0. The string tests on txt51h below match only the exact
             ' characters, so " 7" or "07" select nothing there.
-            If hajm.txt7.Text = 1 Then
+            If Val(hajm.txt7.Text) = 1 Then
                 nrast1 = 6
 
                 ' Points 1 to 4 come from the same mokhtasat1 fields in every block: txt1/txt2,
@@ -94,7 +94,7 @@ Partial Module Mmasahat
 
             End If
             ' Count 2 adds tt3/tt4 ahead of tt1/tt2. The closing point moves to index 7.
-            If hajm.txt7.Text = 2 Then
+            If Val(hajm.txt7.Text) = 2 Then
                 nrast1 = 7
 
                 x1 = mokhtasat1.txt1.Text
@@ -156,7 +156,7 @@ Partial Module Mmasahat
             End If
 
             ' Count 3 takes three intermediate pairs, so the closing point becomes point 8.
-            If hajm.txt7.Text = 3 Then
+            If Val(hajm.txt7.Text) = 3 Then
                 nrast1 = 8
 
                 x1 = mokhtasat1.txt1.Text
@@ -227,7 +227,7 @@ Partial Module Mmasahat
             End If
 
             ' Count 4 starts the intermediate run at tt7/tt8. Nine vertices in all.
-            If hajm.txt7.Text = 4 Then
+            If Val(hajm.txt7.Text) = 4 Then
                 nrast1 = 9
 
                 x1 = mokhtasat1.txt1.Text
@@ -298,7 +298,7 @@ Partial Module Mmasahat
             End If
 
             ' Count 5 starts at tt9/tt10. The closing point goes into tx10/ty10.
-            If hajm.txt7.Text = 5 Then
+            If Val(hajm.txt7.Text) = 5 Then
                 nrast1 = 10
 
                 x1 = mokhtasat1.txt1.Text
@@ -373,7 +373,7 @@ Partial Module Mmasahat
             End If
 
             ' Count 6 starts at tt11/tt12. Eleven vertices.
-            If hajm.txt7.Text = 6 Then
+            If Val(hajm.txt7.Text) = 6 Then
                 nrast1 = 11
 
                 x1 = mokhtasat1.txt1.Text
@@ -453,7 +453,7 @@ Partial Module Mmasahat
             End If
 
             ' Count 7 starts at tt13/tt14. Twelve vertices, the same as the txt51h "7" block.
-            If hajm.txt7.Text = 7 Then
+            If Val(hajm.txt7.Text) = 7 Then
                 nrast1 = 12
 
                 x1 = mokhtasat1.txt1.Text
@@ -538,7 +538,7 @@ Partial Module Mmasahat
             End If
             ' A count of 8 is the largest handled. It uses tt1 to tt16 and fills up to tx13/ty13.
             ' The txt51h path has no block for 8.
-            If hajm.txt7.Text = 8 Then
+            If Val(hajm.txt7.Text) = 8 Then
                 nrast1 = 13
 
                 x1 = mokhtasat1.txt1.Text
