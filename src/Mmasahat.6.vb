@@ -132,6 +132,12 @@ Partial Module Mmasahat
 		masahat.ty5.Text = y5
 		masahat.tx6.Text = x6
 		masahat.ty6.Text = y6
+		masahat.tx7.Text = x7
+		masahat.ty7.Text = y7
+		masahat.tx8.Text = x8
+		masahat.ty8.Text = y8
+		masahat.tx9.Text = x9
+		masahat.ty9.Text = y9
 		masahat.pakk2()
 		masahat.draw1_masahat()
 
@@ -197,6 +203,12 @@ Partial Module Mmasahat
 		masahat.ty5.Text = y5
 		masahat.tx6.Text = x6
 		masahat.ty6.Text = y6
+		masahat.tx7.Text = x7
+		masahat.ty7.Text = y7
+		masahat.tx8.Text = x8
+		masahat.ty8.Text = y8
+		masahat.tx9.Text = x9
+		masahat.ty9.Text = y9
 		masahat.pakk2()
 		masahat.draw1_masahat()
 

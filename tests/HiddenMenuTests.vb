@@ -163,4 +163,29 @@ Public Class HiddenMenuTests
         Assert.Equal(9.076, Val(h.txtfill.Text), 3)
         Assert.Equal(2.179, Val(h.txtcut.Text), 3)
     End Sub
+
+    <Fact>
+    Public Sub HajmC3DrawsAllGroundPointsOfAnUnknownSection()
+        Child.Run("HiddenMenuTests.DrawUnknownSection")
+    End Sub
+
+    ''' <summary>
+    ''' A project level equal to the ground at the centreline fits no case: the section is Unknown
+    ''' and only drawn. Each side's ground outline runs from the centreline through all eight
+    ''' points and back.
+    ''' </summary>
+    Public Shared Sub DrawUnknownSection()
+        Template()
+        Dim h = Ui.Forms.hajm
+        Dim rising() As String = {"5", "100.5", "10", "101", "15", "101.5", "20", "102", "25", "102.5", "30", "103", "35", "103.5", "40", "104"}
+        h.txt1.Text = "1" : h.txt4.Text = "100" : h.txt5.Text = "100"
+        Ground("t", rising) : h.txt6.Text = "8"
+        Ground("tt", rising) : h.txt7.Text = "8"
+        Ui.Forms.main.SfToolStripMenuItem.PerformClick()
+        Assert.Equal("Unknown", h.txttype.Text)
+        Dim outlines = Ui.Entities(Ui.Forms.draw1.hDwg).Where(Function(e) e.Kind = "POLYLINE").ToList()
+        Assert.Equal(4, outlines.Count)
+        Assert.Equal(New Double() {0, -5, -10, -15, -20, -25, -30, -35, -40, 0}, outlines(1).X)
+        Assert.Equal(New Double() {0, 5, 10, 15, 20, 25, 30, 35, 40, 0}, outlines(3).X)
+    End Sub
 End Class
