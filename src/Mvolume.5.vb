@@ -49,14 +49,14 @@ Partial Module Mvolume
             x1 = Val(k1)
             y1 = h1 - 92
             ' This is the chainage within its kilometre; 2345.67 gives 345.67.
-            id = CadApi.CadAddText2(draw1.hDwg, Math.Round(Val(Lxg(i)) - (Val(Lxg(i)) \ 1000) * 1000, 2), x1, y1 - 25, 0, 0, 3, 1, Math.PI / 2, 0)
+            id = CadApi.CadAddText2(draw1.hDwg, Math.Round(Val(Lxg(i)) - (Int(Val(Lxg(i))) \ 1000) * 1000, 2), x1, y1 - 25, 0, 0, 3, 1, Math.PI / 2, 0)
             CadApi.CadEntityPutColor(CInt(id), 5)
             x1 = Val(k1)
             y1 = h1 - 102
             ' The whole kilometres follow with " +", so 2345.67 shows as "2 +" above "345.67".
-            id = CadApi.CadAddText2(draw1.hDwg, Math.Round(Val(Lxg(i)) \ 1000, 2) & " +", x1, y1 - 25, 0, 0, 3, 1, Math.PI / 2, 0)
+            id = CadApi.CadAddText2(draw1.hDwg, Math.Round(Int(Val(Lxg(i))) \ 1000, 2) & " +", x1, y1 - 25, 0, 0, 3, 1, Math.PI / 2, 0)
             CadApi.CadEntityPutColor(CInt(id), 5)
-            If Val(Lxg(i - 1)) \ 1000 <> Val(Lxg(i)) \ 1000 Then
+            If Int(Val(Lxg(i - 1))) \ 1000 <> Int(Val(Lxg(i))) \ 1000 Then
                 id = CadApi.CadAddLine(draw1.hDwg, CSng(Lxg(i)) + 2, h1 - 103, 0, CSng(Lxg(i)) + 2, h1 - 130, 0)
                 CadApi.CadEntityPutColor(CInt(id), 20)
                 id = CadApi.CadAddLine(draw1.hDwg, CSng(Lxg(i)) + 2.2, h1 - 103, 0, CSng(Lxg(i)) + 2.2, h1 - 130, 0)

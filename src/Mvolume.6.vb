@@ -154,7 +154,7 @@ Partial Module Mvolume
 
 
             ' Splits the station into km and metres. Example: 12345.67 gives "KM= 12 + 345.67".
-            enti = CadApi.CadAddText2(draw1.hDwg, "KM= " & CStr(CLng(Val(g(i + 1))) \ 1000) & " + " & CStr(System.Math.Round(Val(g(i + 1)) - (CLng(Val(g(i + 1))) \ 1000) * 1000, 2)), g(i + 1) - 1.5, Yin(i + 1) * 10 + 29.5 + 22.5 + 10, 0, 0, 4, 1, 0, 0)
+            enti = CadApi.CadAddText2(draw1.hDwg, "KM= " & CStr(CLng(Int(Val(g(i + 1)))) \ 1000) & " + " & CStr(System.Math.Round(Val(g(i + 1)) - (CLng(Int(Val(g(i + 1)))) \ 1000) * 1000, 2)), g(i + 1) - 1.5, Yin(i + 1) * 10 + 29.5 + 22.5 + 10, 0, 0, 4, 1, 0, 0)
             Call CadApi.CadEntityPutColor(CInt(enti), 5)
 
             enti = CadApi.CadAddText2(draw1.hDwg, "Elev.= " & CStr(Yin(i + 1)), g(i + 1) - 1.5, Yin(i + 1) * 10 + 28 + 10 + 18.0, 0, 0, 4, 1, 0, 0)

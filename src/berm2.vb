@@ -78,8 +78,8 @@ Public Class berm2
             Input(f, a)
             ' Splits a station in metres into kilometre and metre parts, so 12345 shows as
             ' "12+345".
-            DG1.Rows.Item(i - 1).Cells(0).Value = (Val(s) \ 1000I) & "+" & (Val(s) - ((Val(s) \ 1000I) * 1000I))
-            DG1.Rows.Item(i - 1).Cells(1).Value = (Val(a) \ 1000I) & "+" & (Val(a) - ((Val(a) \ 1000I) * 1000I))
+            DG1.Rows.Item(i - 1).Cells(0).Value = (Int(Val(s)) \ 1000I) & "+" & (Val(s) - ((Int(Val(s)) \ 1000I) * 1000I))
+            DG1.Rows.Item(i - 1).Cells(1).Value = (Int(Val(a)) \ 1000I) & "+" & (Val(a) - ((Int(Val(a)) \ 1000I) * 1000I))
             ' The hidden columns 2 and 3 keep the raw metre values, and only those columns are
             ' written back on OK.
             DG1.Rows.Item(i - 1).Cells(2).Value = s
@@ -120,13 +120,13 @@ ll:
         DG1.Rows.Item(DG1.RowCount - 1).Cells(2).Value = comboF.Text
         DG1.Rows.Item(DG1.RowCount - 1).Cells(3).Value = ComboE.Text
 
-        DG1.Rows.Item(DG1.RowCount - 1).Cells(0).Value = (Val(comboF.Text) \ 1000I) & "+" & (Val(comboF.Text) - ((Val(comboF.Text) \ 1000I) * 1000I))
-        DG1.Rows.Item(DG1.RowCount - 1).Cells(1).Value = (Val(ComboE.Text) \ 1000I) & "+" & (Val(ComboE.Text) - ((Val(ComboE.Text) \ 1000I) * 1000I))
+        DG1.Rows.Item(DG1.RowCount - 1).Cells(0).Value = (Int(Val(comboF.Text)) \ 1000I) & "+" & (Val(comboF.Text) - ((Int(Val(comboF.Text)) \ 1000I) * 1000I))
+        DG1.Rows.Item(DG1.RowCount - 1).Cells(1).Value = (Int(Val(ComboE.Text)) \ 1000I) & "+" & (Val(ComboE.Text) - ((Int(Val(ComboE.Text)) \ 1000I) * 1000I))
     End Sub
 
 
     Private Sub comboF_SelectedIndexChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles comboF.SelectedIndexChanged
-        ToolTip1.SetToolTip(comboF, (Val(comboF.Text) \ 1000I) & "+" & (Val(comboF.Text) - ((Val(comboF.Text) \ 1000I) * 1000I)))
+        ToolTip1.SetToolTip(comboF, (Int(Val(comboF.Text)) \ 1000I) & "+" & (Val(comboF.Text) - ((Int(Val(comboF.Text)) \ 1000I) * 1000I)))
         ComboE.Items.Clear()
         Dim l As Single
         l = comboF.Text
@@ -138,7 +138,7 @@ ll:
         ComboE.SelectedIndex = 0
     End Sub
     Private Sub ComboE_SelectedIndexChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ComboE.SelectedIndexChanged
-        ToolTip1.SetToolTip(ComboE, (Val(ComboE.Text) \ 1000I) & "+" & (Val(ComboE.Text) - ((Val(ComboE.Text) \ 1000I) * 1000I)))
+        ToolTip1.SetToolTip(ComboE, (Int(Val(ComboE.Text)) \ 1000I) & "+" & (Val(ComboE.Text) - ((Int(Val(ComboE.Text)) \ 1000I) * 1000I)))
     End Sub
 
     Private Sub Button2_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button2.Click

@@ -83,8 +83,8 @@ Public Class Bridg
             Input(df, v)
             Input(df, s1)
             ' Stations are stored in metres and shown as km+m, e.g. 12345 gives "12+345".
-            DG1.Rows(g - 1).Cells(0).Value = CStr(Val(a) \ 1000) & "+" & CStr(Val(a) - (Val(a) \ 1000) * 1000)
-            DG1.Rows(g - 1).Cells(1).Value = CStr(Val(t) \ 1000) & "+" & CStr(Val(t) - (Val(t) \ 1000) * 1000)
+            DG1.Rows(g - 1).Cells(0).Value = CStr(Int(Val(a)) \ 1000) & "+" & CStr(Val(a) - (Int(Val(a)) \ 1000) * 1000)
+            DG1.Rows(g - 1).Cells(1).Value = CStr(Int(Val(t)) \ 1000) & "+" & CStr(Val(t) - (Int(Val(t)) \ 1000) * 1000)
             DG1.Rows(g - 1).Cells(2).Value = a
             DG1.Rows(g - 1).Cells(3).Value = t
             DG1.Rows(g - 1).Cells(4).Value = v
@@ -126,13 +126,13 @@ err1:
         DG1.Rows(DG1.RowCount - 1).Cells(3).Value = ComboE.Text
         DG1.Rows(DG1.RowCount - 1).Cells(4).Value = combok.Text
         DG1.Rows(DG1.RowCount - 1).Cells(5).Value = txtd.Text
-        DG1.Rows(DG1.RowCount - 1).Cells(0).Value = CStr(Val(comboF.Text) \ 1000) & "+" & CStr(Val(comboF.Text) - (Val(comboF.Text) \ 1000) * 1000)
-        DG1.Rows(DG1.RowCount - 1).Cells(1).Value = CStr(Val(ComboE.Text) \ 1000) & "+" & CStr(Val(ComboE.Text) - (Val(ComboE.Text) \ 1000) * 1000)
+        DG1.Rows(DG1.RowCount - 1).Cells(0).Value = CStr(Int(Val(comboF.Text)) \ 1000) & "+" & CStr(Val(comboF.Text) - (Int(Val(comboF.Text)) \ 1000) * 1000)
+        DG1.Rows(DG1.RowCount - 1).Cells(1).Value = CStr(Int(Val(ComboE.Text)) \ 1000) & "+" & CStr(Val(ComboE.Text) - (Int(Val(ComboE.Text)) \ 1000) * 1000)
     End Sub
 
 
     Private Sub comboF_SelectedIndexChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles comboF.SelectedIndexChanged
-        ToolTip1.SetToolTip(comboF, CStr(Val(comboF.Text) \ 1000) & "+" & CStr(Val(comboF.Text) - (Val(comboF.Text) \ 1000) * 1000))
+        ToolTip1.SetToolTip(comboF, CStr(Int(Val(comboF.Text)) \ 1000) & "+" & CStr(Val(comboF.Text) - (Int(Val(comboF.Text)) \ 1000) * 1000))
         ComboE.Items.Clear()
 
         ' Numeric, so the test below compares by value rather than text order.
@@ -150,7 +150,7 @@ err1:
     End Sub
 
     Private Sub ComboE_SelectedIndexChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ComboE.SelectedIndexChanged
-        ToolTip1.SetToolTip(ComboE, CStr(Val(ComboE.Text) \ 1000) & "+" & CStr(Val(ComboE.Text) - (Val(ComboE.Text) \ 1000) * 1000))
+        ToolTip1.SetToolTip(ComboE, CStr(Int(Val(ComboE.Text)) \ 1000) & "+" & CStr(Val(ComboE.Text) - (Int(Val(ComboE.Text)) \ 1000) * 1000))
     End Sub
 
     Private Sub Button2_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button2.Click

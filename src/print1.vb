@@ -51,7 +51,7 @@ Public Class print1
             Input(ff, zamin)
             Input(ff, proje)
             ' Kilometres and metres, as totalvolume shows them: 1250 gives "1 + 250".
-            DG1.Rows.Add(nam, Val(ch) \ 1000 & " + " & Val(ch) - (Val(ch) \ 1000) * 1000, zamin, proje)
+            DG1.Rows.Add(nam, Int(Val(ch)) \ 1000 & " + " & Val(ch) - (Int(Val(ch)) \ 1000) * 1000, zamin, proje)
         Loop
         FileClose(ff)
         FileOpen(ff, masirs.masir1.Text + "_vol2.dat", OpenMode.Input)

@@ -356,7 +356,7 @@ Public Class section
 
             listname.Items.Add(tin0) : comboname.Items.Add(tin0) : Comboname2.Items.Add(tin0)
             ' Chainage is shown as thousands and remainder, so 12345 becomes "12+345".
-            comboch.Items.Add(Val(tin1) \ 1000 & "+" & Val(tin1) - (Val(tin1) \ 1000) * 1000)
+            comboch.Items.Add(Int(Val(tin1)) \ 1000 & "+" & Val(tin1) - (Int(Val(tin1)) \ 1000) * 1000)
 
             DG2.Rows(F - 1).Cells(0).Value = tin0
             DG2.Rows(F - 1).Cells(1).Value = tin1
@@ -787,7 +787,7 @@ Public Class section
                 Input(nf, Te)
                 Input(nf, T2)
 
-                draw3.stname.Items.Add(Tt) : draw3.stch.Items.Add(Val(T1) \ 1000 & "+" & Val(T1) - (Val(T1) \ 1000) * 1000)
+                draw3.stname.Items.Add(Tt) : draw3.stch.Items.Add(Int(Val(T1)) \ 1000 & "+" & Val(T1) - (Int(Val(T1)) \ 1000) * 1000)
             Loop
             FileClose()
             If Val(LblN.Text) <> 0 Then draw3.stname.SelectedIndex = 0

@@ -66,8 +66,8 @@ Public Class shib2
             Input(masir, b)
             ' Stations are stored in metres and shown as km+metres, for example 12345 gives
             ' "12+345".
-            DG1.Rows(j - 1).Cells(0).Value = Val(a) \ 1000 & "+" & Val(a) - (Val(a) \ 1000) * 1000
-            DG1.Rows(j - 1).Cells(1).Value = Val(b) \ 1000 & "+" & Val(b) - (Val(b) \ 1000) * 1000
+            DG1.Rows(j - 1).Cells(0).Value = Int(Val(a)) \ 1000 & "+" & Val(a) - (Int(Val(a)) \ 1000) * 1000
+            DG1.Rows(j - 1).Cells(1).Value = Int(Val(b)) \ 1000 & "+" & Val(b) - (Int(Val(b)) \ 1000) * 1000
             ' The hidden columns 2 and 3 keep the raw metre values; only these are written back on
             ' OK.
             DG1.Rows(j - 1).Cells(2).Value = a
@@ -104,12 +104,12 @@ err1:
         DG1.RowCount = DG1.RowCount + 1
         DG1.Rows(DG1.RowCount - 1).Cells(2).Value = comboF.Text
         DG1.Rows(DG1.RowCount - 1).Cells(3).Value = ComboE.Text
-        DG1.Rows(DG1.RowCount - 1).Cells(0).Value = Val(comboF.Text) \ 1000 & "+" & Val(comboF.Text) - (Val(comboF.Text) \ 1000) * 1000
-        DG1.Rows(DG1.RowCount - 1).Cells(1).Value = Val(ComboE.Text) \ 1000 & "+" & Val(ComboE.Text) - (Val(ComboE.Text) \ 1000) * 1000
+        DG1.Rows(DG1.RowCount - 1).Cells(0).Value = Int(Val(comboF.Text)) \ 1000 & "+" & Val(comboF.Text) - (Int(Val(comboF.Text)) \ 1000) * 1000
+        DG1.Rows(DG1.RowCount - 1).Cells(1).Value = Int(Val(ComboE.Text)) \ 1000 & "+" & Val(ComboE.Text) - (Int(Val(ComboE.Text)) \ 1000) * 1000
     End Sub
 
     Private Sub comboF_SelectedIndexChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles comboF.SelectedIndexChanged
-        ToolTip1.SetToolTip(comboF, Val(comboF.Text) \ 1000 & "+" & Val(comboF.Text) - (Val(comboF.Text) \ 1000) * 1000)
+        ToolTip1.SetToolTip(comboF, Int(Val(comboF.Text)) \ 1000 & "+" & Val(comboF.Text) - (Int(Val(comboF.Text)) \ 1000) * 1000)
         ComboE.Items.Clear()
         Dim x As Single = comboF.Text
         Dim i As Integer
@@ -124,7 +124,7 @@ err1:
     End Sub
 
     Private Sub ComboE_SelectedIndexChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ComboE.SelectedIndexChanged
-        ToolTip1.SetToolTip(ComboE, Val(ComboE.Text) \ 1000 & "+" & Val(ComboE.Text) - (Val(ComboE.Text) \ 1000) * 1000)
+        ToolTip1.SetToolTip(ComboE, Int(Val(ComboE.Text)) \ 1000 & "+" & Val(ComboE.Text) - (Int(Val(ComboE.Text)) \ 1000) * 1000)
     End Sub
 
     Private Sub Button2_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button2.Click

@@ -89,7 +89,7 @@ Public Class station_add
             section.listname.Items.Add(ssn)
             section.comboname.Items.Add(ssn)
             ' A chainage of 12345 shows as "12+345".
-            section.comboch.Items.Add(Val(ssc) \ 1000 & "+" & Val(ssc) - (Val(ssc) \ 1000) * 1000)
+            section.comboch.Items.Add(Int(Val(ssc)) \ 1000 & "+" & Val(ssc) - (Int(Val(ssc)) \ 1000) * 1000)
             section.DG2.Rows(i - 1).Cells(0).Value = ssn
             section.DG2.Rows(i - 1).Cells(1).Value = ssc
             section.DG2.Rows(i - 1).Cells(2).Value = sss
@@ -139,7 +139,7 @@ Public Class station_add
                 Input(x, sss)
                 Input(x, ssg)
                 draw3.stname.Items.Add(ssn)
-                draw3.stch.Items.Add(Val(ssc) \ 1000 & "+" & Val(ssc) - (Val(ssc) \ 1000) * 1000)
+                draw3.stch.Items.Add(Int(Val(ssc)) \ 1000 & "+" & Val(ssc) - (Int(Val(ssc)) \ 1000) * 1000)
             Loop
             FileClose()
             If Val(section.LblN.Text) <> 0 Then

@@ -44,7 +44,7 @@ Public Class totalvolume
             DG1.Rows(jj - 1).Cells(0).Value = ch
             ' Integer division gives kilometres and the remainder gives metres: 1250 shows as "1 +
             ' 250".
-            DG1.Rows(jj - 1).Cells(1).Value = Val(vut1) \ 1000 & " + " & Val(vut1) - (Val(vut1) \ 1000) * 1000
+            DG1.Rows(jj - 1).Cells(1).Value = Int(Val(vut1)) \ 1000 & " + " & Val(vut1) - (Int(Val(vut1)) \ 1000) * 1000
             DG1.Rows(jj - 1).Cells(2).Value = vut1
             jj = jj + 2
         Loop

@@ -49,7 +49,7 @@ Public Class type
 
             ' The station is shown as kilometres+metres. For example, 12345 gives "12+345" and
             ' 12045 gives "12+45", with no zero padding.
-            DG1.Rows(go - 1).Cells(1).Value = CStr(Val(skol) \ 1000) + "+" + CStr(Val(skol) - (Val(skol) \ 1000) * 1000)
+            DG1.Rows(go - 1).Cells(1).Value = CStr(Int(Val(skol)) \ 1000) + "+" + CStr(Val(skol) - (Int(Val(skol)) \ 1000) * 1000)
             go = go + 1
         Loop
         FileClose()

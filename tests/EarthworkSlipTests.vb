@@ -98,6 +98,22 @@ Public Class EarthworkSlipTests
         Assert.Equal({"345", "12 +"}, t)
     End Sub
 
+    ' 3. A station short of a kilometre by less than half a metre keeps its kilometre, in the
+    ' band and in the vertical curve's label.
+    <Fact>
+    Public Sub ProfileKeepsTheKilometreJustBeforeIt()
+        Child.Run("EarthworkSlipTests.ProfileJustBeforeKilometre")
+    End Sub
+
+    Public Shared Sub ProfileJustBeforeKilometre()
+        NewProject("_vol1.dat", """S1"",12500,100,100" & vbCrLf & """S2"",12999.6,101,101" & vbCrLf,
+                   "_Proje.dat", "12500,100,0" & vbCrLf & "12999.6,101,0" & vbCrLf & "13500,100,0" & vbCrLf)
+        FendeBex.Mvolume.drawproject1()
+        Dim t = Drawn().Where(Function(e) e.Kind = "TEXT" AndAlso e.Color = 5).ToList()
+        Assert.Equal({"999.6", "12 +"}, t.Where(Function(e) Math.Abs(e.X(0) - 12999.6) < 0.01).Select(Function(e) e.Text))
+        Assert.Contains(t, Function(e) e.Text = "KM= 12 + 999.6")
+    End Sub
+
     ' 4. A grade break without a vertical curve (L = 0) turns the design line onto the next grade.
     <Fact>
     Public Sub DesignLineTurnsAtAGradeBreakWithoutCurve()
