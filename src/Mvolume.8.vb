@@ -23,7 +23,9 @@ Partial Module Mvolume
         Tempchk = 0
         Dim FileNum As Integer
         FileNum = FreeFile()
+        Err.Clear()
         FileOpen(FileNum, masirs.masir1.Text & "_HorSide.mpg", OpenMode.Input)
+        If Err.Number <> 0 Then Exit Sub
         ' Each record is seven fields in order: start, end, side code, L, R, Delta, label.
         While Not EOF(FileNum)
             Input(FileNum, Trx1)
