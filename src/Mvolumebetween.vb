@@ -53,16 +53,16 @@ Module Mvolumebetween
             i1 = 1
             i2 = 0
 
-            For i = i2 To totalvolume.DG1.RowCount - 3 Step 2
+            For i = i2 To totalvolume.DG1.RowCount - 1 Step 2
                 If CStr(totalvolume.DG1.Rows(i0).Cells(3).Value) = "N" Then
                     Exit For
                 End If
                 i0 = i0 + 2
                 i1 = i1 + 2
             Next
-            ' i passes RowCount-3 only when the scan found no N. The scan never reaches the last
-            ' section row, so an N there is not picked up.
-            If i > totalvolume.DG1.RowCount - 3 Then
+            ' i passes RowCount-1 only when the scan found no N. The scan covers every section
+            ' row, the last one included.
+            If i > totalvolume.DG1.RowCount - 1 Then
                 Exit Do
             End If
             ' Marking the section N1 before any lookup is what ends the Do loop. The next scan

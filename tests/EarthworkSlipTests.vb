@@ -207,7 +207,7 @@ Public Class EarthworkSlipTests
         Assert.NotEmpty(Drawn())
     End Sub
 
-    ' ---- volume run (8, 9) ----
+    ' ---- volume run (8, 9, 10) ----
 
     ''' <summary>Three stations 20 m apart, ground 100 and project 101 at the centre.</summary>
     Private Shared Sub VolumeProject(ByVal vol2 As String, ByVal bridg As String)
@@ -241,5 +241,19 @@ Public Class EarthworkSlipTests
         Dim g = Ui.Forms.totalvolume.DG1
         Ui.Forms.totalvolume.Show()
         Assert.Equal({"0", "10.965", "0", "0"}, {g.Rows(0).Cells(4).Value, g.Rows(0).Cells(5).Value, g.Rows(2).Cells(4).Value, g.Rows(2).Cells(5).Value})
+    End Sub
+
+    ' 10. A mixed (N) section at the last station (S3: fill at the centre, cut beyond it on both
+    ' sides) gets the volume of the interval before it.
+    <Fact>
+    Public Sub MixedSectionAtTheLastStationHasItsVolume()
+        Child.Run("EarthworkSlipTests.MixedAtLastStation")
+    End Sub
+
+    Public Shared Sub MixedAtLastStation()
+        VolumeProject(Vol2("S1", "T", Flat) & Vol2("S2", "T", Flat) & Vol2("S3", "T", "20", "104", "20", "104"), "")
+        Dim g = Ui.Forms.totalvolume.DG1
+        Ui.Forms.totalvolume.Show()
+        Assert.Equal({"23.73", "154.9"}, {g.Rows(3).Cells(7).Value, g.Rows(3).Cells(8).Value})
     End Sub
 End Class
