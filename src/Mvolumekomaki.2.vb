@@ -1776,7 +1776,7 @@ slope5Toe:
             rasmeghos1.TTLx.Text = xs1
             rasmeghos1.TTLy.Text = ys1
             If segC = segE2 Then
-                X0(L) = xa(Field) : Y0(L) = ha(Field) : L = L + 1
+                X0(L) = xs1 : Y0(L) = ys1 : L = L + 1
                 X0(L) = Cd : Y0(L) = Md
             Else
                 For Field = segC + 1 To segE2 : X0(L) = xa(Field) : Y0(L) = ha(Field) : L = L + 1 : Next
@@ -1907,7 +1907,7 @@ slope6Toe:
             rasmeghos1.TTLx.Text = xs1
             rasmeghos1.TTLy.Text = ys1
             If segC = segE2 Then
-                X0(L) = xa(Field) : Y0(L) = ha(Field) : L = L + 1
+                X0(L) = xs1 : Y0(L) = ys1 : L = L + 1
                 X0(L) = Cd : Y0(L) = Md
             Else
                 For Field = segC + 1 To segE2 : X0(L) = xa(Field) : Y0(L) = ha(Field) : L = L + 1 : Next
