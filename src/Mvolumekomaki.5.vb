@@ -56,15 +56,17 @@ Partial Module Mvolumekomaki
             a3 = Val(x3(mm))
             a2 = Val(st(mm + 1))
             a1 = Val(st(mm))
-            ' Equal coordinates are nudged by 0.00001 before dividing. A vertical segment with a
-            ' rise of 10 gets a slope of about 10 / 0.00001 = 1,000,000, whose Atan is nearly PI /
-            ' 2. A flat segment gets a tiny slope whose sign follows the run, and that sign
-            ' decides the q11 and q22 tests below.
-            If a4 = a3 Then a4 = a4 + 0.00001
-            If a2 = a1 Then a2 = a2 + 0.00001
+            ' A zero difference between equal coordinates is replaced by 0.00001 before dividing.
+            ' A vertical segment with a rise of 10 gets a slope of about 10 / 0.00001 = 1,000,000,
+            ' whose Atan is nearly PI / 2. A flat segment gets a tiny slope whose sign follows the
+            ' run, and that sign decides the q11 and q22 tests below.
+            Dim dy As Double = CDbl(a4) - CDbl(a3)
+            Dim dx As Double = CDbl(a2) - CDbl(a1)
+            If dy = 0 Then dy = 0.00001
+            If dx = 0 Then dx = 0.00001
             ' k(mm) is the slope of the segment from point mm to point mm + 1, with st as X and x3
             ' as Y. A file of jj points yields jj - 1 slopes, k(1) to k(jj - 1).
-            k(mm) = (a4 - a3) / (a2 - a1)
+            k(mm) = dy / dx
             mm = mm + 1
         Loop
 
@@ -755,6 +757,7 @@ hi:
         CadApi.CadExecute(draw1.hDwg, draw1.hVecWnd, 102)
 ' Normal completion and every error both end here.
 saf:
+        FileClose(j)
 
     End Sub
 End Module
