@@ -125,6 +125,7 @@ area5:  tmasir1.Text = masirs.masir1.Text & "_vol4.dat"
                 WriteLine(2, CStr(CInt(CheckBox1.CheckState)), st(2), tm.Text, th.Text, txb.Text, tyb.Text, tmb.Text)
                 WriteLine(2, st(8), st(9), st(10), st(11), st(12), st(13), st(14), st(15), st(16), st(17), st(18), st(19), st(20))
             Else
+                WriteLine(2, st(1), st(2), st(3), st(4), st(5), st(6), st(7), st(8), st(9), st(10), st(11), st(12), st(13), st(14), st(15), st(16), st(17), st(18), st(19), st(20))
             End If
         Loop
         FileClose()
