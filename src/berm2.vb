@@ -109,7 +109,7 @@ Public Class berm2
         ' Setting the index raises comboF_SelectedIndexChanged, which fills ComboE. An empty
         ' volume file makes this fail, and the handler below catches it.
         comboF.SelectedIndex = 0
-        Me.Text = "برم"
+        If main.ttt1.Text <> "English" Then Me.Text = "برم"
         Exit Sub
 ll:
         MsgBox(Err.Description)
