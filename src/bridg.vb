@@ -111,7 +111,7 @@ Public Class Bridg
         ' This raises comboF_SelectedIndexChanged, which fills ComboE. With no stations it fails
         ' and goes to err1.
         comboF.SelectedIndex = 0
-        Me.Text = "پل و تونل"
+        If main.ttt1.Text <> "English" Then Me.Text = "پل و تونل"
         combok.SelectedIndex = 0
         Exit Sub
 err1:
