@@ -31,6 +31,9 @@ Public Class draw1
         main.ToolStripButton17.Enabled = False
         main.ToolStripButton19.Enabled = False
         main.ToolStripButton15.Enabled = False
+        ' Releases the drawing window and drawing created in Load.
+        CadWndDelete(hVecWnd)
+        CadDelete(hDwg)
     End Sub
 
     Private Sub draw1_FormClosing(ByVal sender As Object, ByVal e As System.Windows.Forms.FormClosingEventArgs) Handles Me.FormClosing

@@ -8,6 +8,11 @@ Public Class draw2
         My.Forms.main.Show()
     End Sub
 
+    Private Sub draw2_FormClosed(ByVal sender As Object, ByVal e As System.Windows.Forms.FormClosedEventArgs) Handles Me.FormClosed
+        CadWndDelete(hVecWnd)
+        CadDelete(hDwg)
+    End Sub
+
     Private Sub draw2_Load(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.Load
         Dim W, H As Single
         ' The fixed size is set before the CAD window is created, so the view is built at 400 by

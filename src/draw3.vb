@@ -13,6 +13,11 @@ Public Class draw3
         section.CheckBox1.Checked = False
     End Sub
 
+    Private Sub draw3_FormClosed(ByVal sender As Object, ByVal e As System.Windows.Forms.FormClosedEventArgs) Handles Me.FormClosed
+        CadApi2.CadWndDelete(hVecWnd)
+        CadApi.CadDelete(hDwg)
+    End Sub
+
     Private Sub draw3_GotFocus(ByVal sender As Object, ByVal e As System.EventArgs) Handles Me.GotFocus
         On Error Resume Next
         CadApi.CadExecute(hDwg, hVecWnd, 914)

@@ -16,6 +16,14 @@ Partial Module CadApi
         Return New CadDrawing().Handle
     End Function
 
+    Public Sub CadDelete(ByVal hDwg As Integer)
+        Dim d = CadDrawing.Find(Of CadDrawing)(hDwg)
+        If d Is Nothing Then Return
+        d.Clear()
+        CadDrawing.Forget(d.CurLayer.Handle)
+        CadDrawing.Forget(hDwg)
+    End Sub
+
     Public Sub CadExecute(ByVal hDwg As Integer, ByVal hVecWnd As Integer, ByVal cmd As Integer)
         Dim d = CadDrawing.Find(Of CadDrawing)(hDwg)
         If d Is Nothing Then Return
@@ -224,6 +232,13 @@ Module CadApi2
         p.Controls.Add(v)
         Return v.Id
     End Function
+
+    Public Sub CadWndDelete(ByVal hVecWnd As Integer)
+        Dim v = CadDrawing.Find(Of CadView)(hVecWnd)
+        If v Is Nothing Then Return
+        v.Dispose()
+        CadDrawing.Forget(hVecWnd)
+    End Sub
 
     Public Sub CadWndResize(ByVal hVecWnd As Integer, ByVal x As Integer, ByVal y As Integer, ByVal w As Integer, ByVal h As Integer)
         Dim v = CadDrawing.Find(Of CadView)(hVecWnd)
@@ -440,6 +455,10 @@ Friend NotInheritable Class CadDrawing
         Objects(lastHandle) = o
         Return lastHandle
     End Function
+
+    Friend Shared Sub Forget(ByVal h As Integer)
+        Objects.Remove(h)
+    End Sub
 
     ''' <summary>The object of a handle, or Nothing for 0, an unknown handle or another kind.</summary>
     Friend Shared Function Find(Of T As Class)(ByVal h As Integer) As T
