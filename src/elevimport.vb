@@ -200,7 +200,7 @@ Public Class elevimport
     End Sub
 
     Private Sub Button3_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button3.Click
-        On Error Resume Next
+        On Error GoTo ImportError
         Dim i, m, k As Integer
         Dim counti As Integer
         Dim rown As Integer
@@ -325,6 +325,11 @@ Public Class elevimport
             x = objRead.ReadLine()
         End While
         objRead.Close()
+        Exit Sub
+ImportError:
+        coding.i = 0
+        MsgBox(Err.Description)
+        If objRead IsNot Nothing Then objRead.Close()
     End Sub
 
     Private Sub Button1_Click_1(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button1.Click
