@@ -15,7 +15,7 @@ Public Class error1
         GroupBox1.Height = DG1.Height + 20
         ' Column 1 takes what remains after column 0 (100), the row headers (60) and a 2-pixel
         ' margin; a form 549 wide gives a grid of 499 and a column of 337.
-        DG1.Columns(1).Width = DG1.Width - 100 - 60 - 2
+        DG1.Columns(1).Width = Math.Max(DG1.Columns(1).MinimumWidth, DG1.Width - 100 - 60 - 2)
     End Sub
 
     Private Sub error1_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
@@ -61,6 +61,7 @@ Public Class error1
         ' exist.
         FileOpen(fnumb, masirs.masir1.Text & "_vol1.dat", OpenMode.Input)
         i1 = 0
+        Try
         Do While Not EOF(fnumb)
             Input(fnumb, stationnameeng)
             Input(fnumb, kilometraje)
@@ -132,7 +133,9 @@ Public Class error1
                 DG1.Rows.Item(DG1.RowCount - 1).Cells(1).Value = "عدم معرفی نقاط سمت راست محور راه"
             End If
         Loop
+        Finally
         FileClose()
+        End Try
 
         sectionkomaki.Close()
         If DG1.RowCount = 0 Then
