@@ -124,6 +124,8 @@ Friend Class hajm3
 		' The x axis is cumulative distance times 10, and the y axis is the column 10 volume,
 		' unscaled. The first segment starts at the origin.
 		CadApi.CadAddLine(draw1.hDwg, 0, 0, 0, (k1 * 10), k2, 0)
+		k3 = k1
+		If Math.Abs(k2) >= zz Then zz = Math.Abs(k2)
 		
 		For i = 2 To (Val(txtn.Text) - 1)
 			With msf1
@@ -175,7 +177,7 @@ Friend Class hajm3
 			.Row = i
 		End With
 		
-		' k3 is the last cumulative distance read by the segment loop. A step of 1000 units is 100
+		' k3 is the last cumulative distance drawn. A step of 1000 units is 100
 		' m along x and 1000 m^3 along y.
 		For i = 0 To k3 * 10 + 10 Step 1000
 			a = CadApi.CadAddLine(draw1.hDwg, i, zz + 200, 0, i, -zz - 200, 0)
@@ -562,7 +564,7 @@ Friend Class hajm3
 	End Sub
 	Private Sub msf1_ClickEvent(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles msf1.ClickEvent
 		' The clicked selection is also kept in Txtclip for the Copy menu item.
-		My.Computer.Clipboard.SetText(msf1.Clip)
+		If msf1.Clip <> "" Then My.Computer.Clipboard.SetText(msf1.Clip)
 		Txtclip.Text = msf1.Clip
 	End Sub
 	

@@ -188,4 +188,28 @@ Public Class HiddenMenuTests
         Assert.Equal(New Double() {0, -5, -10, -15, -20, -25, -30, -35, -40, 0}, outlines(1).X)
         Assert.Equal(New Double() {0, 5, 10, 15, 20, 25, 30, 35, 40, 0}, outlines(3).X)
     End Sub
+
+    <Fact>
+    Public Sub Hajm3TakesAClickOnAnEmptyCell()
+        Child.Run("HiddenMenuTests.ClickEmptyCell")
+    End Sub
+
+    ''' <summary>
+    ''' The volume table of two stations leaves the interval cells of the last row empty; a click
+    ''' on one copies nothing to the clipboard, and the Copy box takes the empty text.
+    ''' </summary>
+    Public Shared Sub ClickEmptyCell()
+        Ui.Forms.main.Show()
+        Dim h = Ui.Forms.hajm
+        h.tmasir1.Text = Path.GetTempFileName()
+        File.WriteAllText(h.tmasir1.Text, "1,0" & vbCrLf & "2,0" & vbCrLf)
+        h.txt2nn.Text = "0" : h.txttype.Text = "A" : h.txtcut.Text = "0" : h.txtfill.Text = "10"
+        Ui.Forms.main.GfgToolStripMenuItem.PerformClick()
+        Dim g = Ui.Forms.hajm3.msf1
+        g.Row = 2 : g.Col = 4
+        Assert.Equal("", g.Text)
+        Ui.Forms.hajm3.Txtclip.Text = "1"
+        GetType(Control).GetMethod("OnMouseClick", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(g, New Object() {New MouseEventArgs(MouseButtons.Left, 1, 4 * 80 + 5, 2 * 18 + 5, 0)})
+        Assert.Equal("", Ui.Forms.hajm3.Txtclip.Text)
+    End Sub
 End Class
