@@ -12,9 +12,8 @@ Partial Module halat
         y02 = Val(mokhtasat1.txt14.Text)
         ' Math.Tan reads the field as an angle in radians.
         m2 = Math.Tan(Val(mokhtasat1.txt40.Text))
-        ' If the lines are parallel there is no crossing. Exit Sub also skips the other design
-        ' lines still to be checked.
-        If m1_Renamed = m2 Then Exit Sub
+        ' If the lines are parallel there is no crossing, and only this design line is skipped.
+        If m1_Renamed <> m2 Then
         ' This solves y01 + m1(X - x01) = y02 + m2(X - x02). For example, a segment from (0,0) to
         ' (10,10) gives m1 = 1. With a line through (20,0) and m2 = -1, X = -20 / -2 = 10 and Y =
         ' 10.
@@ -30,12 +29,13 @@ Partial Module halat
                 mokhtasat1.txt49h.Text = 4
             End If
         End If
+        End If
 
 
         x02 = Val(mokhtasat1.txt13.Text)
         y02 = Val(mokhtasat1.txt14.Text)
         m2 = Math.Tan(Val(mokhtasat1.txt36.Text))
-        If m1_Renamed = m2 Then Exit Sub
+        If m1_Renamed <> m2 Then
         X = (y01 - y02 - m1_Renamed * x01 + m2 * x02) / (m2 - m1_Renamed)
         Y = y01 - m1_Renamed * x01 + m1_Renamed * X
 
@@ -47,13 +47,14 @@ Partial Module halat
 
             End If
         End If
+        End If
 
 
         x02 = Val(mokhtasat1.txt17.Text)
         y02 = Val(mokhtasat1.txt18.Text)
-        ' This is a horizontal line at y02. A flat segment exits at the next check.
+        ' This is a horizontal line at y02. A flat segment skips this check.
         m2 = 0
-        If m1_Renamed = m2 Then Exit Sub
+        If m1_Renamed <> m2 Then
         X = (y01 - y02 - m1_Renamed * x01 + m2 * x02) / (m2 - m1_Renamed)
         Y = y01 - m1_Renamed * x01 + m1_Renamed * X
         If X > Val(mokhtasat1.txt15.Text) And X < Val(mokhtasat1.txt17.Text) Then
@@ -64,6 +65,7 @@ Partial Module halat
                 mokhtasat1.txt53h.Text = 4
 
             End If
+        End If
         End If
 
 
@@ -96,7 +98,7 @@ Partial Module halat
         x02 = Val(mokhtasat1.txt13.Text)
         y02 = Val(mokhtasat1.txt14.Text)
         m2 = Math.Tan(Val(mokhtasat1.txt40.Text))
-        If m1_Renamed = m2 Then Exit Sub
+        If m1_Renamed <> m2 Then
         X = (y01 - y02 - m1_Renamed * x01 + m2 * x02) / (m2 - m1_Renamed)
         Y = y01 - m1_Renamed * x01 + m1_Renamed * X
         If X > 0 And X < x02 Then
@@ -106,12 +108,13 @@ Partial Module halat
                 mokhtasat1.txt49h.Text = 5
             End If
         End If
+        End If
 
 
         x02 = Val(mokhtasat1.txt13.Text)
         y02 = Val(mokhtasat1.txt14.Text)
         m2 = Math.Tan(Val(mokhtasat1.txt36.Text))
-        If m1_Renamed = m2 Then Exit Sub
+        If m1_Renamed <> m2 Then
         X = (y01 - y02 - m1_Renamed * x01 + m2 * x02) / (m2 - m1_Renamed)
         Y = y01 - m1_Renamed * x01 + m1_Renamed * X
 
@@ -123,12 +126,13 @@ Partial Module halat
 
             End If
         End If
+        End If
 
 
         x02 = Val(mokhtasat1.txt17.Text)
         y02 = Val(mokhtasat1.txt18.Text)
         m2 = 0
-        If m1_Renamed = m2 Then Exit Sub
+        If m1_Renamed <> m2 Then
         X = (y01 - y02 - m1_Renamed * x01 + m2 * x02) / (m2 - m1_Renamed)
         Y = y01 - m1_Renamed * x01 + m1_Renamed * X
         If X > Val(mokhtasat1.txt15.Text) And X < Val(mokhtasat1.txt17.Text) Then
@@ -139,6 +143,7 @@ Partial Module halat
                 mokhtasat1.txt53h.Text = 5
 
             End If
+        End If
         End If
 
 
