@@ -16,9 +16,9 @@ Partial Module halat
         y02 = Val(mokhtasat1.txt14.Text)
         ' Math.Tan takes radians, so txt40 must hold the angle in radians.
         m2 = Math.Tan(Val(mokhtasat1.txt40.Text))
-        ' Parallel lines have no intersection. This leaves the whole routine, so the remaining
-        ' lines are not tried either. A level segment (m1 = 0) always stops at the third check.
-        If m1 = m2 Then Exit Sub
+        ' Parallel lines have no intersection. This line is skipped and the remaining lines are
+        ' still tried. A level segment (m1 = 0) always skips the third check.
+        If m1 = m2 Then GoTo skip1
         ' From y01 + m1(X - x01) = y02 + m2(X - x02). Example: m1 = 1 through (0,0) and m2 = 0
         ' through y02 = 3 give X = (0 - 3)/(0 - 1) = 3 and Y = 3.
         X = (y01 - y02 - (m1 * x01) + (m2 * x02)) / (m2 - m1)
@@ -31,10 +31,11 @@ Partial Module halat
                 mokhtasat1.txt49h.Text = 6
             End If
         End If
+skip1:
         x02 = Val(mokhtasat1.txt13.Text)
         y02 = Val(mokhtasat1.txt14.Text)
         m2 = Math.Tan(Val(mokhtasat1.txt36.Text))
-        If m1 = m2 Then Exit Sub
+        If m1 = m2 Then GoTo skip2
         X = (y01 - y02 - (m1 * x01) + (m2 * x02)) / (m2 - m1)
         Y = y01 - (m1 * x01) + (m1 * X)
         If X > Val(mokhtasat1.txt13.Text) Then
@@ -44,10 +45,11 @@ Partial Module halat
                 mokhtasat1.txt51h.Text = 6
             End If
         End If
+skip2:
         x02 = Val(mokhtasat1.txt17.Text)
         y02 = Val(mokhtasat1.txt18.Text)
         m2 = 0
-        If m1 = m2 Then Exit Sub
+        If m1 = m2 Then GoTo skip3
         X = (y01 - y02 - (m1 * x01) + (m2 * x02)) / (m2 - m1)
         Y = y01 - (m1 * x01) + (m1 * X)
         If (X > Val(mokhtasat1.txt15.Text)) And (X < Val(mokhtasat1.txt17.Text)) Then
@@ -57,6 +59,7 @@ Partial Module halat
                 mokhtasat1.txt53h.Text = 6
             End If
         End If
+skip3:
         x02 = Val(mokhtasat1.txt17.Text)
         y02 = Val(mokhtasat1.txt18.Text)
         m2 = Math.Tan(Val(mokhtasat1.txt38.Text))
@@ -83,7 +86,7 @@ Partial Module halat
         x02 = Val(mokhtasat1.txt13.Text)
         y02 = Val(mokhtasat1.txt14.Text)
         m2 = Math.Tan(Val(mokhtasat1.txt40.Text))
-        If m1 = m2 Then Exit Sub
+        If m1 = m2 Then GoTo skip1
         X = (y01 - y02 - (m1 * x01) + (m2 * x02)) / (m2 - m1)
         Y = y01 - (m1 * x01) + (m1 * X)
         If X > 0 And X < x02 Then
@@ -93,10 +96,11 @@ Partial Module halat
                 mokhtasat1.txt49h.Text = 7
             End If
         End If
+skip1:
         x02 = Val(mokhtasat1.txt13.Text)
         y02 = Val(mokhtasat1.txt14.Text)
         m2 = Math.Tan(Val(mokhtasat1.txt36.Text))
-        If m1 = m2 Then Exit Sub
+        If m1 = m2 Then GoTo skip2
         X = (y01 - y02 - (m1 * x01) + (m2 * x02)) / (m2 - m1)
         Y = y01 - (m1 * x01) + (m1 * X)
         If X > Val(mokhtasat1.txt13.Text) Then
@@ -106,10 +110,11 @@ Partial Module halat
                 mokhtasat1.txt51h.Text = 7
             End If
         End If
+skip2:
         x02 = Val(mokhtasat1.txt17.Text)
         y02 = Val(mokhtasat1.txt18.Text)
         m2 = 0
-        If m1 = m2 Then Exit Sub
+        If m1 = m2 Then GoTo skip3
         X = (y01 - y02 - (m1 * x01) + (m2 * x02)) / (m2 - m1)
         Y = y01 - (m1 * x01) + (m1 * X)
         If X > Val(mokhtasat1.txt15.Text) And X < Val(mokhtasat1.txt17.Text) Then
@@ -119,6 +124,7 @@ Partial Module halat
                 mokhtasat1.txt53h.Text = 7
             End If
         End If
+skip3:
         x02 = Val(mokhtasat1.txt17.Text)
         y02 = Val(mokhtasat1.txt18.Text)
         m2 = Math.Tan(Val(mokhtasat1.txt38.Text))
