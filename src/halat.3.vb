@@ -29,11 +29,10 @@ Partial Module halat
             ' Math.Tan takes radians, so the angle field is read as radians. An angle of 45
             ' degrees has to be entered as about 0.785 to give slope 1.
             m2 = Math.Tan(Val(mokhtasat1.txt40.Text))
-            ' An exact match of slopes ends the whole method rather than skipping this one line.
-            ' Every later line and piece is then left unchecked, and their fields keep whatever
-            ' they held before. This check also guards the division below, whose denominator is m2
-            ' minus m1_Renamed.
-            If m1_Renamed = m2 Then Exit Sub
+            ' An exact match of slopes skips only this one line, and its result fields keep
+            ' whatever they held before. This check also guards the division below, whose
+            ' denominator is m2 minus m1_Renamed.
+            If m1_Renamed <> m2 Then
             ' This solves y01 + m1(X - x01) = y02 + m2(X - x02) for X. For example, with the piece
             ' from (0, 2) to (4, 6), m1 is 1. Take a horizontal line through (1, 4), so m2 is 0.
             ' Then X = (2 - 4 - 0 + 0) / (0 - 1) = 2.
@@ -51,12 +50,13 @@ Partial Module halat
                 ' written only together with the point, so the two stay in step.
                 mokhtasat1.txt49h.Text = 0
             End If
+            End If
             x02 = Val(mokhtasat1.txt13.Text)
             y02 = Val(mokhtasat1.txt14.Text)
             ' The second line shares the first line's point but takes its angle from txt36. Its
             ' results go into txt51, txt52 and txt51h.
             m2 = Math.Tan(Val(mokhtasat1.txt36.Text))
-            If m1_Renamed = m2 Then Exit Sub
+            If m1_Renamed <> m2 Then
             X = (y01 - y02 - m1_Renamed * x01 + m2 * x02) / (m2 - m1_Renamed)
             y = y01 - m1_Renamed * x01 + m1_Renamed * X
             If X <= x03 And X >= x01 Then
@@ -64,11 +64,12 @@ Partial Module halat
                 mokhtasat1.txt52.Text = y
                 mokhtasat1.txt51h.Text = 0
             End If
+            End If
             x02 = Val(mokhtasat1.txt17.Text)
             y02 = Val(mokhtasat1.txt18.Text)
-            ' The third line is horizontal, so a horizontal piece (slope 0) ends the method here.
+            ' The third line is horizontal, so a horizontal piece (slope 0) skips this line.
             m2 = 0
-            If m1_Renamed = m2 Then Exit Sub
+            If m1_Renamed <> m2 Then
             ' With m2 = 0, the formula gives the X at which the piece reaches height y02. For the
             ' piece from (0, 2) to (4, 6) and y02 = 4, X = (2 - 4) / (0 - 1) = 2.
             X = (y01 - y02 - m1_Renamed * x01 + m2 * x02) / (m2 - m1_Renamed)
@@ -78,18 +79,20 @@ Partial Module halat
                 mokhtasat1.txt54.Text = y
                 mokhtasat1.txt53h.Text = 0
             End If
+            End If
             x02 = Val(mokhtasat1.txt17.Text)
             y02 = Val(mokhtasat1.txt18.Text)
             ' The fourth line shares the third line's point but uses the angle in txt38. Its
             ' results go into txt55, txt56 and txt55h.
             m2 = Math.Tan(Val(mokhtasat1.txt38.Text))
-            If m1_Renamed = m2 Then Exit Sub
+            If m1_Renamed <> m2 Then
             X = (y01 - y02 - m1_Renamed * x01 + m2 * x02) / (m2 - m1_Renamed)
             y = y01 - m1_Renamed * x01 + m1_Renamed * X
             If X <= x03 And X >= x01 Then
                 mokhtasat1.txt55.Text = X
                 mokhtasat1.txt56.Text = y
                 mokhtasat1.txt55h.Text = 0
+            End If
             End If
             '*********************************************************
             x01 = Val(hajm.tt1.Text)
@@ -104,7 +107,7 @@ Partial Module halat
             x02 = Val(mokhtasat1.txt13.Text)
             y02 = Val(mokhtasat1.txt14.Text)
             m2 = Math.Tan(Val(mokhtasat1.txt40.Text))
-            If m1_Renamed = m2 Then Exit Sub
+            If m1_Renamed <> m2 Then
             X = (y01 - y02 - m1_Renamed * x01 + m2 * x02) / (m2 - m1_Renamed)
             y = y01 - m1_Renamed * x01 + m1_Renamed * X
             If X <= x03 And X >= x01 Then
@@ -116,10 +119,11 @@ Partial Module halat
                 ' it is reported with the later piece's number.
                 mokhtasat1.txt49h.Text = 1
             End If
+            End If
             x02 = Val(mokhtasat1.txt13.Text)
             y02 = Val(mokhtasat1.txt14.Text)
             m2 = Math.Tan(Val(mokhtasat1.txt36.Text))
-            If m1_Renamed = m2 Then Exit Sub
+            If m1_Renamed <> m2 Then
             X = (y01 - y02 - m1_Renamed * x01 + m2 * x02) / (m2 - m1_Renamed)
             y = y01 - m1_Renamed * x01 + m1_Renamed * X
             If X <= x03 And X >= x01 Then
@@ -127,10 +131,11 @@ Partial Module halat
                 mokhtasat1.txt52.Text = y
                 mokhtasat1.txt51h.Text = 1
             End If
+            End If
             x02 = Val(mokhtasat1.txt17.Text)
             y02 = Val(mokhtasat1.txt18.Text)
             m2 = 0
-            If m1_Renamed = m2 Then Exit Sub
+            If m1_Renamed <> m2 Then
             X = (y01 - y02 - m1_Renamed * x01 + m2 * x02) / (m2 - m1_Renamed)
             y = y01 - m1_Renamed * x01 + m1_Renamed * X
             If X <= x03 And X >= x01 Then
@@ -138,16 +143,18 @@ Partial Module halat
                 mokhtasat1.txt54.Text = y
                 mokhtasat1.txt53h.Text = 1
             End If
+            End If
             x02 = Val(mokhtasat1.txt17.Text)
             y02 = Val(mokhtasat1.txt18.Text)
             m2 = Math.Tan(Val(mokhtasat1.txt38.Text))
-            If m1_Renamed = m2 Then Exit Sub
+            If m1_Renamed <> m2 Then
             X = (y01 - y02 - m1_Renamed * x01 + m2 * x02) / (m2 - m1_Renamed)
             y = y01 - m1_Renamed * x01 + m1_Renamed * X
             If X <= x03 And X >= x01 Then
                 mokhtasat1.txt55.Text = X
                 mokhtasat1.txt56.Text = y
                 mokhtasat1.txt55h.Text = 1
+            End If
             End If
             '*********************************************************
             x01 = Val(hajm.tt3.Text)
@@ -159,7 +166,7 @@ Partial Module halat
             x02 = Val(mokhtasat1.txt13.Text)
             y02 = Val(mokhtasat1.txt14.Text)
             m2 = Math.Tan(Val(mokhtasat1.txt40.Text))
-            If m1_Renamed = m2 Then Exit Sub
+            If m1_Renamed <> m2 Then
             X = (y01 - y02 - m1_Renamed * x01 + m2 * x02) / (m2 - m1_Renamed)
             y = y01 - m1_Renamed * x01 + m1_Renamed * X
             If X <= x03 And X >= x01 Then
@@ -167,10 +174,11 @@ Partial Module halat
                 mokhtasat1.txt50.Text = y
                 mokhtasat1.txt49h.Text = 2
             End If
+            End If
             x02 = Val(mokhtasat1.txt13.Text)
             y02 = Val(mokhtasat1.txt14.Text)
             m2 = Math.Tan(Val(mokhtasat1.txt36.Text))
-            If m1_Renamed = m2 Then Exit Sub
+            If m1_Renamed <> m2 Then
             X = (y01 - y02 - m1_Renamed * x01 + m2 * x02) / (m2 - m1_Renamed)
             y = y01 - m1_Renamed * x01 + m1_Renamed * X
             If X <= x03 And X >= x01 Then
@@ -178,10 +186,11 @@ Partial Module halat
                 mokhtasat1.txt52.Text = y
                 mokhtasat1.txt51h.Text = 2
             End If
+            End If
             x02 = Val(mokhtasat1.txt17.Text)
             y02 = Val(mokhtasat1.txt18.Text)
             m2 = 0
-            If m1_Renamed = m2 Then Exit Sub
+            If m1_Renamed <> m2 Then
             X = (y01 - y02 - m1_Renamed * x01 + m2 * x02) / (m2 - m1_Renamed)
             y = y01 - m1_Renamed * x01 + m1_Renamed * X
             If X <= x03 And X >= x01 Then
@@ -189,16 +198,18 @@ Partial Module halat
                 mokhtasat1.txt54.Text = y
                 mokhtasat1.txt53h.Text = 2
             End If
+            End If
             x02 = Val(mokhtasat1.txt17.Text)
             y02 = Val(mokhtasat1.txt18.Text)
             m2 = Math.Tan(Val(mokhtasat1.txt38.Text))
-            If m1_Renamed = m2 Then Exit Sub
+            If m1_Renamed <> m2 Then
             X = (y01 - y02 - m1_Renamed * x01 + m2 * x02) / (m2 - m1_Renamed)
             y = y01 - m1_Renamed * x01 + m1_Renamed * X
             If X <= x03 And X >= x01 Then
                 mokhtasat1.txt55.Text = X
                 mokhtasat1.txt56.Text = y
                 mokhtasat1.txt55h.Text = 2
+            End If
             End If
             '*********************************************************
             x01 = Val(hajm.tt5.Text)
@@ -211,7 +222,7 @@ Partial Module halat
             x02 = Val(mokhtasat1.txt13.Text)
             y02 = Val(mokhtasat1.txt14.Text)
             m2 = Math.Tan(Val(mokhtasat1.txt40.Text))
-            If m1_Renamed = m2 Then Exit Sub
+            If m1_Renamed <> m2 Then
             X = (y01 - y02 - m1_Renamed * x01 + m2 * x02) / (m2 - m1_Renamed)
             y = y01 - m1_Renamed * x01 + m1_Renamed * X
             If X <= x03 And X >= x01 Then
@@ -219,10 +230,11 @@ Partial Module halat
                 mokhtasat1.txt50.Text = y
                 mokhtasat1.txt49h.Text = 3
             End If
+            End If
             x02 = Val(mokhtasat1.txt13.Text)
             y02 = Val(mokhtasat1.txt14.Text)
             m2 = Math.Tan(Val(mokhtasat1.txt36.Text))
-            If m1_Renamed = m2 Then Exit Sub
+            If m1_Renamed <> m2 Then
             X = (y01 - y02 - m1_Renamed * x01 + m2 * x02) / (m2 - m1_Renamed)
             y = y01 - m1_Renamed * x01 + m1_Renamed * X
             If X <= x03 And X >= x01 Then
@@ -230,10 +242,11 @@ Partial Module halat
                 mokhtasat1.txt52.Text = y
                 mokhtasat1.txt51h.Text = 3
             End If
+            End If
             x02 = Val(mokhtasat1.txt17.Text)
             y02 = Val(mokhtasat1.txt18.Text)
             m2 = 0
-            If m1_Renamed = m2 Then Exit Sub
+            If m1_Renamed <> m2 Then
             X = (y01 - y02 - m1_Renamed * x01 + m2 * x02) / (m2 - m1_Renamed)
             y = y01 - m1_Renamed * x01 + m1_Renamed * X
             If X <= x03 And X >= x01 Then
@@ -241,16 +254,18 @@ Partial Module halat
                 mokhtasat1.txt54.Text = y
                 mokhtasat1.txt53h.Text = 3
             End If
+            End If
             x02 = Val(mokhtasat1.txt17.Text)
             y02 = Val(mokhtasat1.txt18.Text)
             m2 = Math.Tan(Val(mokhtasat1.txt38.Text))
-            If m1_Renamed = m2 Then Exit Sub
+            If m1_Renamed <> m2 Then
             X = (y01 - y02 - m1_Renamed * x01 + m2 * x02) / (m2 - m1_Renamed)
             y = y01 - m1_Renamed * x01 + m1_Renamed * X
             If X <= x03 And X >= x01 Then
                 mokhtasat1.txt55.Text = X
                 mokhtasat1.txt56.Text = y
                 mokhtasat1.txt55h.Text = 3
+            End If
             End If
 
         End If
@@ -265,7 +280,7 @@ Partial Module halat
             x02 = Val(mokhtasat1.txt13.Text)
             y02 = Val(mokhtasat1.txt14.Text)
             m2 = Math.Tan(Val(mokhtasat1.txt40.Text))
-            If m1_Renamed = m2 Then Exit Sub
+            If m1_Renamed <> m2 Then
             X = (y01 - y02 - m1_Renamed * x01 + m2 * x02) / (m2 - m1_Renamed)
             y = y01 - m1_Renamed * x01 + m1_Renamed * X
             If X <= x03 And X >= x01 Then
@@ -273,10 +288,11 @@ Partial Module halat
                 mokhtasat1.txt50.Text = y
                 mokhtasat1.txt49h.Text = 0
             End If
+            End If
             x02 = Val(mokhtasat1.txt13.Text)
             y02 = Val(mokhtasat1.txt14.Text)
             m2 = Math.Tan(Val(mokhtasat1.txt36.Text))
-            If m1_Renamed = m2 Then Exit Sub
+            If m1_Renamed <> m2 Then
             X = (y01 - y02 - m1_Renamed * x01 + m2 * x02) / (m2 - m1_Renamed)
             y = y01 - m1_Renamed * x01 + m1_Renamed * X
             If X <= x03 And X >= x01 Then
@@ -284,10 +300,11 @@ Partial Module halat
                 mokhtasat1.txt52.Text = y
                 mokhtasat1.txt51h.Text = 0
             End If
+            End If
             x02 = Val(mokhtasat1.txt17.Text)
             y02 = Val(mokhtasat1.txt18.Text)
             m2 = 0
-            If m1_Renamed = m2 Then Exit Sub
+            If m1_Renamed <> m2 Then
             X = (y01 - y02 - m1_Renamed * x01 + m2 * x02) / (m2 - m1_Renamed)
             y = y01 - m1_Renamed * x01 + m1_Renamed * X
             If X <= x03 And X >= x01 Then
@@ -295,16 +312,18 @@ Partial Module halat
                 mokhtasat1.txt54.Text = y
                 mokhtasat1.txt53h.Text = 0
             End If
+            End If
             x02 = Val(mokhtasat1.txt17.Text)
             y02 = Val(mokhtasat1.txt18.Text)
             m2 = Math.Tan(Val(mokhtasat1.txt38.Text))
-            If m1_Renamed = m2 Then Exit Sub
+            If m1_Renamed <> m2 Then
             X = (y01 - y02 - m1_Renamed * x01 + m2 * x02) / (m2 - m1_Renamed)
             y = y01 - m1_Renamed * x01 + m1_Renamed * X
             If X <= x03 And X >= x01 Then
                 mokhtasat1.txt55.Text = X
                 mokhtasat1.txt56.Text = y
                 mokhtasat1.txt55h.Text = 0
+            End If
             End If
             '*********************************************************
             x01 = Val(hajm.tt1.Text)
@@ -315,7 +334,7 @@ Partial Module halat
             x02 = Val(mokhtasat1.txt13.Text)
             y02 = Val(mokhtasat1.txt14.Text)
             m2 = Math.Tan(Val(mokhtasat1.txt40.Text))
-            If m1_Renamed = m2 Then Exit Sub
+            If m1_Renamed <> m2 Then
             X = (y01 - y02 - m1_Renamed * x01 + m2 * x02) / (m2 - m1_Renamed)
             y = y01 - m1_Renamed * x01 + m1_Renamed * X
             If X <= x03 And X >= x01 Then
@@ -323,10 +342,11 @@ Partial Module halat
                 mokhtasat1.txt50.Text = y
                 mokhtasat1.txt49h.Text = 1
             End If
+            End If
             x02 = Val(mokhtasat1.txt13.Text)
             y02 = Val(mokhtasat1.txt14.Text)
             m2 = Math.Tan(Val(mokhtasat1.txt36.Text))
-            If m1_Renamed = m2 Then Exit Sub
+            If m1_Renamed <> m2 Then
             X = (y01 - y02 - m1_Renamed * x01 + m2 * x02) / (m2 - m1_Renamed)
             y = y01 - m1_Renamed * x01 + m1_Renamed * X
             If X <= x03 And X >= x01 Then
@@ -334,10 +354,11 @@ Partial Module halat
                 mokhtasat1.txt52.Text = y
                 mokhtasat1.txt51h.Text = 1
             End If
+            End If
             x02 = Val(mokhtasat1.txt17.Text)
             y02 = Val(mokhtasat1.txt18.Text)
             m2 = 0
-            If m1_Renamed = m2 Then Exit Sub
+            If m1_Renamed <> m2 Then
             X = (y01 - y02 - m1_Renamed * x01 + m2 * x02) / (m2 - m1_Renamed)
             y = y01 - m1_Renamed * x01 + m1_Renamed * X
             If X <= x03 And X >= x01 Then
@@ -345,16 +366,18 @@ Partial Module halat
                 mokhtasat1.txt54.Text = y
                 mokhtasat1.txt53h.Text = 1
             End If
+            End If
             x02 = Val(mokhtasat1.txt17.Text)
             y02 = Val(mokhtasat1.txt18.Text)
             m2 = Math.Tan(Val(mokhtasat1.txt38.Text))
-            If m1_Renamed = m2 Then Exit Sub
+            If m1_Renamed <> m2 Then
             X = (y01 - y02 - m1_Renamed * x01 + m2 * x02) / (m2 - m1_Renamed)
             y = y01 - m1_Renamed * x01 + m1_Renamed * X
             If X <= x03 And X >= x01 Then
                 mokhtasat1.txt55.Text = X
                 mokhtasat1.txt56.Text = y
                 mokhtasat1.txt55h.Text = 1
+            End If
             End If
             '*********************************************************
             x01 = Val(hajm.tt3.Text)
@@ -365,7 +388,7 @@ Partial Module halat
             x02 = Val(mokhtasat1.txt13.Text)
             y02 = Val(mokhtasat1.txt14.Text)
             m2 = Math.Tan(Val(mokhtasat1.txt40.Text))
-            If m1_Renamed = m2 Then Exit Sub
+            If m1_Renamed <> m2 Then
             X = (y01 - y02 - m1_Renamed * x01 + m2 * x02) / (m2 - m1_Renamed)
             y = y01 - m1_Renamed * x01 + m1_Renamed * X
             If X <= x03 And X >= x01 Then
@@ -373,10 +396,11 @@ Partial Module halat
                 mokhtasat1.txt50.Text = y
                 mokhtasat1.txt49h.Text = 2
             End If
+            End If
             x02 = Val(mokhtasat1.txt13.Text)
             y02 = Val(mokhtasat1.txt14.Text)
             m2 = Math.Tan(Val(mokhtasat1.txt36.Text))
-            If m1_Renamed = m2 Then Exit Sub
+            If m1_Renamed <> m2 Then
             X = (y01 - y02 - m1_Renamed * x01 + m2 * x02) / (m2 - m1_Renamed)
             y = y01 - m1_Renamed * x01 + m1_Renamed * X
             If X <= x03 And X >= x01 Then
@@ -384,10 +408,11 @@ Partial Module halat
                 mokhtasat1.txt52.Text = y
                 mokhtasat1.txt51h.Text = 2
             End If
+            End If
             x02 = Val(mokhtasat1.txt17.Text)
             y02 = Val(mokhtasat1.txt18.Text)
             m2 = 0
-            If m1_Renamed = m2 Then Exit Sub
+            If m1_Renamed <> m2 Then
             X = (y01 - y02 - m1_Renamed * x01 + m2 * x02) / (m2 - m1_Renamed)
             y = y01 - m1_Renamed * x01 + m1_Renamed * X
             If X <= x03 And X >= x01 Then
@@ -395,16 +420,18 @@ Partial Module halat
                 mokhtasat1.txt54.Text = y
                 mokhtasat1.txt53h.Text = 2
             End If
+            End If
             x02 = Val(mokhtasat1.txt17.Text)
             y02 = Val(mokhtasat1.txt18.Text)
             m2 = Math.Tan(Val(mokhtasat1.txt38.Text))
-            If m1_Renamed = m2 Then Exit Sub
+            If m1_Renamed <> m2 Then
             X = (y01 - y02 - m1_Renamed * x01 + m2 * x02) / (m2 - m1_Renamed)
             y = y01 - m1_Renamed * x01 + m1_Renamed * X
             If X <= x03 And X >= x01 Then
                 mokhtasat1.txt55.Text = X
                 mokhtasat1.txt56.Text = y
                 mokhtasat1.txt55h.Text = 2
+            End If
             End If
 
         End If
@@ -418,7 +445,7 @@ Partial Module halat
             x02 = Val(mokhtasat1.txt13.Text)
             y02 = Val(mokhtasat1.txt14.Text)
             m2 = Math.Tan(Val(mokhtasat1.txt40.Text))
-            If m1_Renamed = m2 Then Exit Sub
+            If m1_Renamed <> m2 Then
             X = (y01 - y02 - m1_Renamed * x01 + m2 * x02) / (m2 - m1_Renamed)
             y = y01 - m1_Renamed * x01 + m1_Renamed * X
             If X <= x03 And X >= x01 Then
@@ -426,10 +453,11 @@ Partial Module halat
                 mokhtasat1.txt50.Text = y
                 mokhtasat1.txt49h.Text = 0
             End If
+            End If
             x02 = Val(mokhtasat1.txt13.Text)
             y02 = Val(mokhtasat1.txt14.Text)
             m2 = Math.Tan(Val(mokhtasat1.txt36.Text))
-            If m1_Renamed = m2 Then Exit Sub
+            If m1_Renamed <> m2 Then
             X = (y01 - y02 - m1_Renamed * x01 + m2 * x02) / (m2 - m1_Renamed)
             y = y01 - m1_Renamed * x01 + m1_Renamed * X
             If X <= x03 And X >= x01 Then
@@ -437,10 +465,11 @@ Partial Module halat
                 mokhtasat1.txt52.Text = y
                 mokhtasat1.txt51h.Text = 0
             End If
+            End If
             x02 = Val(mokhtasat1.txt17.Text)
             y02 = Val(mokhtasat1.txt18.Text)
             m2 = 0
-            If m1_Renamed = m2 Then Exit Sub
+            If m1_Renamed <> m2 Then
             X = (y01 - y02 - m1_Renamed * x01 + m2 * x02) / (m2 - m1_Renamed)
             y = y01 - m1_Renamed * x01 + m1_Renamed * X
             If X <= x03 And X >= x01 Then
@@ -448,16 +477,18 @@ Partial Module halat
                 mokhtasat1.txt54.Text = y
                 mokhtasat1.txt53h.Text = 0
             End If
+            End If
             x02 = Val(mokhtasat1.txt17.Text)
             y02 = Val(mokhtasat1.txt18.Text)
             m2 = Math.Tan(Val(mokhtasat1.txt38.Text))
-            If m1_Renamed = m2 Then Exit Sub
+            If m1_Renamed <> m2 Then
             X = (y01 - y02 - m1_Renamed * x01 + m2 * x02) / (m2 - m1_Renamed)
             y = y01 - m1_Renamed * x01 + m1_Renamed * X
             If X <= x03 And X >= x01 Then
                 mokhtasat1.txt55.Text = X
                 mokhtasat1.txt56.Text = y
                 mokhtasat1.txt55h.Text = 0
+            End If
             End If
             '*********************************************************
             x01 = Val(hajm.tt1.Text)
@@ -468,7 +499,7 @@ Partial Module halat
             x02 = Val(mokhtasat1.txt13.Text)
             y02 = Val(mokhtasat1.txt14.Text)
             m2 = Math.Tan(Val(mokhtasat1.txt40.Text))
-            If m1_Renamed = m2 Then Exit Sub
+            If m1_Renamed <> m2 Then
             X = (y01 - y02 - m1_Renamed * x01 + m2 * x02) / (m2 - m1_Renamed)
             y = y01 - m1_Renamed * x01 + m1_Renamed * X
             If X <= x03 And X >= x01 Then
@@ -476,10 +507,11 @@ Partial Module halat
                 mokhtasat1.txt50.Text = y
                 mokhtasat1.txt49h.Text = 1
             End If
+            End If
             x02 = Val(mokhtasat1.txt13.Text)
             y02 = Val(mokhtasat1.txt14.Text)
             m2 = Math.Tan(Val(mokhtasat1.txt36.Text))
-            If m1_Renamed = m2 Then Exit Sub
+            If m1_Renamed <> m2 Then
             X = (y01 - y02 - m1_Renamed * x01 + m2 * x02) / (m2 - m1_Renamed)
             y = y01 - m1_Renamed * x01 + m1_Renamed * X
             If X <= x03 And X >= x01 Then
@@ -487,10 +519,11 @@ Partial Module halat
                 mokhtasat1.txt52.Text = y
                 mokhtasat1.txt51h.Text = 1
             End If
+            End If
             x02 = Val(mokhtasat1.txt17.Text)
             y02 = Val(mokhtasat1.txt18.Text)
             m2 = 0
-            If m1_Renamed = m2 Then Exit Sub
+            If m1_Renamed <> m2 Then
             X = (y01 - y02 - m1_Renamed * x01 + m2 * x02) / (m2 - m1_Renamed)
             y = y01 - m1_Renamed * x01 + m1_Renamed * X
             If X <= x03 And X >= x01 Then
@@ -498,16 +531,18 @@ Partial Module halat
                 mokhtasat1.txt54.Text = y
                 mokhtasat1.txt53h.Text = 1
             End If
+            End If
             x02 = Val(mokhtasat1.txt17.Text)
             y02 = Val(mokhtasat1.txt18.Text)
             m2 = Math.Tan(Val(mokhtasat1.txt38.Text))
-            If m1_Renamed = m2 Then Exit Sub
+            If m1_Renamed <> m2 Then
             X = (y01 - y02 - m1_Renamed * x01 + m2 * x02) / (m2 - m1_Renamed)
             y = y01 - m1_Renamed * x01 + m1_Renamed * X
             If X <= x03 And X >= x01 Then
                 mokhtasat1.txt55.Text = X
                 mokhtasat1.txt56.Text = y
                 mokhtasat1.txt55h.Text = 1
+            End If
             End If
             '*********************************************************
 
@@ -524,7 +559,7 @@ Partial Module halat
             x02 = Val(mokhtasat1.txt13.Text)
             y02 = Val(mokhtasat1.txt14.Text)
             m2 = Math.Tan(Val(mokhtasat1.txt40.Text))
-            If m1_Renamed = m2 Then Exit Sub
+            If m1_Renamed <> m2 Then
             X = (y01 - y02 - m1_Renamed * x01 + m2 * x02) / (m2 - m1_Renamed)
             y = y01 - m1_Renamed * x01 + m1_Renamed * X
             If X <= x03 And X >= x01 Then
@@ -532,10 +567,11 @@ Partial Module halat
                 mokhtasat1.txt50.Text = y
                 mokhtasat1.txt49h.Text = 0
             End If
+            End If
             x02 = Val(mokhtasat1.txt13.Text)
             y02 = Val(mokhtasat1.txt14.Text)
             m2 = Math.Tan(Val(mokhtasat1.txt36.Text))
-            If m1_Renamed = m2 Then Exit Sub
+            If m1_Renamed <> m2 Then
             X = (y01 - y02 - m1_Renamed * x01 + m2 * x02) / (m2 - m1_Renamed)
             y = y01 - m1_Renamed * x01 + m1_Renamed * X
             If X <= x03 And X >= x01 Then
@@ -543,10 +579,11 @@ Partial Module halat
                 mokhtasat1.txt52.Text = y
                 mokhtasat1.txt51h.Text = 0
             End If
+            End If
             x02 = Val(mokhtasat1.txt17.Text)
             y02 = Val(mokhtasat1.txt18.Text)
             m2 = 0
-            If m1_Renamed = m2 Then Exit Sub
+            If m1_Renamed <> m2 Then
             X = (y01 - y02 - m1_Renamed * x01 + m2 * x02) / (m2 - m1_Renamed)
             y = y01 - m1_Renamed * x01 + m1_Renamed * X
             If X <= x03 And X >= x01 Then
@@ -554,16 +591,18 @@ Partial Module halat
                 mokhtasat1.txt54.Text = y
                 mokhtasat1.txt53h.Text = 0
             End If
+            End If
             x02 = Val(mokhtasat1.txt17.Text)
             y02 = Val(mokhtasat1.txt18.Text)
             m2 = Math.Tan(Val(mokhtasat1.txt38.Text))
-            If m1_Renamed = m2 Then Exit Sub
+            If m1_Renamed <> m2 Then
             X = (y01 - y02 - m1_Renamed * x01 + m2 * x02) / (m2 - m1_Renamed)
             y = y01 - m1_Renamed * x01 + m1_Renamed * X
             If X <= x03 And X >= x01 Then
                 mokhtasat1.txt55.Text = X
                 mokhtasat1.txt56.Text = y
                 mokhtasat1.txt55h.Text = 0
+            End If
             End If
 
         End If
