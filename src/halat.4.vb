@@ -18,8 +18,8 @@ Partial Module halat
 		y02 = Val(mokhtasat1.txt6.Text)
 		' Tan takes the angle in radians.
 		m2 = Tan(Val(mokhtasat1.txt39.Text))
-		' Parallel lines never meet. Leaving here also skips the remaining reference lines.
-		If (m1 = m2) Then Exit Sub
+		' Parallel lines never meet, so only this reference line is skipped.
+		If (m1 <> m2) Then
 		' Solves y01+m1(X−x01) = y02+m2(X−x02). Example: m1=1, x01=0, y01=2, m2=0, y02=0 gives
 		' X=−2, Y=0.
 		X = ((y01 - y02 - (m1 * (x01)) + (m2 * x02)) / (m2 - m1))
@@ -29,23 +29,26 @@ Partial Module halat
 			' are written together or not at all. A rejected point leaves earlier values in place.
 			If (((X >= x03) And (X <= x01))) Then mokhtasat1.txt47.Text = X : mokhtasat1.txt48.Text = Y : mokhtasat1.txt47h.Text = 0
 		End If
+		End If
 		x02 = Val(mokhtasat1.txt5.Text)
 		y02 = Val(mokhtasat1.txt6.Text)
 		m2 = Tan(Val(mokhtasat1.txt35.Text))
-		If (m1 = m2) Then Exit Sub
+		If (m1 <> m2) Then
 		X = ((y01 - y02 - (m1 * (x01)) + (m2 * x02)) / (m2 - m1))
 		Y = ((y01 - (m1 * (x01))) + (m1 * X))
 		If (X < Val(mokhtasat1.txt5.Text)) Then
 			If ((X >= x03) And (X <= x01)) Then mokhtasat1.txt41.Text = X : mokhtasat1.txt42.Text = Y : mokhtasat1.txt41h.Text = 0
 		End If
+		End If
 		x02 = Val(mokhtasat1.txt9.Text)
 		y02 = Val(mokhtasat1.txt10.Text)
 		m2 = 0
-		If (m1 = m2) Then Exit Sub
+		If (m1 <> m2) Then
 		X = ((y01 - y02 - (m1 * (x01)) + (m2 * x02)) / (m2 - m1))
 		Y = ((y01 - (m1 * (x01))) + (m1 * X))
 		If (((X > x02) And (X < Val(mokhtasat1.txt7.Text)))) Then
 			If (((X >= x03) And (X <= x01))) Then mokhtasat1.txt45.Text = X : mokhtasat1.txt46.Text = Y : mokhtasat1.txt45h.Text = 0
+		End If
 		End If
 		x02 = Val(mokhtasat1.txt9.Text)
 		y02 = Val(mokhtasat1.txt10.Text)
@@ -70,31 +73,34 @@ Partial Module halat
 		x02 = Val(mokhtasat1.txt5.Text)
 		y02 = Val(mokhtasat1.txt6.Text)
 		m2 = Tan(Val(mokhtasat1.txt39.Text))
-		If (m1 = m2) Then Exit Sub
+		If (m1 <> m2) Then
 		X = ((y01 - y02 - (m1 * (x01)) + (m2 * x02)) / (m2 - m1))
 		Y = ((y01 - (m1 * (x01))) + (m1 * X))
 		If (((X > x02) And (X < 0))) Then
 			' Flag 1 marks a point from minc02, 0 one from minc01.
 			If (((X >= x03) And (X <= x01))) Then mokhtasat1.txt47.Text = X : mokhtasat1.txt48.Text = Y : mokhtasat1.txt47h.Text = 1
 		End If
+		End If
 		x02 = Val(mokhtasat1.txt5.Text)
 		y02 = Val(mokhtasat1.txt6.Text)
 		m2 = Tan(Val(mokhtasat1.txt35.Text))
 
-		If (m1 = m2) Then Exit Sub
+		If (m1 <> m2) Then
 		X = ((y01 - y02 - (m1 * (x01)) + (m2 * x02)) / (m2 - m1))
 		Y = ((y01 - (m1 * (x01))) + (m1 * X))
 		If (X < Val(mokhtasat1.txt5.Text)) Then
 			If ((X >= x03) And (X <= x01)) Then mokhtasat1.txt41.Text = X : mokhtasat1.txt42.Text = Y : mokhtasat1.txt41h.Text = 1
 		End If
+		End If
 		x02 = Val(mokhtasat1.txt9.Text)
 		y02 = Val(mokhtasat1.txt10.Text)
 		m2 = 0
-		If (m1 = m2) Then Exit Sub
+		If (m1 <> m2) Then
 		X = ((y01 - y02 - (m1 * (x01)) + (m2 * x02)) / (m2 - m1))
 		Y = ((y01 - (m1 * (x01))) + (m1 * X))
 		If (((X > x02) And (X < Val(mokhtasat1.txt7.Text)))) Then
 			If (((X >= x03) And (X <= x01))) Then mokhtasat1.txt45.Text = X : mokhtasat1.txt46.Text = Y : mokhtasat1.txt45h.Text = 1
+		End If
 		End If
 		x02 = Val(mokhtasat1.txt9.Text)
 		y02 = Val(mokhtasat1.txt10.Text)

@@ -21,9 +21,8 @@ Partial Module halat
         y02 = Val(mokhtasat1.txt14.Text)
         ' Math.Tan takes radians, so txt40 is read as an angle in radians.
         m2 = Math.Tan(Val(mokhtasat1.txt40.Text))
-        ' Parallel lines have no crossing, and Exit Sub also skips every edge after this one.
+        ' Parallel lines have no crossing, so this edge is skipped and the next one is tried.
         If m1_ = m2 Then
-            Exit Sub
         Else
             ' Crossing of y = y01 + m1_(X - x01) and y = y02 + m2(X - x02), solved for X.
             X = ((y01 - y02) - (m1_ * x01) + (m2 * x02)) / (m2 - m1_)
@@ -49,7 +48,6 @@ Partial Module halat
         y02 = Val(mokhtasat1.txt14.Text)
         m2 = Math.Tan(Val(mokhtasat1.txt36.Text))
         If m1_ = m2 Then
-            Exit Sub
         Else
             X = ((y01 - y02) - (m1_ * x01) + (m2 * x02)) / (m2 - m1_)
             Y = (y01 - (m1_ * x01)) + (m1_ * X)
@@ -69,7 +67,6 @@ Partial Module halat
         y02 = Val(mokhtasat1.txt18.Text)
         m2 = 0
         If m1_ = m2 Then
-            Exit Sub
         Else
             ' With m2 = 0 this reduces to X = x01 + (y02 - y01)/m1_; e.g. ground from (0,10) to
             ' (20,0), m1_ = -0.5, base y02 = 4 gives X = 12, Y = 4.
@@ -122,7 +119,6 @@ Partial Module halat
         y02 = Val(mokhtasat1.txt14.Text)
         m2 = Math.Tan(Val(mokhtasat1.txt40.Text))
         If m1_ = m2 Then
-            Exit Sub
         Else
             X = ((y01 - y02) - (m1_ * x01) + (m2 * x02)) / (m2 - m1_)
             Y = (y01 - (m1_ * x01)) + (m1_ * X)
@@ -140,7 +136,6 @@ Partial Module halat
         y02 = Val(mokhtasat1.txt14.Text)
         m2 = Math.Tan(Val(mokhtasat1.txt36.Text))
         If m1_ = m2 Then
-            Exit Sub
         Else
             X = ((y01 - y02) - (m1_ * x01) + (m2 * x02)) / (m2 - m1_)
             Y = (y01 - (m1_ * x01)) + (m1_ * X)
@@ -159,7 +154,6 @@ Partial Module halat
         y02 = Val(mokhtasat1.txt18.Text)
         m2 = 0
         If m1_ = m2 Then
-            Exit Sub
         Else
             X = ((y01 - y02) - (m1_ * x01) + (m2 * x02)) / (m2 - m1_)
             Y = (y01 - (m1_ * x01)) + (m1_ * X)

@@ -212,4 +212,36 @@ Public Class HiddenMenuTests
         GetType(Control).GetMethod("OnMouseClick", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(g, New Object() {New MouseEventArgs(MouseButtons.Left, 1, 4 * 80 + 5, 2 * 18 + 5, 0)})
         Assert.Equal("", Ui.Forms.hajm3.Txtclip.Text)
     End Sub
+
+    <Fact>
+    Public Sub HajmC2FindsCatchPointsOnLevelGround()
+        Child.Run("HiddenMenuTests.ComputeSectionsOnLevelGround")
+    End Sub
+
+    ''' <summary>
+    ''' The template on ground that is level out to 20 m and then slopes, so each catch point lies
+    ''' on a level ground piece that is not the last. Project 95 under ground at 100 cuts 51.875 m²
+    ''' a side (type B); project 100 over ground at 97 on a road with no cross-fall fills 24 m² a
+    ''' side (type A).
+    ''' </summary>
+    Public Shared Sub ComputeSectionsOnLevelGround()
+        Template()
+        Dim s = Ui.Forms.satherah
+        Dim h = Ui.Forms.hajm
+        h.txt1.Text = "1" : h.txt4.Text = "95" : h.txt5.Text = "100"
+        Ground("t", "5", "100", "20", "100", "30", "105") : h.txt6.Text = "3"
+        Ground("tt", "5", "100", "20", "100", "30", "105") : h.txt7.Text = "3"
+        Ui.Forms.main.FghToolStripMenuItem.PerformClick()
+        Assert.Equal("B", h.txttype.Text)
+        Assert.Equal(103.75, Val(h.txtcut.Text), 2)
+        Assert.Equal(0.0, Val(h.txtfill.Text))
+        s.txt33.Text = "0" : s.txt3.Text = "0"
+        h.txt4.Text = "100" : h.txt5.Text = "97"
+        h.t2.Text = "97" : h.t4.Text = "97" : h.t6.Text = "95"
+        h.tt2.Text = "97" : h.tt4.Text = "97" : h.tt6.Text = "95"
+        Ui.Forms.main.FghToolStripMenuItem.PerformClick()
+        Assert.Equal("A", h.txttype.Text)
+        Assert.Equal(48.0, Val(h.txtfill.Text), 2)
+        Assert.Equal(0.0, Val(h.txtcut.Text))
+    End Sub
 End Class
