@@ -40,6 +40,7 @@ Partial Module halat
 
                 End If
             End If
+        End If
             '     'تابع خط استوانه2 
             x02 = Val(mokhtasat1.txt5.Text)
             y02 = Val(mokhtasat1.txt6.Text)
@@ -60,6 +61,7 @@ Partial Module halat
 
                     End If
                 End If
+            End If
 
                 x02 = Val(mokhtasat1.txt9.Text)
                 y02 = Val(mokhtasat1.txt10.Text)
@@ -81,6 +83,7 @@ Partial Module halat
 
                         End If
                     End If
+                End If
                     '     'تابع خط استوانه4 
 
                     x02 = Val(mokhtasat1.txt9.Text)
@@ -105,12 +108,6 @@ Partial Module halat
                         End If
 
                     End If
-
-                End If
-
-            End If
-
-        End If
 
     End Sub
     Sub minc04()
@@ -143,6 +140,7 @@ Partial Module halat
 
                 End If
             End If
+        End If
             '     'تابع خط استوانه2 
             x02 = Val(mokhtasat1.txt5.Text)
             y02 = Val(mokhtasat1.txt6.Text)
@@ -163,6 +161,7 @@ Partial Module halat
 
                     End If
                 End If
+            End If
 
                 x02 = Val(mokhtasat1.txt9.Text)
                 y02 = Val(mokhtasat1.txt10.Text)
@@ -183,6 +182,7 @@ Partial Module halat
 
                         End If
                     End If
+                End If
                     '     'تابع خط استوانه4 
 
                     x02 = Val(mokhtasat1.txt9.Text)
@@ -207,12 +207,6 @@ Partial Module halat
                         End If
 
                     End If
-
-                End If
-
-            End If
-
-        End If
 
     End Sub
 End Module
