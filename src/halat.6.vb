@@ -9,9 +9,8 @@ Partial Module halat
         x02 = Val(mokhtasat1.txt5.Text) : y02 = Val(mokhtasat1.txt6.Text)
         ' Math.Tan takes radians, so this field is read as an angle in radians.
         m2 = Math.Tan(Val(mokhtasat1.txt39.Text))
-        ' Lines with equal slopes never cross. Exiting here also skips every later line in this
-        ' method.
-        If m1_Renamed = m2 Then Exit Sub
+        ' Lines with equal slopes never cross, so only this line is skipped.
+        If m1_Renamed <> m2 Then
         ' Solves y01 + m1(X - x01) = y02 + m2(X - x02). Example: m1 = 1 through (0,0) and m2 = -1
         ' through (2,0) give X = 1, Y = 1.
         X = (y01 - y02 - m1_Renamed * x01 + m2 * x02) / (m2 - m1_Renamed)
@@ -22,9 +21,10 @@ Partial Module halat
                 mokhtasat1.txt47.Text = X : mokhtasat1.txt48.Text = Y : mokhtasat1.txt47h.Text = 4
             End If
         End If
+        End If
         x02 = Val(mokhtasat1.txt5.Text) : y02 = Val(mokhtasat1.txt6.Text)
         m2 = Math.Tan(Val(mokhtasat1.txt35.Text))
-        If m1_Renamed = m2 Then Exit Sub
+        If m1_Renamed <> m2 Then
         X = (y01 - y02 - m1_Renamed * x01 + m2 * x02) / (m2 - m1_Renamed)
         Y = y01 - m1_Renamed * x01 + m1_Renamed * X
         If X < Val(mokhtasat1.txt5.Text) Then
@@ -32,16 +32,18 @@ Partial Module halat
                 mokhtasat1.txt41.Text = X : mokhtasat1.txt42.Text = Y : mokhtasat1.txt41h.Text = 4
             End If
         End If
+        End If
         x02 = Val(mokhtasat1.txt9.Text) : y02 = Val(mokhtasat1.txt10.Text)
         m2 = 0
-        ' A horizontal section exits here, so the last line is never checked.
-        If m1_Renamed = m2 Then Exit Sub
+        ' A horizontal section skips only this line, so the last line is still checked.
+        If m1_Renamed <> m2 Then
         X = (y01 - y02 - m1_Renamed * x01 + m2 * x02) / (m2 - m1_Renamed)
         Y = y01 - m1_Renamed * x01 + m1_Renamed * X
         If X > x02 And X < Val(mokhtasat1.txt7.Text) Then
             If X >= x03 And X <= x01 Then
                 mokhtasat1.txt45.Text = X : mokhtasat1.txt46.Text = Y : mokhtasat1.txt45h.Text = 4
             End If
+        End If
         End If
         x02 = Val(mokhtasat1.txt9.Text) : y02 = Val(mokhtasat1.txt10.Text)
         m2 = Math.Tan(Val(mokhtasat1.txt37.Text))
@@ -65,7 +67,7 @@ Partial Module halat
         m1_Renamed = (y03 - y01) / (x03 - x01)
         x02 = Val(mokhtasat1.txt5.Text) : y02 = Val(mokhtasat1.txt6.Text)
         m2 = Math.Tan(Val(mokhtasat1.txt39.Text))
-        If m1_Renamed = m2 Then Exit Sub
+        If m1_Renamed <> m2 Then
         X = (y01 - y02 - m1_Renamed * x01 + m2 * x02) / (m2 - m1_Renamed)
         Y = y01 - m1_Renamed * x01 + m1_Renamed * X
         If X > x02 And X < 0 Then
@@ -73,9 +75,10 @@ Partial Module halat
                 mokhtasat1.txt47.Text = X : mokhtasat1.txt48.Text = Y : mokhtasat1.txt47h.Text = 5
             End If
         End If
+        End If
         x02 = Val(mokhtasat1.txt5.Text) : y02 = Val(mokhtasat1.txt6.Text)
         m2 = Math.Tan(Val(mokhtasat1.txt35.Text))
-        If m1_Renamed = m2 Then Exit Sub
+        If m1_Renamed <> m2 Then
         X = (y01 - y02 - m1_Renamed * x01 + m2 * x02) / (m2 - m1_Renamed)
         Y = y01 - m1_Renamed * x01 + m1_Renamed * X
         If X < Val(mokhtasat1.txt5.Text) Then
@@ -83,15 +86,17 @@ Partial Module halat
                 mokhtasat1.txt41.Text = X : mokhtasat1.txt42.Text = Y : mokhtasat1.txt41h.Text = 5
             End If
         End If
+        End If
         x02 = Val(mokhtasat1.txt9.Text) : y02 = Val(mokhtasat1.txt10.Text)
         m2 = 0
-        If m1_Renamed = m2 Then Exit Sub
+        If m1_Renamed <> m2 Then
         X = (y01 - y02 - m1_Renamed * x01 + m2 * x02) / (m2 - m1_Renamed)
         Y = y01 - m1_Renamed * x01 + m1_Renamed * X
         If X > x02 And X < Val(mokhtasat1.txt7.Text) Then
             If X >= x03 And X <= x01 Then
                 mokhtasat1.txt45.Text = X : mokhtasat1.txt46.Text = Y : mokhtasat1.txt45h.Text = 5
             End If
+        End If
         End If
         x02 = Val(mokhtasat1.txt9.Text) : y02 = Val(mokhtasat1.txt10.Text)
         m2 = Math.Tan(Val(mokhtasat1.txt37.Text))
