@@ -29,20 +29,21 @@ Partial Module halat
         ' Math.Tan takes radians, so txt39 must hold radians.
         m2 = Math.Tan(Val(mokhtasat1.txt39.Text))
 
-        ' Exit Sub leaves the whole routine, so the later reference lines are also skipped. Text
-        ' boxes not written keep their earlier values.
-        If m1 = m2 Then Exit Sub 'vaghti khat ha moazi bashand
-        ' Lines through (x01, y01) with slope m1 and through (x02, y02) with slope m2. For
-        ' example, (0, 0) with m1 = 1 and (0, 2) with m2 = 0 give X = -2 / -1 = 2 and Y = 2.
-        X = ((y01 - y02 - (m1 * x01) + (m2 * x02)) / (m2 - m1))
-        Y = y01 - (m1 * x01) + (m1 * X)
+        ' Parallel lines skip only this reference line. Text boxes not written keep their earlier
+        ' values.
+        If m1 <> m2 Then 'vaghti khat ha moazi bashand
+            ' Lines through (x01, y01) with slope m1 and through (x02, y02) with slope m2. For
+            ' example, (0, 0) with m1 = 1 and (0, 2) with m2 = 0 give X = -2 / -1 = 2 and Y = 2.
+            X = ((y01 - y02 - (m1 * x01) + (m2 * x02)) / (m2 - m1))
+            Y = y01 - (m1 * x01) + (m1 * X)
 
-        ' The first part bounds the reference line, the second bounds the segment. Both must hold
-        ' before anything is written.
-        If (X > x02 And X < 0) AndAlso (X >= x03 And X <= x01) Then
-            mokhtasat1.txt47.Text = X
-            mokhtasat1.txt48.Text = Y
-            mokhtasat1.txt47h.Text = 6 'hatman bayad bashad
+            ' The first part bounds the reference line, the second bounds the segment. Both must
+            ' hold before anything is written.
+            If (X > x02 And X < 0) AndAlso (X >= x03 And X <= x01) Then
+                mokhtasat1.txt47.Text = X
+                mokhtasat1.txt48.Text = Y
+                mokhtasat1.txt47h.Text = 6 'hatman bayad bashad
+            End If
         End If
 
         ''''''''''''''''''''''''''''''''''''''''''''''''''''''''''''''''''''''''''''''''
@@ -54,14 +55,15 @@ Partial Module halat
 
         m2 = Math.Tan(Val(mokhtasat1.txt35.Text))
 
-        If m1 = m2 Then Exit Sub 'vaghti khat ha moazi bashand
-        X = ((y01 - y02 - (m1 * x01) + (m2 * x02)) / (m2 - m1))
-        Y = y01 - (m1 * x01) + (m1 * X)
+        If m1 <> m2 Then 'vaghti khat ha moazi bashand
+            X = ((y01 - y02 - (m1 * x01) + (m2 * x02)) / (m2 - m1))
+            Y = y01 - (m1 * x01) + (m1 * X)
 
-        If X < Val(mokhtasat1.txt5.Text) AndAlso (X >= x03 And X <= x01) Then
-            mokhtasat1.txt41.Text = X
-            mokhtasat1.txt42.Text = Y
-            mokhtasat1.txt41h.Text = 6 'hatman bayad bashad
+            If X < Val(mokhtasat1.txt5.Text) AndAlso (X >= x03 And X <= x01) Then
+                mokhtasat1.txt41.Text = X
+                mokhtasat1.txt42.Text = Y
+                mokhtasat1.txt41h.Text = 6 'hatman bayad bashad
+            End If
         End If
 
         '''''''''''''''''''''''''''''''''''''''''''''''''''''''''''''''''''''''''''''''''
@@ -74,14 +76,15 @@ Partial Module halat
         ' A horizontal line through (x02, y02).
         m2 = 0
 
-        If m1 = m2 Then Exit Sub 'vaghti khat ha moazi bashand
-        X = ((y01 - y02 - (m1 * x01) + (m2 * x02)) / (m2 - m1))
-        Y = y01 - (m1 * x01) + (m1 * X)
+        If m1 <> m2 Then 'vaghti khat ha moazi bashand
+            X = ((y01 - y02 - (m1 * x01) + (m2 * x02)) / (m2 - m1))
+            Y = y01 - (m1 * x01) + (m1 * X)
 
-        If (X > x02 And X < Val(mokhtasat1.txt7.Text)) AndAlso (X >= x03 And X <= x01) Then
-            mokhtasat1.txt45.Text = X
-            mokhtasat1.txt46.Text = Y
-            mokhtasat1.txt45h.Text = 6 'hatman bayad bashad
+            If (X > x02 And X < Val(mokhtasat1.txt7.Text)) AndAlso (X >= x03 And X <= x01) Then
+                mokhtasat1.txt45.Text = X
+                mokhtasat1.txt46.Text = Y
+                mokhtasat1.txt45h.Text = 6 'hatman bayad bashad
+            End If
         End If
 
         x02 = Val(mokhtasat1.txt9.Text)
@@ -116,14 +119,15 @@ Partial Module halat
 
         m2 = Math.Tan(Val(mokhtasat1.txt39.Text))
 
-        If m1 = m2 Then Exit Sub 'vaghti khat ha moazi bashand
-        X = ((y01 - y02 - (m1 * x01) + (m2 * x02)) / (m2 - m1))
-        Y = y01 - (m1 * x01) + (m1 * X)
+        If m1 <> m2 Then 'vaghti khat ha moazi bashand
+            X = ((y01 - y02 - (m1 * x01) + (m2 * x02)) / (m2 - m1))
+            Y = y01 - (m1 * x01) + (m1 * X)
 
-        If (X > x02 And X < 0) AndAlso (X >= x03 And X <= x01) Then
-            mokhtasat1.txt47.Text = X
-            mokhtasat1.txt48.Text = Y
-            mokhtasat1.txt47h.Text = 7 'hatman bayad bashad
+            If (X > x02 And X < 0) AndAlso (X >= x03 And X <= x01) Then
+                mokhtasat1.txt47.Text = X
+                mokhtasat1.txt48.Text = Y
+                mokhtasat1.txt47h.Text = 7 'hatman bayad bashad
+            End If
         End If
         ''''''''''''''''''''''''''''''''''''''''''''''''''''''''''''''''''''''''''''''''
         '''''''''''''''''''''''''''''''''''''''''''''''''''''''''''''''''''''''''''''''
@@ -134,14 +138,15 @@ Partial Module halat
 
         m2 = Math.Tan(Val(mokhtasat1.txt35.Text))
 
-        If m1 = m2 Then Exit Sub 'vaghti khat ha moazi bashand
-        X = ((y01 - y02 - (m1 * x01) + (m2 * x02)) / (m2 - m1))
-        Y = y01 - (m1 * x01) + (m1 * X)
+        If m1 <> m2 Then 'vaghti khat ha moazi bashand
+            X = ((y01 - y02 - (m1 * x01) + (m2 * x02)) / (m2 - m1))
+            Y = y01 - (m1 * x01) + (m1 * X)
 
-        If X < Val(mokhtasat1.txt5.Text) AndAlso (X >= x03 And X <= x01) Then
-            mokhtasat1.txt41.Text = X
-            mokhtasat1.txt42.Text = Y
-            mokhtasat1.txt41h.Text = 7 'hatman bayad bashad
+            If X < Val(mokhtasat1.txt5.Text) AndAlso (X >= x03 And X <= x01) Then
+                mokhtasat1.txt41.Text = X
+                mokhtasat1.txt42.Text = Y
+                mokhtasat1.txt41h.Text = 7 'hatman bayad bashad
+            End If
         End If
 
         '''''''''''''''''''''''''''''''''''''''''''''''''''''''''''''''''''''''''''''''''
@@ -153,14 +158,15 @@ Partial Module halat
 
         m2 = 0
 
-        If m1 = m2 Then Exit Sub 'vaghti khat ha moazi bashand
-        X = ((y01 - y02 - (m1 * x01) + (m2 * x02)) / (m2 - m1))
-        Y = y01 - (m1 * x01) + (m1 * X)
+        If m1 <> m2 Then 'vaghti khat ha moazi bashand
+            X = ((y01 - y02 - (m1 * x01) + (m2 * x02)) / (m2 - m1))
+            Y = y01 - (m1 * x01) + (m1 * X)
 
-        If (X > x02 And X < Val(mokhtasat1.txt7.Text)) AndAlso (X >= x03 And X <= x01) Then
-            mokhtasat1.txt45.Text = X
-            mokhtasat1.txt46.Text = Y
-            mokhtasat1.txt45h.Text = 7 'hatman bayad bashad
+            If (X > x02 And X < Val(mokhtasat1.txt7.Text)) AndAlso (X >= x03 And X <= x01) Then
+                mokhtasat1.txt45.Text = X
+                mokhtasat1.txt46.Text = Y
+                mokhtasat1.txt45h.Text = 7 'hatman bayad bashad
+            End If
         End If
 
         x02 = Val(mokhtasat1.txt9.Text)
