@@ -20,9 +20,8 @@ Partial Module halat
         y02 = Val(mokhtasat1.txt14.Text)
         ' Math.Tan takes radians, so txt40 is read as an angle in radians.
         m2 = Math.Tan(Val(mokhtasat1.txt40.Text))
-        ' Parallel lines jump to the end of the procedure, so the remaining reference lines are
-        ' not tested either.
-        If m1_Renamed = m2 Then GoTo 400
+        ' Parallel lines skip this reference line and go on to test the next one.
+        If m1_Renamed = m2 Then GoTo 100
         ' This solves y01 + m1(X - x01) = y02 + m2(X - x02). For example, segment (0,0)-(4,4)
         ' gives m1 = 1; with x02 = 4, y02 = 0 and m2 = -1, X = -4 / -2 = 2 and Y = 2.
         X = (y01 - y02 - (m1_Renamed * x01) + (m2 * x02)) / (m2 - m1_Renamed)
@@ -48,7 +47,7 @@ Partial Module halat
         x02 = Val(mokhtasat1.txt13.Text)
         y02 = Val(mokhtasat1.txt14.Text)
         m2 = Math.Tan(Val(mokhtasat1.txt36.Text))
-        If m1_Renamed = m2 Then GoTo 400
+        If m1_Renamed = m2 Then GoTo 200
         X = (y01 - y02 - (m1_Renamed * x01) + (m2 * x02)) / (m2 - m1_Renamed)
         Y = y01 - (m1_Renamed * x01) + (m1_Renamed * X)
         If X > Val(mokhtasat1.txt13.Text) Then
@@ -63,10 +62,10 @@ Partial Module halat
         '------------------------ Ok Finished Dat's ----------------------------------------
         x02 = Val(mokhtasat1.txt17.Text)
         y02 = Val(mokhtasat1.txt18.Text)
-        ' This is a horizontal line through y02. A horizontal segment also has m1 = 0 and ends the
-        ' procedure here.
+        ' This is a horizontal line through y02. A horizontal segment also has m1 = 0 and skips
+        ' to the next line here.
         m2 = 0
-        If m1_Renamed = m2 Then GoTo 400
+        If m1_Renamed = m2 Then GoTo 300
         X = (y01 - y02 - (m1_Renamed * x01) + (m2 * x02)) / (m2 - m1_Renamed)
         Y = y01 - (m1_Renamed * x01) + (m1_Renamed * X)
         If (X > Val(mokhtasat1.txt15.Text)) And _
@@ -114,7 +113,7 @@ Partial Module halat
         x02 = Val(mokhtasat1.txt13.Text)
         y02 = Val(mokhtasat1.txt14.Text)
         m2 = Math.Tan(Val(mokhtasat1.txt40.Text))
-        If m1_Renamed = m2 Then GoTo 4000
+        If m1_Renamed = m2 Then GoTo 1000
         X = (y01 - y02 - (m1_Renamed * x01) + (m2 * x02)) / (m2 - m1_Renamed)
         Y = y01 - (m1_Renamed * x01) + (m1_Renamed * X)
         If (X > 0 And X < x02) Then
@@ -133,7 +132,7 @@ Partial Module halat
         y02 = Val(mokhtasat1.txt14.Text)
         m2 = Math.Tan(Val(mokhtasat1.txt36.Text))
 
-        If m1_Renamed = m2 Then GoTo 4000
+        If m1_Renamed = m2 Then GoTo 2000
         X = (y01 - y02 - (m1_Renamed * x01) + (m2 * x02)) / (m2 - m1_Renamed)
         Y = y01 - (m1_Renamed * x01) + (m1_Renamed * X)
         If X > Val(mokhtasat1.txt13.Text) Then
@@ -151,7 +150,7 @@ Partial Module halat
         x02 = Val(mokhtasat1.txt17.Text)
         y02 = Val(mokhtasat1.txt18.Text)
         m2 = 0
-        If m1_Renamed = m2 Then GoTo 4000
+        If m1_Renamed = m2 Then GoTo 3000
         X = (y01 - y02 - (m1_Renamed * x01) + (m2 * x02)) / (m2 - m1_Renamed)
         Y = y01 - (m1_Renamed * x01) + (m1_Renamed * X)
         If (X > Val(mokhtasat1.txt15.Text)) And (X < Val(mokhtasat1.txt17.Text)) Then   'agar piolte bordohm bashad ------------------    ?
