@@ -36,6 +36,7 @@ Public Class horizontal_side
         Dim delta As String = ""
         Dim description As String = ""
         DG1.ColumnCount = 8
+        On Error GoTo ReadFailed
         tmasir1.Text = masirs.masir1.Text & "_HorSide.mpg"
         Dim l As Integer = FreeFile()
         ' Opening in Append mode creates the file if it is missing. A first use then reads an
@@ -73,6 +74,8 @@ Public Class horizontal_side
 
         Loop
         FileClose(l)
+ReadDone:
+        On Error Resume Next
         DG1.Columns(0).SortMode = DataGridViewColumnSortMode.NotSortable
         DG1.Columns(1).SortMode = DataGridViewColumnSortMode.NotSortable
         DG1.Columns(2).SortMode = DataGridViewColumnSortMode.NotSortable
@@ -119,6 +122,12 @@ Public Class horizontal_side
         Column6.ReadOnly = True
         Column3.Items.Add(K1)
         Column3.Items.Add(K2)
+        Exit Sub
+
+ReadFailed:
+        FileClose(l)
+        MsgBox(Err.Description, MsgBoxStyle.Exclamation)
+        Resume ReadDone
 
 
     End Sub
