@@ -147,6 +147,8 @@ Friend Class khatepro
 		ty2.Text = ""
 		tx3.Text = ""
 		ty3.Text = ""
+		txtm.Text = ""
+		txtl.Text = ""
 		m1 = ""
 		m2 = ""
 		m3 = ""
