@@ -22,6 +22,8 @@ Partial Public Class main
         ' from here.
         GoTo 5
 4:
+        On Error GoTo -1
+        On Error GoTo 6
         FileOpen(2, My.Application.Info.DirectoryPath & "\Recent.txt", OpenMode.Output)
         PrintLine(2, "Empty")
         PrintLine(2, "Empty")
@@ -33,11 +35,11 @@ Partial Public Class main
         ' means a missing file is replaced by the four-line default rather than raising an error.
         On Error GoTo 4
         FileOpen(2, My.Application.Info.DirectoryPath & "\Recent.txt", OpenMode.Input)
-        ' Reads every field so that a ends up holding the last entry. Appending is then skipped
+        ' Reads every line so that a ends up holding the last entry. Appending is then skipped
         ' when the current path equals that entry, which prevents the same path being written
         ' twice in a row.
         While Not EOF(2)
-            Input(2, a)
+            a = LineInput(2)
         End While
         FileClose(2)
         ' From here on, any failure ends the sub silently at label 6, so a failed append only
@@ -62,9 +64,11 @@ Partial Public Class main
         ' lines.
         Dim line(10000) As String
         Dim a As Integer = 1
+        ' A Recent.txt that recent_write could not create leaves the recent items as they are.
+        On Error GoTo 6
         FileOpen(2, My.Application.Info.DirectoryPath & "\Recent.txt", OpenMode.Input)
         While Not EOF(2)
-            Input(2, line(a))
+            line(a) = LineInput(2)
             a += 1
         End While
         ' FileClose with no argument closes every file opened through FileOpen, not just file 2.
@@ -74,6 +78,7 @@ Partial Public Class main
         recent2.Text = "[2] " & line(a - 2)
         recent3.Text = "[3] " & line(a - 3)
         recent4.Text = "[4] " & line(a - 4)
+6:
     End Sub
 
     Private Sub SaveAsToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles SaveAsToolStripMenuItem.Click
@@ -208,17 +213,18 @@ Partial Public Class main
     End Sub
 
     ''' <summary>
-    ''' Child forms are closed first, and only then is the user asked about saving the project.
+    ''' The user is asked about saving the project, and child forms are closed only when the exit goes ahead.
     ''' </summary>
     Private Sub main_FormClosing(ByVal sender As System.Object, ByVal e As System.Windows.Forms.FormClosingEventArgs) Handles Me.FormClosing
-        CloseAllToolStripMenuItem.PerformClick()
         Dim x As String
         ' With no project path, the process ends at once and no save prompt is shown.
         If masirs.masir1.Text = "" Or masirs.masir1.Text = "FendeBex" Then
+            CloseAllToolStripMenuItem.PerformClick()
             End
         End If
         Dim gorang As Graphics
         x = MsgBox("Do you want to save the changhes to [" & masirs.masir1.Text & "]?", MsgBoxStyle.YesNoCancel, "Exit")
+        If x <> vbCancel Then CloseAllToolStripMenuItem.PerformClick()
         ' Yes merges the working files with many_to_one before ending. No calls many_to_killee
         ' instead. Both call nazme_file before End terminates the process.
         If x = vbYes Then
@@ -607,7 +613,10 @@ ok:
 
         loding.Show()
         go = Graphics.FromHwnd(loding.Handle)
-        go.DrawString("Saving...", New System.Drawing.Font("Tahoma", 20, FontStyle.Italic), Brushes.LightSkyBlue, 149, 132)
+        Using f As New System.Drawing.Font("Tahoma", 20, FontStyle.Italic)
+            go.DrawString("Saving...", f, Brushes.LightSkyBlue, 149, 132)
+        End Using
+        go.Dispose()
         justonefile.many_to_one_save()
         loding.Close()
     End Sub

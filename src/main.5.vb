@@ -90,9 +90,7 @@ y:
         i = 1
         FileOpen(2, My.Application.Info.DirectoryPath & "\Recent.txt", OpenMode.Input)
         Do Until EOF(2)
-            ' Input reads comma-delimited fields, not whole lines, so an unquoted path containing
-            ' a comma becomes two entries.
-            Input(2, b(i))
+            b(i) = LineInput(2)
             i = i + 1
         Loop
         ' FileClose with no arguments closes every file opened with FileOpen, not only file number
@@ -184,7 +182,7 @@ y:
         i = 1
         FileOpen(2, My.Application.Info.DirectoryPath & "\Recent.txt", OpenMode.Input)
         Do Until EOF(2)
-            Input(2, b(i))
+            b(i) = LineInput(2)
             i = i + 1
         Loop
         ' i - 2 is the second line from the end. With five lines that is b(4).
@@ -263,7 +261,7 @@ y:
         i = 1
         FileOpen(2, My.Application.Info.DirectoryPath & "\Recent.txt", OpenMode.Input)
         Do Until EOF(2)
-            Input(2, b(i))
+            b(i) = LineInput(2)
             i = i + 1
         Loop
         FileClose()
@@ -342,7 +340,7 @@ y:
         i = 1
         FileOpen(2, My.Application.Info.DirectoryPath & "\Recent.txt", OpenMode.Input)
         Do Until EOF(2)
-            Input(2, b(i))
+            b(i) = LineInput(2)
             i = i + 1
         Loop
         FileClose()

@@ -119,6 +119,11 @@ Public Class MainWindowTests
         Dim p As String = Spot("exit")
         Dim main = NewProject(p)
         AddStation(p, "S1", 1250, 100.5, 98.25)
+        ' Cancel at the exit prompt leaves the project's windows open.
+        Dim drawing = Ui.Forms.draw1
+        Ui.Answer("Cancel")
+        main.Close()
+        Assert.False(drawing.IsDisposed)
         Ui.Answer("Yes")
         main.Close()
     End Sub
@@ -143,6 +148,7 @@ Public Class MainWindowTests
     <Fact>
     Public Sub RecentReopensNewestAndMissingFileDisablesMenus()
         Fresh("recent")
+        Fresh("recent, comma")
         Child.Run("MainWindowTests.ReopenRecent")
     End Sub
 
@@ -165,6 +171,13 @@ Public Class MainWindowTests
         Assert.Equal("FendeBex", Ui.Forms.masirs.masir1.Text)
         Assert.False(main.SaveToolStripMenuItem.Enabled)
         Assert.False(main.JToolStripMenuItem6.Enabled)
+        ' A path with a comma is one entry: shown whole and reopened.
+        Dim q As String = Spot("recent, comma")
+        NewProject(q)
+        Assert.Equal("[1] " & q, main.recent1.Text)
+        Ui.Answer("No")
+        main.recent1.PerformClick()
+        Assert.Equal(q, Ui.Forms.masirs.masir1.Text)
     End Sub
 
     <Fact>
