@@ -139,7 +139,10 @@ y:
         ' lasts only until that window next repaints.
         mywinform = System.Drawing.Graphics.FromHwnd(loding.Handle)
 
-        mywinform.DrawString("Loading...", New Font("Tahoma", 20, FontStyle.Italic), Brushes.LightSkyBlue, 149, 132)
+        Dim fnt As New Font("Tahoma", 20, FontStyle.Italic)
+        mywinform.DrawString("Loading...", fnt, Brushes.LightSkyBlue, 149, 132)
+        fnt.Dispose()
+        mywinform.Dispose()
 
 
 
@@ -177,7 +180,7 @@ y:
         masirs.Hide()
 
 44:
-
+        On Error GoTo 6
         ReDim b(10000)
         i = 1
         FileOpen(2, My.Application.Info.DirectoryPath & "\Recent.txt", OpenMode.Input)
@@ -185,10 +188,9 @@ y:
             b(i) = LineInput(2)
             i = i + 1
         Loop
+        FileClose()
         ' i - 2 is the second line from the end. With five lines that is b(4).
         masirs.masir1.Text = b(i - 2)
-        FileClose()
-        On Error GoTo 6
         FileCopy(masirs.masir1.Text, masirs.masir1.Text & "k")
         Kill(masirs.masir1.Text & "k")
         On Error GoTo 5
@@ -219,7 +221,10 @@ y:
 
         mywinform = System.Drawing.Graphics.FromHwnd(loding.Handle)
 
-        mywinform.DrawString("Loading...", New Font("Tahoma", 20, FontStyle.Italic), Brushes.LightSkyBlue, 149, 132)
+        Dim fnt As New Font("Tahoma", 20, FontStyle.Italic)
+        mywinform.DrawString("Loading...", fnt, Brushes.LightSkyBlue, 149, 132)
+        fnt.Dispose()
+        mywinform.Dispose()
 
         Call extract_one_file()
         loding.Close()
@@ -256,7 +261,7 @@ y:
         masirs.Hide()
 
 44:
-
+        On Error GoTo 6
         ReDim b(10000)
         i = 1
         FileOpen(2, My.Application.Info.DirectoryPath & "\Recent.txt", OpenMode.Input)
@@ -267,7 +272,6 @@ y:
         FileClose()
         ' i - 3 is the third line from the end. With five lines that is b(3).
         masirs.masir1.Text = b(i - 3)
-        On Error GoTo 6
         FileCopy(masirs.masir1.Text, masirs.masir1.Text & "k")
         Kill(masirs.masir1.Text & "k")
         On Error GoTo 5
@@ -297,7 +301,10 @@ y:
 
         mywinform = System.Drawing.Graphics.FromHwnd(loding.Handle)
 
-        mywinform.DrawString("Loading...", New Font("Tahoma", 20, FontStyle.Italic), Brushes.LightSkyBlue, 149, 132)
+        Dim fnt As New Font("Tahoma", 20, FontStyle.Italic)
+        mywinform.DrawString("Loading...", fnt, Brushes.LightSkyBlue, 149, 132)
+        fnt.Dispose()
+        mywinform.Dispose()
 
 
         Call extract_one_file()
@@ -335,7 +342,7 @@ y:
         masirs.Hide()
 
 44:
-
+        On Error GoTo 6
         ReDim b(10000)
         i = 1
         FileOpen(2, My.Application.Info.DirectoryPath & "\Recent.txt", OpenMode.Input)
@@ -346,7 +353,6 @@ y:
         FileClose()
         ' i - 4 is the fourth line from the end. With five lines that is b(2).
         masirs.masir1.Text = b(i - 4)
-        On Error GoTo 6
         FileCopy(masirs.masir1.Text, masirs.masir1.Text & "k")
         Kill(masirs.masir1.Text & "k")
         On Error GoTo 5
@@ -374,7 +380,10 @@ y:
         loding.Show()
         Dim mywinform As Graphics
         mywinform = System.Drawing.Graphics.FromHwnd(loding.Handle)
-        mywinform.DrawString("Loading...", New Font("Tahoma", 20, FontStyle.Italic), Brushes.LightSkyBlue, 149, 132)
+        Dim fnt As New Font("Tahoma", 20, FontStyle.Italic)
+        mywinform.DrawString("Loading...", fnt, Brushes.LightSkyBlue, 149, 132)
+        fnt.Dispose()
+        mywinform.Dispose()
         Call extract_one_file()
         loding.Close()
     End Sub
