@@ -5,7 +5,7 @@ Module mdavaran
         Dim A As Single
         ' Distance from the origin, e.g. (3, 4) gives 5.
         Dim R As Single = (X0 ^ 2 + Y0 ^ 2) ^ 0.5
-        A = Math.Atan((Y0) / (X0))
+        If X0 <> 0 Or Y0 <> 0 Then A = Math.Atan((Y0) / (X0))
         Dim FX, FY As Single
 
         'Jahat DARAVARAN-saat 1, bargashti 0
