@@ -1519,11 +1519,9 @@ Partial Module Mmasahat
         SFillListS = ("Fill: " & SFill)
         ' The Fill label is placed at xmarkaz - 27, ymarkaz - 18. The Cut label below goes one
         ' drawing unit lower, at ymarkaz - 19.
+        Call CadSetTextHeight(draw1.hDwg, 0.8)
         SFillList = CadAddText(draw1.hDwg, SFillListS, xmarkaz - 27, ymarkaz - 18, 0)
         Call CadEntityPutColor(SFillList, 2)
-        ' The text height is set after the Fill label has been added and before the Cut label.
-        ' Moving this call changes which label is added after it.
-        Call CadSetTextHeight(draw1.hDwg, 0.8)
         SFillListS = ("Cut: " & SCut)
         SFillList = CadAddText(draw1.hDwg, SFillListS, xmarkaz - 27, ymarkaz - 19, 0)
         Call CadEntityPutColor(SFillList, 2)

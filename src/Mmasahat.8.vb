@@ -49,12 +49,10 @@ Partial Module Mmasahat
 
 
         ' Labels sit 27 units left of the centre, with Cut one unit below Fill.
+        CadSetTextHeight(draw1.hDwg, 0.8)
         A_idtext = _
             CadAddText(draw1.hDwg, "Fill: " & (SFill), (xmarkaz - 27), ymarkaz - 18, 0)
         Call CadEntityPutColor(A_idtext, 2)
-
-        ' Set after the Fill label, so only the Cut label gets this height.
-        CadSetTextHeight(draw1.hDwg, 0.8)
 
         A_idtext = _
             CadAddText(draw1.hDwg, "Cut: " & (SCut), (xmarkaz - 27), ymarkaz - 19, 0)

@@ -1628,9 +1628,9 @@ Partial Module Mmasahat
         hajm.txtcut.Text = SCut
 
         ' The Fill label goes 27 units left of xmarkaz and 18 units below ymarkaz.
+        CadSetTextHeight(draw1.hDwg, 0.8)
         a = CadAddText(draw1.hDwg, "Fill: " & SFill, CDbl(xmarkaz - 27), ymarkaz - 18, 0#)
         CadEntityPutColor(a, 2) 'Yellow
-        CadSetTextHeight(draw1.hDwg, 0.8)
         ' The Cut label uses the same x and sits one drawing unit under the Fill label.
         a = CadAddText(draw1.hDwg, "Cut: " & SCut, CDbl(xmarkaz - 27), ymarkaz - 19, 0#)
         CadEntityPutColor(a, 2) 'Yellow
