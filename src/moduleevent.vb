@@ -11,10 +11,8 @@ Module Moduleevent
    )
 
         ' The values are rounded to 3 decimal places for display.
-        main.tx.Text = Math.Round(CDbl(Str(Xdwg)), 3)
-        main.ty.Text = Math.Round(CDbl(Str(Ydwg)), 3)
-
-        MsgBox("j", MsgBoxStyle.MsgBoxHelp, "y")
+        main.tx.Text = Math.Round(Xdwg, 3)
+        main.ty.Text = Math.Round(Ydwg, 3)
 
     End Sub
 
