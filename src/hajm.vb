@@ -16,8 +16,12 @@ Public Class hajm
     ''' otherwise the previous section's crossings, segment indices and case code would stay.
     ''' The last matching case check of mokhtasat1 decides txth; "3" to "6" are the weaker forms
     ''' of "31" to "61".
+    ''' The section code turns numbers into text and reads them back with Val, which knows only a
+    ''' "." decimal, so it runs under the invariant culture.
     ''' </summary>
     Public Sub c2_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles c2.Click
+        Dim culture As Globalization.CultureInfo = Threading.Thread.CurrentThread.CurrentCulture
+        Threading.Thread.CurrentThread.CurrentCulture = Globalization.CultureInfo.InvariantCulture
         mokhtasat1.pakk4()
         Mmasahat.pakkardan()
         mokhtasat1.pakk3()
@@ -33,6 +37,7 @@ Public Class hajm
             Case "9" : Mmasahat.halate9()
             Case Else : Mmasahat.halate0()
         End Select
+        Threading.Thread.CurrentThread.CurrentCulture = culture
     End Sub
 
     ''' <summary>Draw the section: c2 on a new drawing in draw1, then zoom to it.</summary>

@@ -32,9 +32,8 @@ Partial Friend Class mokhtasat1
 			x = (y01 - y02 - (m1_Renamed * x01) + (m2 * x02)) / (m2 - m1_Renamed)
 			y = ((y01) - (m1_Renamed * x01) + (m1_Renamed * x))
 			
-			' The Double is turned into text using the current culture, but Val reads only "." as
-			' the decimal point. Under a culture that writes "," the value read back is cut at the
-			' comma.
+			' The Double is turned into text using the current culture, and Val reads only "." as
+			' the decimal point; hajm's c2 runs this under the invariant culture, which writes ".".
 			txt43a.Text = x
 			txt44a.Text = y
 		End If
@@ -79,6 +78,7 @@ Partial Friend Class mokhtasat1
 			txt46a.Text = "y"
 		Else
 			x = (y01 - y02 - (m1_Renamed * x01) + (m2 * x02)) / (m2 - m1_Renamed)
+			y = ((y01) - (m1_Renamed * x01) + (m1_Renamed * x))
 			
 			txt45a.Text = x
 			txt46a.Text = y

@@ -244,4 +244,16 @@ Public Class HiddenMenuTests
         Assert.Equal(48.0, Val(h.txtfill.Text), 2)
         Assert.Equal(0.0, Val(h.txtcut.Text))
     End Sub
+
+    <Fact>
+    Public Sub HajmC2ComputesOneFillSectionUnderCommaCulture()
+        Child.Run("HiddenMenuTests.ComputeFillSectionUnderCommaCulture")
+    End Sub
+
+    ''' <summary>ComputeFillSection where numbers are written with a "," decimal.</summary>
+    Public Shared Sub ComputeFillSectionUnderCommaCulture()
+        Ui.Forms.main.Show()
+        Threading.Thread.CurrentThread.CurrentCulture = New CultureInfo("de-DE")
+        ComputeFillSection()
+    End Sub
 End Class
