@@ -152,10 +152,10 @@ Partial Module Mvolume
         CadApi.CadEntityPutColor(CInt(a), 7)
         ' Chainage is split into kilometres and metres. & binds looser than \, - and *, so the
         ' remainder is worked out as a number before it is joined. For a Cells(1) value of
-        ' 12345.6, CLng gives 12346, \ 1000 gives 12, and 12345.6 - 12000 gives 345.6, printed as
+        ' 12345.6, CLng(Fix(...)) gives 12345, \ 1000 gives 12, and 12345.6 - 12000 gives 345.6, printed as
         ' "12+345.6". Val reads only a period as the decimal point and gives 0 for an empty or
         ' non-numeric cell, which prints "0+0".
-        a = CadApi.CadAddText(draw3.hDwg, "Ch.    :     " & CLng(Val(section.DG2.Rows(section.comboname.SelectedIndex).Cells(1).Value)) \ 1000 & "+" & Val(section.DG2.Rows(section.comboname.SelectedIndex).Cells(1).Value) - (CLng(Val(section.DG2.Rows(section.comboname.SelectedIndex).Cells(1).Value)) \ 1000) * 1000, X1 - Z, yy1 + E - 1, 0)
+        a = CadApi.CadAddText(draw3.hDwg, "Ch.    :     " & CLng(Fix(Val(section.DG2.Rows(section.comboname.SelectedIndex).Cells(1).Value))) \ 1000 & "+" & Val(section.DG2.Rows(section.comboname.SelectedIndex).Cells(1).Value) - (CLng(Fix(Val(section.DG2.Rows(section.comboname.SelectedIndex).Cells(1).Value))) \ 1000) * 1000, X1 - Z, yy1 + E - 1, 0)
         CadApi.CadEntityPutColor(CInt(a), 7)
 
 
@@ -311,7 +311,7 @@ L0:
         CadApi.CadSetTextHeight(draw3.hDwg, 0.6)
         a = CadApi.CadAddText(draw3.hDwg, "Section Name: " & section.comboname.Text, X1 - Z, yy1 + E, 0)
         CadApi.CadEntityPutColor(CInt(a), 7)
-        a = CadApi.CadAddText(draw3.hDwg, "Ch.    :     " & CLng(Val(section.DG2.Rows(section.comboname.SelectedIndex).Cells(1).Value)) \ 1000 & "+" & Val(section.DG2.Rows(section.comboname.SelectedIndex).Cells(1).Value) - (CLng(Val(section.DG2.Rows(section.comboname.SelectedIndex).Cells(1).Value)) \ 1000) * 1000, X1 - Z, yy1 + E - 1, 0)
+        a = CadApi.CadAddText(draw3.hDwg, "Ch.    :     " & CLng(Fix(Val(section.DG2.Rows(section.comboname.SelectedIndex).Cells(1).Value))) \ 1000 & "+" & Val(section.DG2.Rows(section.comboname.SelectedIndex).Cells(1).Value) - (CLng(Fix(Val(section.DG2.Rows(section.comboname.SelectedIndex).Cells(1).Value))) \ 1000) * 1000, X1 - Z, yy1 + E - 1, 0)
         CadApi.CadEntityPutColor(CInt(a), 7)
 
 
@@ -443,7 +443,7 @@ L1:
         CadApi.CadSetTextHeight(draw3.hDwg, 0.6)
         a = CadApi.CadAddText(draw3.hDwg, "Section Name: " & section.comboname.Text, X1 - Z, yy1 + E, 0)
         CadApi.CadEntityPutColor(CInt(a), 7)
-        a = CadApi.CadAddText(draw3.hDwg, "Ch.    :     " & CLng(Val(section.DG2.Rows(section.comboname.SelectedIndex).Cells(1).Value)) \ 1000 & "+" & Val(section.DG2.Rows(section.comboname.SelectedIndex).Cells(1).Value) - (CLng(Val(section.DG2.Rows(section.comboname.SelectedIndex).Cells(1).Value)) \ 1000) * 1000, X1 - Z, yy1 + E - 1, 0)
+        a = CadApi.CadAddText(draw3.hDwg, "Ch.    :     " & CLng(Fix(Val(section.DG2.Rows(section.comboname.SelectedIndex).Cells(1).Value))) \ 1000 & "+" & Val(section.DG2.Rows(section.comboname.SelectedIndex).Cells(1).Value) - (CLng(Fix(Val(section.DG2.Rows(section.comboname.SelectedIndex).Cells(1).Value))) \ 1000) * 1000, X1 - Z, yy1 + E - 1, 0)
         CadApi.CadEntityPutColor(CInt(a), 7)
 
 
@@ -585,7 +585,7 @@ L2:
         CadApi.CadSetTextHeight(draw3.hDwg, 0.6)
         a = CadApi.CadAddText(draw3.hDwg, "Section Name: " & section.comboname.Text, X1 - Z, yy1 + E, 0)
         CadApi.CadEntityPutColor(CInt(a), 7)
-        a = CadApi.CadAddText(draw3.hDwg, "Ch.    :     " & CLng(Val(section.DG2.Rows(section.comboname.SelectedIndex).Cells(1).Value)) \ 1000 & "+" & Val(section.DG2.Rows(section.comboname.SelectedIndex).Cells(1).Value) - (CLng(Val(section.DG2.Rows(section.comboname.SelectedIndex).Cells(1).Value)) \ 1000) * 1000, X1 - Z, yy1 + E - 1, 0)
+        a = CadApi.CadAddText(draw3.hDwg, "Ch.    :     " & CLng(Fix(Val(section.DG2.Rows(section.comboname.SelectedIndex).Cells(1).Value))) \ 1000 & "+" & Val(section.DG2.Rows(section.comboname.SelectedIndex).Cells(1).Value) - (CLng(Fix(Val(section.DG2.Rows(section.comboname.SelectedIndex).Cells(1).Value))) \ 1000) * 1000, X1 - Z, yy1 + E - 1, 0)
         CadApi.CadEntityPutColor(CInt(a), 7)
 
 
@@ -713,7 +713,7 @@ L3:
         CadApi.CadSetTextHeight(draw3.hDwg, 0.6)
         a = CadApi.CadAddText(draw3.hDwg, "Section Name: " & section.comboname.Text, X1 - Z, yy1 + E, 0)
         CadApi.CadEntityPutColor(CInt(a), 7)
-        a = CadApi.CadAddText(draw3.hDwg, "Ch.    :     " & CLng(Val(section.DG2.Rows(section.comboname.SelectedIndex).Cells(1).Value)) \ 1000 & "+" & Val(section.DG2.Rows(section.comboname.SelectedIndex).Cells(1).Value) - (CLng(Val(section.DG2.Rows(section.comboname.SelectedIndex).Cells(1).Value)) \ 1000) * 1000, X1 - Z, yy1 + E - 1, 0)
+        a = CadApi.CadAddText(draw3.hDwg, "Ch.    :     " & CLng(Fix(Val(section.DG2.Rows(section.comboname.SelectedIndex).Cells(1).Value))) \ 1000 & "+" & Val(section.DG2.Rows(section.comboname.SelectedIndex).Cells(1).Value) - (CLng(Fix(Val(section.DG2.Rows(section.comboname.SelectedIndex).Cells(1).Value))) \ 1000) * 1000, X1 - Z, yy1 + E - 1, 0)
         CadApi.CadEntityPutColor(CInt(a), 7)
 
 
@@ -848,7 +848,7 @@ L4:
         CadApi.CadSetTextHeight(draw3.hDwg, 0.6)
         a = CadApi.CadAddText(draw3.hDwg, "Section Name: " & section.comboname.Text, X1 - Z, yy1 + E, 0)
         CadApi.CadEntityPutColor(CInt(a), 7)
-        a = CadApi.CadAddText(draw3.hDwg, "Ch.    :     " & CLng(Val(section.DG2.Rows(section.comboname.SelectedIndex).Cells(1).Value)) \ 1000 & "+" & Val(section.DG2.Rows(section.comboname.SelectedIndex).Cells(1).Value) - (CLng(Val(section.DG2.Rows(section.comboname.SelectedIndex).Cells(1).Value)) \ 1000) * 1000, X1 - Z, yy1 + E - 1, 0)
+        a = CadApi.CadAddText(draw3.hDwg, "Ch.    :     " & CLng(Fix(Val(section.DG2.Rows(section.comboname.SelectedIndex).Cells(1).Value))) \ 1000 & "+" & Val(section.DG2.Rows(section.comboname.SelectedIndex).Cells(1).Value) - (CLng(Fix(Val(section.DG2.Rows(section.comboname.SelectedIndex).Cells(1).Value))) \ 1000) * 1000, X1 - Z, yy1 + E - 1, 0)
         CadApi.CadEntityPutColor(CInt(a), 7)
 
 
