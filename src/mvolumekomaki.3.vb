@@ -503,7 +503,7 @@ tagh:
                             N4 = N4 + 1
                         Next N5
                         If tx2b >= dta4 And tx2b > 0 Then J3 = N4 : tagMishe = True : FileClose(fileNo) : GoTo 45
-                        GoTo tagh
+                        FileClose(fileNo) : GoTo tagh
                     End If
                 Loop
                 FileClose(fileNo)
@@ -633,7 +633,7 @@ tagh:
                             N4 = N4 + 1
                         Next N5
                         If tx2b >= dta4 And tx2b > 0 Then J3 = N4 : tagMishe = True : FileClose(fileNo) : GoTo 68
-                        GoTo tagh
+                        FileClose(fileNo) : GoTo tagh
                     End If
                 Loop
                 FileClose(fileNo)
@@ -815,7 +815,7 @@ tagh:
                             N4 = N4 + 1
                         Next N5
                         If tx2b >= dta4 And tx2b > 0 Then J3 = N4 : tagMishe = True : FileClose(fileNo) : GoTo 103
-                        GoTo tagh
+                        FileClose(fileNo) : GoTo tagh
                     End If
                 Loop
                 FileClose(fileNo)
@@ -1582,7 +1582,7 @@ tagh:
         If J1 = J5 Then
             taghato(bermX - 5, bermY, bermX, bermY, xc(J1), yc(J1), tx0, ty0)
             txb2 = Val(rasmeghos1.tx.Text) : tyb2 = Val(rasmeghos1.ty.Text)
-            rasmeghos1.TTRx.Text = ayMax6 : rasmeghos1.TTRy.Text = ayMax7
+            rasmeghos1.TTRx.Text = txb2 : rasmeghos1.TTRy.Text = tyb2
             If error1.Visible Then error1.DG1.Rows.Add() : error1.DG1.Rows(error1.DG1.RowCount - 1).Cells(0).Value = sectionkomaki.comboname.Text : error1.DG1.Rows(error1.DG1.RowCount - 1).Cells(1).Value = "عدم تقاطع در برم سمت راست"
             u(N3) = txb2 : uu(N3) = tyb2 : N3 = N3 + 1
             u(N3) = tx0 : uu(N3) = ty0 : N3 = N3 + 1
@@ -1861,7 +1861,7 @@ tagh:
         tx1s = rasmeghos1.tx.Text : ty1s = rasmeghos1.ty.Text
         rasmeghos1.TTRx.Text = tx1s : rasmeghos1.TTRy.Text = ty1s
         If J1 = J3 Then
-            u(N3) = xc(N4) : uu(N3) = yc(N4) : N3 = N3 + 1
+            u(N3) = tx1s : uu(N3) = ty1s : N3 = N3 + 1
             u(N3) = AY0y7 : uu(N3) = AY0y8
         Else
             For N4 = J1 + 1 To J3
@@ -1995,7 +1995,7 @@ tagh:
         tx1s = rasmeghos1.tx.Text : ty1s = rasmeghos1.ty.Text
         rasmeghos1.TTRx.Text = tx1s : rasmeghos1.TTRy.Text = ty1s
         If J1 = J3 Then
-            u(N3) = xc(N4) : uu(N3) = yc(N4) : N3 = N3 + 1
+            u(N3) = tx1s : uu(N3) = ty1s : N3 = N3 + 1
             u(N3) = AY0y7 : uu(N3) = AY0y8
         Else
             For N4 = J1 + 1 To J3
