@@ -175,7 +175,7 @@ Partial Class rasmeghos1
 		Me.Command1.BackColor = System.Drawing.SystemColors.Control
 		Me.Command1.Cursor = System.Windows.Forms.Cursors.Default
 		Me.Command1.ForeColor = System.Drawing.SystemColors.ControlText
-		Me.Command1.Location = New System.Drawing.Point(376, 200)
+		Me.Command1.Location = New System.Drawing.Point(376, 176)
 		Me.Command1.Name = "Command1"
 		Me.Command1.RightToLeft = System.Windows.Forms.RightToLeft.No
 		Me.Command1.Size = New System.Drawing.Size(57, 25)
