@@ -67,10 +67,13 @@ Public Class rasmsath
     ''' draw onto this bitmap and need it to exist first.
     ''' </summary>
     Private Sub Setmokhtasat(ByVal pic As PictureBox)
+        Dim oldBitmap As Bitmap = DrawBitmap
+        If DrawGraphics IsNot Nothing Then DrawGraphics.Dispose()
         DrawPicture = pic
         DrawBitmap = New Bitmap(DrawPicture.Width, DrawPicture.Height)
         DrawGraphics = Graphics.FromImage(DrawBitmap)
         DrawPicture.Image = DrawBitmap
+        If oldBitmap IsNot Nothing Then oldBitmap.Dispose()
         Drawmokhtasat()
     End Sub
 
@@ -91,6 +94,7 @@ Public Class rasmsath
     ''' Draws on the current bitmap without clearing it, so the text lands over whatever is shown.
     ''' </summary>
     Private Sub Setcopyright()
+        If DrawGraphics IsNot Nothing Then DrawGraphics.Dispose()
         DrawGraphics = Graphics.FromImage(DrawBitmap)
         DrawPicture.Image = DrawBitmap
         copyright()
@@ -121,6 +125,7 @@ Public Class rasmsath
     ''' drawing.
     ''' </summary>
     Private Sub Setline()
+        If DrawGraphics IsNot Nothing Then DrawGraphics.Dispose()
         DrawGraphics = Graphics.FromImage(DrawBitmap)
         DrawPicture.Image = DrawBitmap
         Drawline()
@@ -333,6 +338,7 @@ Public Class rasmsath
 
         ' Draws over the current bitmap without clearing it, so the segment keeps the last colour
         ' drawn.
+        If DrawGraphics IsNot Nothing Then DrawGraphics.Dispose()
         DrawGraphics = Graphics.FromImage(DrawBitmap)
         DrawPicture.Image = DrawBitmap
 
