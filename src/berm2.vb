@@ -134,7 +134,6 @@ ll:
         For i = 0 To N
             If comboF.Items(i) >= l Then ComboE.Items.Add(comboF.Items(i))
         Next
-        If comboF.Items(N) = l Then ComboE.Items.Add(l)
         ComboE.SelectedIndex = 0
     End Sub
     Private Sub ComboE_SelectedIndexChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ComboE.SelectedIndexChanged

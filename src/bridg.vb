@@ -143,9 +143,6 @@ err1:
                 ComboE.Items.Add(comboF.Items(i))
             End If
         Next i
-        If comboF.Items(N) = tt Then
-            ComboE.Items.Add(tt)
-        End If
         ComboE.SelectedIndex = 0
     End Sub
 

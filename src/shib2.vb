@@ -97,6 +97,7 @@ Public Class shib2
         Exit Sub
 
 err1:
+        FileClose()
         MsgBox(Err.Description)
     End Sub
 
@@ -118,7 +119,6 @@ err1:
         For i = 0 To N
             If comboF.Items(i) >= x Then ComboE.Items.Add(comboF.Items(i))
         Next
-        If comboF.Items(N) = x Then ComboE.Items.Add(x)
         ' The start station itself always passes the test, so the list is never empty here.
         ComboE.SelectedIndex = 0
     End Sub
