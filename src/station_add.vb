@@ -104,9 +104,11 @@ Public Class station_add
         'Rename section file
         Dim fr(200) As String
         x = FreeFile()
+        Err.Clear()
         FileOpen(x, section.tmasir2.Text, OpenMode.Input)
+        Dim opened As Boolean = (Err.Number = 0)
         FileOpen(2, section.tmasir2.Text & "sytalin.jpg", OpenMode.Append)
-        Do While Not EOF(x)
+        Do While opened AndAlso Not EOF(x)
             Dim ff, ff1, ff2, ff3, ff4, ff5 As String
             ' Each record has six leading fields followed by 200 values, and it is copied
             ' unchanged into the suffixed file.
