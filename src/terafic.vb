@@ -29,6 +29,7 @@ Friend Class terafic
         If Me.com1.Text = Me.c1d Then Me.txt1.Text = "3.50 m"
         If Me.com1.Text = Me.c1e Then Me.txt1.Text = "3.25 m"
         If Me.com1.Text = Me.c1f Then Me.txt1.Text = "2.75 m"
+        If Me.com2.SelectedIndex >= 0 Then com2_SelectedIndexChanged(Me.com2, New System.EventArgs())
     End Sub
 
     Private Sub com2_SelectedIndexChanged(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles com2.SelectedIndexChanged

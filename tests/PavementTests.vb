@@ -103,6 +103,22 @@ Public Class PavementTests
     End Sub
 
     <Fact>
+    Public Sub TrafficResearchFollowsTheRoadType()
+        Child.Run("PavementTests.TrafficResearch")
+    End Sub
+
+    Public Shared Sub TrafficResearch()
+        Ui.Forms.main.KToolStripMenuItem.PerformClick()
+        Dim f = Ui.Forms.terafic
+        ' A freeway on flat terrain, then a minor road of degree 2 on the same terrain.
+        f.com1.SelectedIndex = 0
+        f.com2.SelectedIndex = 2
+        Assert.Equal({"3.65 m", "V5", "130", "3", "1100"}, {f.txt1.Text, f.txt2.Text, f.txt3.Text, f.txt5.Text, f.txt6.Text})
+        f.com1.SelectedIndex = 5
+        Assert.Equal({"2.75 m", "V3", "90", "4", "700"}, {f.txt1.Text, f.txt2.Text, f.txt3.Text, f.txt5.Text, f.txt6.Text})
+    End Sub
+
+    <Fact>
     Public Sub NumberOfLanes()
         Child.Run("PavementTests.Lanes")
     End Sub
