@@ -166,7 +166,7 @@ Public Class type
         Call add_R_menu()
         Exit Sub
 err1:
-
+        FileClose()
         MsgBox(Err.Description)
 
     End Sub
@@ -201,10 +201,11 @@ err1:
         Dim i, j As Integer
         i = comboF.SelectedIndex
         j = ComboE.SelectedIndex
-        ' The range includes both ends. If From comes after To, nothing is assigned. Only the
-        ' hidden column 2 is written.
+        ' The range includes both ends. If From comes after To, nothing is assigned. Both the
+        ' hidden column 2 and the visible column 3 are written.
         For me1 = i To j
             DG1.Rows(me1).Cells(2).Value = ComboT.Text
+            DG1.Rows(me1).Cells(3).Value = ComboT.Text
         Next
         Exit Sub
 err1:
@@ -227,7 +228,7 @@ err1:
 
         ' The records are rewritten into a temporary file beside the section file, which then
         ' replaces the original.
-        FileOpen(2, tmasir2.Text + "sytalin3.jpg", OpenMode.Append)
+        FileOpen(2, tmasir2.Text + "sytalin3.jpg", OpenMode.Output)
         i = FreeFile()
         FileOpen(i, tmasir2.Text, OpenMode.Input)
         While Not EOF(i)
@@ -266,6 +267,7 @@ err1:
         Me.Close()
         Exit Sub
 err1:
+        FileClose()
         MsgBox(Err.Description)
 
     End Sub

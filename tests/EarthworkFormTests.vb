@@ -97,6 +97,8 @@ Public Class EarthworkFormTests
         t.Show()
         Assert.Equal({"T1"}, t.ComboT.Items.Cast(Of Object)().Select(Function(o) CStr(o)).ToArray())
         t.Button3.PerformClick()
+        ' Assign shows the type in the visible column too.
+        Assert.Equal({"T1", "T1", "T1"}, t.DG1.Rows.Cast(Of DataGridViewRow)().Select(Function(r) CStr(r.Cells(3).Value)))
         t.Button1.PerformClick()
 
         Dim sec = Ui.Forms.section
