@@ -19,7 +19,7 @@ Partial Module halat
             y03 = Val(hajm.t2.Text)
             ' Slope of segment 0, the same as (y03 - y01) / (x03 - x01) with x01 = 0. Example:
             ' txt5 = 2, t1 = 4, t2 = 0 gives (0 - 2) / (-4 - 0) = 0.5.
-            m1_Renamed = (Val(hajm.t2.Text) - Val(hajm.txt5.Text)) / (-Val(hajm.t1.Text) - 0)
+            m1 = (Val(hajm.t2.Text) - Val(hajm.txt5.Text)) / (-Val(hajm.t1.Text) - 0)
             ' First reference line, through (txt5, txt6) of the coordinates form at the angle in
             ' txt39. Its crossing goes to txt47, txt48 and txt47h.
             x02 = Val(mokhtasat1.txt5.Text)
@@ -30,15 +30,15 @@ Partial Module halat
             ' Exactly equal slopes mean the lines are parallel and have no single crossing. The
             ' whole routine then ends, so every later reference line and segment is skipped, while
             ' results already written stay as they are.
-            If m1_Renamed = m2 Then
+            If m1 = m2 Then
                 Exit Sub
             Else
                 ' Solves y01 + m1 * (X - x01) = y02 + m2 * (X - x02) for X. Continuing the example
                 ' with a horizontal line (m2 = 0) through y02 = 1: X = ((2 - 1) - 0 + 0) / (0 -
                 ' 0.5) = -2.
-                X = ((y01 - y02) - (m1_Renamed * x01) + (m2 * x02)) / (m2 - m1_Renamed)
+                X = ((y01 - y02) - (m1 * x01) + (m2 * x02)) / (m2 - m1)
                 ' Y is taken on the segment's own line. In the example, Y = 2 + 0.5 * (-2) = 1.
-                Y = (y01 - m1_Renamed * x01) + (m1_Renamed * X)
+                Y = (y01 - m1 * x01) + (m1 * X)
                 ' Keeps the crossing only if it lies between the segment's ends. The test needs
                 ' the far end x03 to be at or left of x01, meaning each t-offset is at least the
                 ' one before it; otherwise no crossing on this segment is ever kept. Both ends are
@@ -61,11 +61,11 @@ Partial Module halat
             ' Second reference line, through the same point (txt5, txt6) at the angle in txt35.
             ' Its crossing goes to txt41, txt42 and txt41h.
             m2 = Math.Tan(Val(mokhtasat1.txt35.Text))
-            If m1_Renamed = m2 Then
+            If m1 = m2 Then
                 Exit Sub
             Else
-                X = ((y01 - y02) - (m1_Renamed * x01) + (m2 * x02)) / (m2 - m1_Renamed)
-                Y = (y01 - m1_Renamed * x01) + (m1_Renamed * X)
+                X = ((y01 - y02) - (m1 * x01) + (m2 * x02)) / (m2 - m1)
+                Y = (y01 - m1 * x01) + (m1 * X)
                 If (X >= x03 And X <= x01) Then
                     mokhtasat1.txt41.Text = X
                     mokhtasat1.txt42.Text = Y
@@ -80,11 +80,11 @@ Partial Module halat
             ' This line is horizontal, so a level segment (both ends at the same height) matches
             ' it in the parallel test below and ends the routine.
             m2 = 0
-            If m1_Renamed = m2 Then
+            If m1 = m2 Then
                 Exit Sub
             Else
-                X = ((y01 - y02) - (m1_Renamed * x01) + (m2 * x02)) / (m2 - m1_Renamed)
-                Y = (y01 - m1_Renamed * x01) + (m1_Renamed * X)
+                X = ((y01 - y02) - (m1 * x01) + (m2 * x02)) / (m2 - m1)
+                Y = (y01 - m1 * x01) + (m1 * X)
                 If (X >= x03 And X <= x01) Then
                     mokhtasat1.txt45.Text = X
                     mokhtasat1.txt46.Text = Y
@@ -97,11 +97,11 @@ Partial Module halat
             ' Fourth reference line, through the same point (txt9, txt10) at the angle in txt37.
             ' Its crossing goes to txt43, txt44 and txt43h.
             m2 = Math.Tan(Val(mokhtasat1.txt37.Text))
-            If m1_Renamed = m2 Then
+            If m1 = m2 Then
                 Exit Sub
             Else
-                X = ((y01 - y02) - (m1_Renamed * x01) + (m2 * x02)) / (m2 - m1_Renamed)
-                Y = (y01 - m1_Renamed * x01) + (m1_Renamed * X)
+                X = ((y01 - y02) - (m1 * x01) + (m2 * x02)) / (m2 - m1)
+                Y = (y01 - m1 * x01) + (m1 * X)
                 If (X >= x03 And X <= x01) Then
                     mokhtasat1.txt43.Text = X
                     mokhtasat1.txt44.Text = Y
@@ -113,15 +113,15 @@ Partial Module halat
             y01 = Val(hajm.t2.Text)
             x03 = -Val(hajm.t3.Text)
             y03 = Val(hajm.t4.Text)
-            m1_Renamed = (y03 - y01) / (x03 - x01)
+            m1 = (y03 - y01) / (x03 - x01)
             x02 = Val(mokhtasat1.txt5.Text)
             y02 = Val(mokhtasat1.txt6.Text)
             m2 = Math.Tan(Val(mokhtasat1.txt39.Text))
-            If m1_Renamed = m2 Then
+            If m1 = m2 Then
                 Exit Sub
             Else
-                X = ((y01 - y02) - (m1_Renamed * x01) + (m2 * x02)) / (m2 - m1_Renamed)
-                Y = (y01 - m1_Renamed * x01) + (m1_Renamed * X)
+                X = ((y01 - y02) - (m1 * x01) + (m2 * x02)) / (m2 - m1)
+                Y = (y01 - m1 * x01) + (m1 * X)
                 If (X >= x03 And X <= x01) Then
                     mokhtasat1.txt47.Text = X
                     mokhtasat1.txt48.Text = Y
@@ -132,11 +132,11 @@ Partial Module halat
             x02 = Val(mokhtasat1.txt5.Text)
             y02 = Val(mokhtasat1.txt6.Text)
             m2 = Math.Tan(Val(mokhtasat1.txt35.Text))
-            If m1_Renamed = m2 Then
+            If m1 = m2 Then
                 Exit Sub
             Else
-                X = ((y01 - y02) - (m1_Renamed * x01) + (m2 * x02)) / (m2 - m1_Renamed)
-                Y = (y01 - m1_Renamed * x01) + (m1_Renamed * X)
+                X = ((y01 - y02) - (m1 * x01) + (m2 * x02)) / (m2 - m1)
+                Y = (y01 - m1 * x01) + (m1 * X)
                 If (X >= x03 And X <= x01) Then
                     mokhtasat1.txt41.Text = X
                     mokhtasat1.txt42.Text = Y
@@ -147,11 +147,11 @@ Partial Module halat
             x02 = Val(mokhtasat1.txt9.Text)
             y02 = Val(mokhtasat1.txt10.Text)
             m2 = 0
-            If m1_Renamed = m2 Then
+            If m1 = m2 Then
                 Exit Sub
             Else
-                X = ((y01 - y02) - (m1_Renamed * x01) + (m2 * x02)) / (m2 - m1_Renamed)
-                Y = (y01 - m1_Renamed * x01) + (m1_Renamed * X)
+                X = ((y01 - y02) - (m1 * x01) + (m2 * x02)) / (m2 - m1)
+                Y = (y01 - m1 * x01) + (m1 * X)
                 If (X >= x03 And X <= x01) Then
                     mokhtasat1.txt45.Text = X
                     mokhtasat1.txt46.Text = Y
@@ -162,11 +162,11 @@ Partial Module halat
             x02 = Val(mokhtasat1.txt9.Text)
             y02 = Val(mokhtasat1.txt10.Text)
             m2 = Math.Tan(Val(mokhtasat1.txt37.Text))
-            If m1_Renamed = m2 Then
+            If m1 = m2 Then
                 Exit Sub
             Else
-                X = ((y01 - y02) - (m1_Renamed * x01) + (m2 * x02)) / (m2 - m1_Renamed)
-                Y = (y01 - m1_Renamed * x01) + (m1_Renamed * X)
+                X = ((y01 - y02) - (m1 * x01) + (m2 * x02)) / (m2 - m1)
+                Y = (y01 - m1 * x01) + (m1 * X)
                 If (X >= x03 And X <= x01) Then
                     mokhtasat1.txt43.Text = X
                     mokhtasat1.txt44.Text = Y
@@ -178,15 +178,15 @@ Partial Module halat
             y01 = Val(hajm.t4.Text)
             x03 = -Val(hajm.t5.Text)
             y03 = Val(hajm.t6.Text)
-            m1_Renamed = (y03 - y01) / (x03 - x01)
+            m1 = (y03 - y01) / (x03 - x01)
             x02 = Val(mokhtasat1.txt5.Text)
             y02 = Val(mokhtasat1.txt6.Text)
             m2 = Math.Tan(Val(mokhtasat1.txt39.Text))
-            If m1_Renamed = m2 Then
+            If m1 = m2 Then
                 Exit Sub
             Else
-                X = ((y01 - y02) - (m1_Renamed * x01) + (m2 * x02)) / (m2 - m1_Renamed)
-                Y = (y01 - m1_Renamed * x01) + (m1_Renamed * X)
+                X = ((y01 - y02) - (m1 * x01) + (m2 * x02)) / (m2 - m1)
+                Y = (y01 - m1 * x01) + (m1 * X)
                 If (X >= x03 And X <= x01) Then
                     mokhtasat1.txt47.Text = X
                     mokhtasat1.txt48.Text = Y
@@ -197,11 +197,11 @@ Partial Module halat
             x02 = Val(mokhtasat1.txt5.Text)
             y02 = Val(mokhtasat1.txt6.Text)
             m2 = Math.Tan(Val(mokhtasat1.txt35.Text))
-            If m1_Renamed = m2 Then
+            If m1 = m2 Then
                 Exit Sub
             Else
-                X = ((y01 - y02) - (m1_Renamed * x01) + (m2 * x02)) / (m2 - m1_Renamed)
-                Y = (y01 - m1_Renamed * x01) + (m1_Renamed * X)
+                X = ((y01 - y02) - (m1 * x01) + (m2 * x02)) / (m2 - m1)
+                Y = (y01 - m1 * x01) + (m1 * X)
                 If (X >= x03 And X <= x01) Then
                     mokhtasat1.txt41.Text = X
                     mokhtasat1.txt42.Text = Y
@@ -212,11 +212,11 @@ Partial Module halat
             x02 = Val(mokhtasat1.txt9.Text)
             y02 = Val(mokhtasat1.txt10.Text)
             m2 = 0
-            If m1_Renamed = m2 Then
+            If m1 = m2 Then
                 Exit Sub
             Else
-                X = ((y01 - y02) - (m1_Renamed * x01) + (m2 * x02)) / (m2 - m1_Renamed)
-                Y = (y01 - m1_Renamed * x01) + (m1_Renamed * X)
+                X = ((y01 - y02) - (m1 * x01) + (m2 * x02)) / (m2 - m1)
+                Y = (y01 - m1 * x01) + (m1 * X)
                 If (X >= x03 And X <= x01) Then
                     mokhtasat1.txt45.Text = X
                     mokhtasat1.txt46.Text = Y
@@ -227,11 +227,11 @@ Partial Module halat
             x02 = Val(mokhtasat1.txt9.Text)
             y02 = Val(mokhtasat1.txt10.Text)
             m2 = Math.Tan(Val(mokhtasat1.txt37.Text))
-            If m1_Renamed = m2 Then
+            If m1 = m2 Then
                 Exit Sub
             Else
-                X = ((y01 - y02) - (m1_Renamed * x01) + (m2 * x02)) / (m2 - m1_Renamed)
-                Y = (y01 - m1_Renamed * x01) + (m1_Renamed * X)
+                X = ((y01 - y02) - (m1 * x01) + (m2 * x02)) / (m2 - m1)
+                Y = (y01 - m1 * x01) + (m1 * X)
                 If (X >= x03 And X <= x01) Then
                     mokhtasat1.txt43.Text = X
                     mokhtasat1.txt44.Text = Y
@@ -243,15 +243,15 @@ Partial Module halat
             y01 = Val(hajm.t6.Text)
             x03 = -Val(hajm.t7.Text)
             y03 = Val(hajm.t8.Text)
-            m1_Renamed = (y03 - y01) / (x03 - x01)
+            m1 = (y03 - y01) / (x03 - x01)
             x02 = Val(mokhtasat1.txt5.Text)
             y02 = Val(mokhtasat1.txt6.Text)
             m2 = Math.Tan(Val(mokhtasat1.txt39.Text))
-            If m1_Renamed = m2 Then
+            If m1 = m2 Then
                 Exit Sub
             Else
-                X = ((y01 - y02) - (m1_Renamed * x01) + (m2 * x02)) / (m2 - m1_Renamed)
-                Y = (y01 - m1_Renamed * x01) + (m1_Renamed * X)
+                X = ((y01 - y02) - (m1 * x01) + (m2 * x02)) / (m2 - m1)
+                Y = (y01 - m1 * x01) + (m1 * X)
                 If (X >= x03 And X <= x01) Then
                     mokhtasat1.txt47.Text = X
                     mokhtasat1.txt48.Text = Y
@@ -262,11 +262,11 @@ Partial Module halat
             x02 = Val(mokhtasat1.txt5.Text)
             y02 = Val(mokhtasat1.txt6.Text)
             m2 = Math.Tan(Val(mokhtasat1.txt35.Text))
-            If m1_Renamed = m2 Then
+            If m1 = m2 Then
                 Exit Sub
             Else
-                X = ((y01 - y02) - (m1_Renamed * x01) + (m2 * x02)) / (m2 - m1_Renamed)
-                Y = (y01 - m1_Renamed * x01) + (m1_Renamed * X)
+                X = ((y01 - y02) - (m1 * x01) + (m2 * x02)) / (m2 - m1)
+                Y = (y01 - m1 * x01) + (m1 * X)
                 If (X >= x03 And X <= x01) Then
                     mokhtasat1.txt41.Text = X
                     mokhtasat1.txt42.Text = Y
@@ -277,11 +277,11 @@ Partial Module halat
             x02 = Val(mokhtasat1.txt9.Text)
             y02 = Val(mokhtasat1.txt10.Text)
             m2 = 0
-            If m1_Renamed = m2 Then
+            If m1 = m2 Then
                 Exit Sub
             Else
-                X = ((y01 - y02) - (m1_Renamed * x01) + (m2 * x02)) / (m2 - m1_Renamed)
-                Y = (y01 - m1_Renamed * x01) + (m1_Renamed * X)
+                X = ((y01 - y02) - (m1 * x01) + (m2 * x02)) / (m2 - m1)
+                Y = (y01 - m1 * x01) + (m1 * X)
                 If (X >= x03 And X <= x01) Then
                     mokhtasat1.txt45.Text = X
                     mokhtasat1.txt46.Text = Y
@@ -292,11 +292,11 @@ Partial Module halat
             x02 = Val(mokhtasat1.txt9.Text)
             y02 = Val(mokhtasat1.txt10.Text)
             m2 = Math.Tan(Val(mokhtasat1.txt37.Text))
-            If m1_Renamed = m2 Then
+            If m1 = m2 Then
                 Exit Sub
             Else
-                X = ((y01 - y02) - (m1_Renamed * x01) + (m2 * x02)) / (m2 - m1_Renamed)
-                Y = (y01 - m1_Renamed * x01) + (m1_Renamed * X)
+                X = ((y01 - y02) - (m1 * x01) + (m2 * x02)) / (m2 - m1)
+                Y = (y01 - m1 * x01) + (m1 * X)
                 If (X >= x03 And X <= x01) Then
                     mokhtasat1.txt43.Text = X
                     mokhtasat1.txt44.Text = Y
@@ -311,15 +311,15 @@ Partial Module halat
             y01 = Val(hajm.txt5.Text)
             x03 = -Val(hajm.t1.Text)
             y03 = Val(hajm.t2.Text)
-            m1_Renamed = (Val(hajm.t2.Text) - Val(hajm.txt5.Text)) / (-Val(hajm.t1.Text) - 0)
+            m1 = (Val(hajm.t2.Text) - Val(hajm.txt5.Text)) / (-Val(hajm.t1.Text) - 0)
             x02 = Val(mokhtasat1.txt5.Text)
             y02 = Val(mokhtasat1.txt6.Text)
             m2 = Math.Tan(Val(mokhtasat1.txt39.Text))
-            If m1_Renamed = m2 Then
+            If m1 = m2 Then
                 Exit Sub
             Else
-                X = ((y01 - y02) - (m1_Renamed * x01) + (m2 * x02)) / (m2 - m1_Renamed)
-                Y = (y01 - m1_Renamed * x01) + (m1_Renamed * X)
+                X = ((y01 - y02) - (m1 * x01) + (m2 * x02)) / (m2 - m1)
+                Y = (y01 - m1 * x01) + (m1 * X)
                 If (X >= x03 And X <= x01) Then
                     mokhtasat1.txt47.Text = X
                     mokhtasat1.txt48.Text = Y
@@ -330,11 +330,11 @@ Partial Module halat
             x02 = Val(mokhtasat1.txt5.Text)
             y02 = Val(mokhtasat1.txt6.Text)
             m2 = Math.Tan(Val(mokhtasat1.txt35.Text))
-            If m1_Renamed = m2 Then
+            If m1 = m2 Then
                 Exit Sub
             Else
-                X = ((y01 - y02) - (m1_Renamed * x01) + (m2 * x02)) / (m2 - m1_Renamed)
-                Y = (y01 - m1_Renamed * x01) + (m1_Renamed * X)
+                X = ((y01 - y02) - (m1 * x01) + (m2 * x02)) / (m2 - m1)
+                Y = (y01 - m1 * x01) + (m1 * X)
                 If (X >= x03 And X <= x01) Then
                     mokhtasat1.txt41.Text = X
                     mokhtasat1.txt42.Text = Y
@@ -345,11 +345,11 @@ Partial Module halat
             x02 = Val(mokhtasat1.txt9.Text)
             y02 = Val(mokhtasat1.txt10.Text)
             m2 = 0
-            If m1_Renamed = m2 Then
+            If m1 = m2 Then
                 Exit Sub
             Else
-                X = ((y01 - y02) - (m1_Renamed * x01) + (m2 * x02)) / (m2 - m1_Renamed)
-                Y = (y01 - m1_Renamed * x01) + (m1_Renamed * X)
+                X = ((y01 - y02) - (m1 * x01) + (m2 * x02)) / (m2 - m1)
+                Y = (y01 - m1 * x01) + (m1 * X)
                 If (X >= x03 And X <= x01) Then
                     mokhtasat1.txt45.Text = X
                     mokhtasat1.txt46.Text = Y
@@ -360,11 +360,11 @@ Partial Module halat
             x02 = Val(mokhtasat1.txt9.Text)
             y02 = Val(mokhtasat1.txt10.Text)
             m2 = Math.Tan(Val(mokhtasat1.txt37.Text))
-            If m1_Renamed = m2 Then
+            If m1 = m2 Then
                 Exit Sub
             Else
-                X = ((y01 - y02) - (m1_Renamed * x01) + (m2 * x02)) / (m2 - m1_Renamed)
-                Y = (y01 - m1_Renamed * x01) + (m1_Renamed * X)
+                X = ((y01 - y02) - (m1 * x01) + (m2 * x02)) / (m2 - m1)
+                Y = (y01 - m1 * x01) + (m1 * X)
                 If (X >= x03 And X <= x01) Then
                     mokhtasat1.txt43.Text = X
                     mokhtasat1.txt44.Text = Y
@@ -376,15 +376,15 @@ Partial Module halat
             y01 = Val(hajm.t2.Text)
             x03 = -Val(hajm.t3.Text)
             y03 = Val(hajm.t4.Text)
-            m1_Renamed = (y03 - y01) / (x03 - x01)
+            m1 = (y03 - y01) / (x03 - x01)
             x02 = Val(mokhtasat1.txt5.Text)
             y02 = Val(mokhtasat1.txt6.Text)
             m2 = Math.Tan(Val(mokhtasat1.txt39.Text))
-            If m1_Renamed = m2 Then
+            If m1 = m2 Then
                 Exit Sub
             Else
-                X = ((y01 - y02) - (m1_Renamed * x01) + (m2 * x02)) / (m2 - m1_Renamed)
-                Y = (y01 - m1_Renamed * x01) + (m1_Renamed * X)
+                X = ((y01 - y02) - (m1 * x01) + (m2 * x02)) / (m2 - m1)
+                Y = (y01 - m1 * x01) + (m1 * X)
                 If (X >= x03 And X <= x01) Then
                     mokhtasat1.txt47.Text = X
                     mokhtasat1.txt48.Text = Y
@@ -395,11 +395,11 @@ Partial Module halat
             x02 = Val(mokhtasat1.txt5.Text)
             y02 = Val(mokhtasat1.txt6.Text)
             m2 = Math.Tan(Val(mokhtasat1.txt35.Text))
-            If m1_Renamed = m2 Then
+            If m1 = m2 Then
                 Exit Sub
             Else
-                X = ((y01 - y02) - (m1_Renamed * x01) + (m2 * x02)) / (m2 - m1_Renamed)
-                Y = (y01 - m1_Renamed * x01) + (m1_Renamed * X)
+                X = ((y01 - y02) - (m1 * x01) + (m2 * x02)) / (m2 - m1)
+                Y = (y01 - m1 * x01) + (m1 * X)
                 If (X >= x03 And X <= x01) Then
                     mokhtasat1.txt41.Text = X
                     mokhtasat1.txt42.Text = Y
@@ -410,11 +410,11 @@ Partial Module halat
             x02 = Val(mokhtasat1.txt9.Text)
             y02 = Val(mokhtasat1.txt10.Text)
             m2 = 0
-            If m1_Renamed = m2 Then
+            If m1 = m2 Then
                 Exit Sub
             Else
-                X = ((y01 - y02) - (m1_Renamed * x01) + (m2 * x02)) / (m2 - m1_Renamed)
-                Y = (y01 - m1_Renamed * x01) + (m1_Renamed * X)
+                X = ((y01 - y02) - (m1 * x01) + (m2 * x02)) / (m2 - m1)
+                Y = (y01 - m1 * x01) + (m1 * X)
                 If (X >= x03 And X <= x01) Then
                     mokhtasat1.txt45.Text = X
                     mokhtasat1.txt46.Text = Y
@@ -425,11 +425,11 @@ Partial Module halat
             x02 = Val(mokhtasat1.txt9.Text)
             y02 = Val(mokhtasat1.txt10.Text)
             m2 = Math.Tan(Val(mokhtasat1.txt37.Text))
-            If m1_Renamed = m2 Then
+            If m1 = m2 Then
                 Exit Sub
             Else
-                X = ((y01 - y02) - (m1_Renamed * x01) + (m2 * x02)) / (m2 - m1_Renamed)
-                Y = (y01 - m1_Renamed * x01) + (m1_Renamed * X)
+                X = ((y01 - y02) - (m1 * x01) + (m2 * x02)) / (m2 - m1)
+                Y = (y01 - m1 * x01) + (m1 * X)
                 If (X >= x03 And X <= x01) Then
                     mokhtasat1.txt43.Text = X
                     mokhtasat1.txt44.Text = Y
@@ -441,15 +441,15 @@ Partial Module halat
             y01 = Val(hajm.t4.Text)
             x03 = -Val(hajm.t5.Text)
             y03 = Val(hajm.t6.Text)
-            m1_Renamed = (y03 - y01) / (x03 - x01)
+            m1 = (y03 - y01) / (x03 - x01)
             x02 = Val(mokhtasat1.txt5.Text)
             y02 = Val(mokhtasat1.txt6.Text)
             m2 = Math.Tan(Val(mokhtasat1.txt39.Text))
-            If m1_Renamed = m2 Then
+            If m1 = m2 Then
                 Exit Sub
             Else
-                X = ((y01 - y02) - (m1_Renamed * x01) + (m2 * x02)) / (m2 - m1_Renamed)
-                Y = (y01 - m1_Renamed * x01) + (m1_Renamed * X)
+                X = ((y01 - y02) - (m1 * x01) + (m2 * x02)) / (m2 - m1)
+                Y = (y01 - m1 * x01) + (m1 * X)
                 If (X >= x03 And X <= x01) Then
                     mokhtasat1.txt47.Text = X
                     mokhtasat1.txt48.Text = Y
@@ -460,11 +460,11 @@ Partial Module halat
             x02 = Val(mokhtasat1.txt5.Text)
             y02 = Val(mokhtasat1.txt6.Text)
             m2 = Math.Tan(Val(mokhtasat1.txt35.Text))
-            If m1_Renamed = m2 Then
+            If m1 = m2 Then
                 Exit Sub
             Else
-                X = ((y01 - y02) - (m1_Renamed * x01) + (m2 * x02)) / (m2 - m1_Renamed)
-                Y = (y01 - m1_Renamed * x01) + (m1_Renamed * X)
+                X = ((y01 - y02) - (m1 * x01) + (m2 * x02)) / (m2 - m1)
+                Y = (y01 - m1 * x01) + (m1 * X)
                 If (X >= x03 And X <= x01) Then
                     mokhtasat1.txt41.Text = X
                     mokhtasat1.txt42.Text = Y
@@ -475,11 +475,11 @@ Partial Module halat
             x02 = Val(mokhtasat1.txt9.Text)
             y02 = Val(mokhtasat1.txt10.Text)
             m2 = 0
-            If m1_Renamed = m2 Then
+            If m1 = m2 Then
                 Exit Sub
             Else
-                X = ((y01 - y02) - (m1_Renamed * x01) + (m2 * x02)) / (m2 - m1_Renamed)
-                Y = (y01 - m1_Renamed * x01) + (m1_Renamed * X)
+                X = ((y01 - y02) - (m1 * x01) + (m2 * x02)) / (m2 - m1)
+                Y = (y01 - m1 * x01) + (m1 * X)
                 If (X >= x03 And X <= x01) Then
                     mokhtasat1.txt45.Text = X
                     mokhtasat1.txt46.Text = Y
@@ -490,11 +490,11 @@ Partial Module halat
             x02 = Val(mokhtasat1.txt9.Text)
             y02 = Val(mokhtasat1.txt10.Text)
             m2 = Math.Tan(Val(mokhtasat1.txt37.Text))
-            If m1_Renamed = m2 Then
+            If m1 = m2 Then
                 Exit Sub
             Else
-                X = ((y01 - y02) - (m1_Renamed * x01) + (m2 * x02)) / (m2 - m1_Renamed)
-                Y = (y01 - m1_Renamed * x01) + (m1_Renamed * X)
+                X = ((y01 - y02) - (m1 * x01) + (m2 * x02)) / (m2 - m1)
+                Y = (y01 - m1 * x01) + (m1 * X)
                 If (X >= x03 And X <= x01) Then
                     mokhtasat1.txt43.Text = X
                     mokhtasat1.txt44.Text = Y
@@ -510,15 +510,15 @@ Partial Module halat
             y01 = Val(hajm.txt5.Text)
             x03 = -Val(hajm.t1.Text)
             y03 = Val(hajm.t2.Text)
-            m1_Renamed = (Val(hajm.t2.Text) - Val(hajm.txt5.Text)) / (-Val(hajm.t1.Text) - 0)
+            m1 = (Val(hajm.t2.Text) - Val(hajm.txt5.Text)) / (-Val(hajm.t1.Text) - 0)
             x02 = Val(mokhtasat1.txt5.Text)
             y02 = Val(mokhtasat1.txt6.Text)
             m2 = Math.Tan(Val(mokhtasat1.txt39.Text))
-            If m1_Renamed = m2 Then
+            If m1 = m2 Then
                 Exit Sub
             Else
-                X = ((y01 - y02) - (m1_Renamed * x01) + (m2 * x02)) / (m2 - m1_Renamed)
-                Y = (y01 - m1_Renamed * x01) + (m1_Renamed * X)
+                X = ((y01 - y02) - (m1 * x01) + (m2 * x02)) / (m2 - m1)
+                Y = (y01 - m1 * x01) + (m1 * X)
                 ' Window for the first line: strictly between its own point x02 (txt5) and the
                 ' axis at 0.
                 If (X > x02 And X < 0) Then
@@ -533,11 +533,11 @@ Partial Module halat
             x02 = Val(mokhtasat1.txt5.Text)
             y02 = Val(mokhtasat1.txt6.Text)
             m2 = Math.Tan(Val(mokhtasat1.txt35.Text))
-            If m1_Renamed = m2 Then
+            If m1 = m2 Then
                 Exit Sub
             Else
-                X = ((y01 - y02) - (m1_Renamed * x01) + (m2 * x02)) / (m2 - m1_Renamed)
-                Y = (y01 - m1_Renamed * x01) + (m1_Renamed * X)
+                X = ((y01 - y02) - (m1 * x01) + (m2 * x02)) / (m2 - m1)
+                Y = (y01 - m1 * x01) + (m1 * X)
                 ' Window for the second line: strictly between txt7 and x02 (txt5).
                 If ((X > Val(mokhtasat1.txt7.Text) And X < x02)) Then
                     If ((X >= x03 And X <= x01)) Then
@@ -551,11 +551,11 @@ Partial Module halat
             x02 = Val(mokhtasat1.txt9.Text)
             y02 = Val(mokhtasat1.txt10.Text)
             m2 = 0
-            If m1_Renamed = m2 Then
+            If m1 = m2 Then
                 Exit Sub
             Else
-                X = ((y01 - y02) - (m1_Renamed * x01) + (m2 * x02)) / (m2 - m1_Renamed)
-                Y = (y01 - m1_Renamed * x01) + (m1_Renamed * X)
+                X = ((y01 - y02) - (m1 * x01) + (m2 * x02)) / (m2 - m1)
+                Y = (y01 - m1 * x01) + (m1 * X)
                 ' Window for the horizontal line: strictly between x02 (txt9) and txt7.
                 If ((X > x02 And X < Val(mokhtasat1.txt7.Text))) Then
                     If (X >= x03 And X <= x01) Then
@@ -569,11 +569,11 @@ Partial Module halat
             x02 = Val(mokhtasat1.txt9.Text)
             y02 = Val(mokhtasat1.txt10.Text)
             m2 = Math.Tan(Val(mokhtasat1.txt37.Text))
-            If m1_Renamed = m2 Then
+            If m1 = m2 Then
                 Exit Sub
             Else
-                X = ((y01 - y02) - (m1_Renamed * x01) + (m2 * x02)) / (m2 - m1_Renamed)
-                Y = (y01 - m1_Renamed * x01) + (m1_Renamed * X)
+                X = ((y01 - y02) - (m1 * x01) + (m2 * x02)) / (m2 - m1)
+                Y = (y01 - m1 * x01) + (m1 * X)
                 ' Window for the fourth line: strictly between -txtmax and x02 (txt9). txtmax is
                 ' negated like the t-fields.
                 If (X > (-Val(mokhtasat1.txtmax.Text)) And X < x02) Then
@@ -589,15 +589,15 @@ Partial Module halat
             y01 = Val(hajm.t2.Text)
             x03 = -Val(hajm.t3.Text)
             y03 = Val(hajm.t4.Text)
-            m1_Renamed = (y03 - y01) / (x03 - x01)
+            m1 = (y03 - y01) / (x03 - x01)
             x02 = Val(mokhtasat1.txt5.Text)
             y02 = Val(mokhtasat1.txt6.Text)
             m2 = Math.Tan(Val(mokhtasat1.txt39.Text))
-            If m1_Renamed = m2 Then
+            If m1 = m2 Then
                 Exit Sub
             Else
-                X = ((y01 - y02) - (m1_Renamed * x01) + (m2 * x02)) / (m2 - m1_Renamed)
-                Y = (y01 - m1_Renamed * x01) + (m1_Renamed * X)
+                X = ((y01 - y02) - (m1 * x01) + (m2 * x02)) / (m2 - m1)
+                Y = (y01 - m1 * x01) + (m1 * X)
                 If (X > x02 And X < 0) Then
                     If (X >= x03 And X <= x01) Then
                         mokhtasat1.txt47.Text = X
@@ -610,11 +610,11 @@ Partial Module halat
             x02 = Val(mokhtasat1.txt5.Text)
             y02 = Val(mokhtasat1.txt6.Text)
             m2 = Math.Tan(Val(mokhtasat1.txt35.Text))
-            If m1_Renamed = m2 Then
+            If m1 = m2 Then
                 Exit Sub
             Else
-                X = ((y01 - y02) - (m1_Renamed * x01) + (m2 * x02)) / (m2 - m1_Renamed)
-                Y = (y01 - m1_Renamed * x01) + (m1_Renamed * X)
+                X = ((y01 - y02) - (m1 * x01) + (m2 * x02)) / (m2 - m1)
+                Y = (y01 - m1 * x01) + (m1 * X)
                 If ((X > Val(mokhtasat1.txt7.Text) And X < x02)) Then
                     If ((X >= x03 And X <= x01)) Then
                         mokhtasat1.txt41.Text = X
@@ -627,11 +627,11 @@ Partial Module halat
             x02 = Val(mokhtasat1.txt9.Text)
             y02 = Val(mokhtasat1.txt10.Text)
             m2 = 0
-            If m1_Renamed = m2 Then
+            If m1 = m2 Then
                 Exit Sub
             Else
-                X = ((y01 - y02) - (m1_Renamed * x01) + (m2 * x02)) / (m2 - m1_Renamed)
-                Y = (y01 - m1_Renamed * x01) + (m1_Renamed * X)
+                X = ((y01 - y02) - (m1 * x01) + (m2 * x02)) / (m2 - m1)
+                Y = (y01 - m1 * x01) + (m1 * X)
                 If ((X > x02 And X < Val(mokhtasat1.txt7.Text))) Then
                     If ((X >= x03 And X <= x01)) Then
                         mokhtasat1.txt45.Text = X
@@ -644,11 +644,11 @@ Partial Module halat
             x02 = Val(mokhtasat1.txt9.Text)
             y02 = Val(mokhtasat1.txt10.Text)
             m2 = Math.Tan(Val(mokhtasat1.txt37.Text))
-            If m1_Renamed = m2 Then
+            If m1 = m2 Then
                 Exit Sub
             Else
-                X = ((y01 - y02) - (m1_Renamed * x01) + (m2 * x02)) / (m2 - m1_Renamed)
-                Y = (y01 - m1_Renamed * x01) + (m1_Renamed * X)
+                X = ((y01 - y02) - (m1 * x01) + (m2 * x02)) / (m2 - m1)
+                Y = (y01 - m1 * x01) + (m1 * X)
                 If (X > (-Val(mokhtasat1.txtmax.Text)) And X < x02) Then
                     If (X >= x03 And X <= x01) Then
                         mokhtasat1.txt43.Text = X
@@ -668,15 +668,15 @@ Partial Module halat
             y01 = Val(hajm.txt5.Text)
             x03 = -Val(hajm.t1.Text)
             y03 = Val(hajm.t2.Text)
-            m1_Renamed = (Val(hajm.t2.Text) - Val(hajm.txt5.Text)) / (-Val(hajm.t1.Text) - 0)
+            m1 = (Val(hajm.t2.Text) - Val(hajm.txt5.Text)) / (-Val(hajm.t1.Text) - 0)
             x02 = Val(mokhtasat1.txt5.Text)
             y02 = Val(mokhtasat1.txt6.Text)
             m2 = Math.Tan(Val(mokhtasat1.txt39.Text))
-            If m1_Renamed = m2 Then
+            If m1 = m2 Then
                 Exit Sub
             Else
-                X = ((y01 - y02) - (m1_Renamed * x01) + (m2 * x02)) / (m2 - m1_Renamed)
-                Y = (y01 - m1_Renamed * x01) + (m1_Renamed * X)
+                X = ((y01 - y02) - (m1 * x01) + (m2 * x02)) / (m2 - m1)
+                Y = (y01 - m1 * x01) + (m1 * X)
                 If ((X > x02 And X < 0)) Then
                     If ((X >= x03 And X <= x01)) Then
                         mokhtasat1.txt47.Text = X
@@ -689,11 +689,11 @@ Partial Module halat
             x02 = Val(mokhtasat1.txt5.Text)
             y02 = Val(mokhtasat1.txt6.Text)
             m2 = Math.Tan(Val(mokhtasat1.txt35.Text))
-            If m1_Renamed = m2 Then
+            If m1 = m2 Then
                 Exit Sub
             Else
-                X = ((y01 - y02) - (m1_Renamed * x01) + (m2 * x02)) / (m2 - m1_Renamed)
-                Y = (y01 - m1_Renamed * x01) + (m1_Renamed * X)
+                X = ((y01 - y02) - (m1 * x01) + (m2 * x02)) / (m2 - m1)
+                Y = (y01 - m1 * x01) + (m1 * X)
                 If ((X > Val(mokhtasat1.txt7.Text) And X < x02)) Then
                     If ((X >= x03 And X <= x01)) Then
                         mokhtasat1.txt41.Text = X
@@ -706,11 +706,11 @@ Partial Module halat
             x02 = Val(mokhtasat1.txt9.Text)
             y02 = Val(mokhtasat1.txt10.Text)
             m2 = 0
-            If m1_Renamed = m2 Then
+            If m1 = m2 Then
                 Exit Sub
             Else
-                X = ((y01 - y02) - (m1_Renamed * x01) + (m2 * x02)) / (m2 - m1_Renamed)
-                Y = (y01 - m1_Renamed * x01) + (m1_Renamed * X)
+                X = ((y01 - y02) - (m1 * x01) + (m2 * x02)) / (m2 - m1)
+                Y = (y01 - m1 * x01) + (m1 * X)
                 If ((X > x02 And X < Val(mokhtasat1.txt7.Text))) Then
                     If ((X >= x03 And X <= x01)) Then
                         mokhtasat1.txt45.Text = X
@@ -723,11 +723,11 @@ Partial Module halat
             x02 = Val(mokhtasat1.txt9.Text)
             y02 = Val(mokhtasat1.txt10.Text)
             m2 = Math.Tan(Val(mokhtasat1.txt37.Text))
-            If m1_Renamed = m2 Then
+            If m1 = m2 Then
                 Exit Sub
             Else
-                X = ((y01 - y02) - (m1_Renamed * x01) + (m2 * x02)) / (m2 - m1_Renamed)
-                Y = (y01 - m1_Renamed * x01) + (m1_Renamed * X)
+                X = ((y01 - y02) - (m1 * x01) + (m2 * x02)) / (m2 - m1)
+                Y = (y01 - m1 * x01) + (m1 * X)
                 If ((X > (-Val(mokhtasat1.txtmax.Text)) And X < x02)) Then
                     If (X >= x03 And X <= x01) Then
                         mokhtasat1.txt43.Text = X

@@ -21,7 +21,7 @@ Partial Module halat
             y03 = Val(hajm.tt2.Text)
             ' This is the slope from (0, txt5) to (tt1, tt2). With txt5 = 2, tt1 = 4 and tt2 = 6
             ' it is (6 - 2) / (4 - 0) = 1.
-            m1_Renamed = (Val(hajm.tt2.Text) - Val(hajm.txt5.Text)) / (Val(hajm.tt1.Text) - 0)
+            m1 = (Val(hajm.tt2.Text) - Val(hajm.txt5.Text)) / (Val(hajm.tt1.Text) - 0)
             ' Lines one and two both pass through the point (txt13, txt14). Lines three and four
             ' both pass through (txt17, txt18).
             x02 = Val(mokhtasat1.txt13.Text)
@@ -31,15 +31,15 @@ Partial Module halat
             m2 = Math.Tan(Val(mokhtasat1.txt40.Text))
             ' An exact match of slopes skips only this one line, and its result fields keep
             ' whatever they held before. This check also guards the division below, whose
-            ' denominator is m2 minus m1_Renamed.
-            If m1_Renamed <> m2 Then
+            ' denominator is m2 minus m1.
+            If m1 <> m2 Then
             ' This solves y01 + m1(X - x01) = y02 + m2(X - x02) for X. For example, with the piece
             ' from (0, 2) to (4, 6), m1 is 1. Take a horizontal line through (1, 4), so m2 is 0.
             ' Then X = (2 - 4 - 0 + 0) / (0 - 1) = 2.
-            X = (y01 - y02 - m1_Renamed * x01 + m2 * x02) / (m2 - m1_Renamed)
+            X = (y01 - y02 - m1 * x01 + m2 * x02) / (m2 - m1)
             ' Y is taken from the piece's own line equation. For the example above, y = 2 - 0 + 1
             ' * 2 = 4, which is the horizontal line's height as expected.
-            y = y01 - m1_Renamed * x01 + m1_Renamed * X
+            y = y01 - m1 * x01 + m1 * X
             ' The range test is inclusive and checks only X, so it can match only when the piece
             ' is entered left to right (x01 <= x03). There is no Else branch, so a line that
             ' misses this piece leaves its result fields unchanged from any earlier run or piece.
@@ -56,9 +56,9 @@ Partial Module halat
             ' The second line shares the first line's point but takes its angle from txt36. Its
             ' results go into txt51, txt52 and txt51h.
             m2 = Math.Tan(Val(mokhtasat1.txt36.Text))
-            If m1_Renamed <> m2 Then
-            X = (y01 - y02 - m1_Renamed * x01 + m2 * x02) / (m2 - m1_Renamed)
-            y = y01 - m1_Renamed * x01 + m1_Renamed * X
+            If m1 <> m2 Then
+            X = (y01 - y02 - m1 * x01 + m2 * x02) / (m2 - m1)
+            y = y01 - m1 * x01 + m1 * X
             If X <= x03 And X >= x01 Then
                 mokhtasat1.txt51.Text = X
                 mokhtasat1.txt52.Text = y
@@ -69,11 +69,11 @@ Partial Module halat
             y02 = Val(mokhtasat1.txt18.Text)
             ' The third line is horizontal, so a horizontal piece (slope 0) skips this line.
             m2 = 0
-            If m1_Renamed <> m2 Then
+            If m1 <> m2 Then
             ' With m2 = 0, the formula gives the X at which the piece reaches height y02. For the
             ' piece from (0, 2) to (4, 6) and y02 = 4, X = (2 - 4) / (0 - 1) = 2.
-            X = (y01 - y02 - m1_Renamed * x01 + m2 * x02) / (m2 - m1_Renamed)
-            y = y01 - m1_Renamed * x01 + m1_Renamed * X
+            X = (y01 - y02 - m1 * x01 + m2 * x02) / (m2 - m1)
+            y = y01 - m1 * x01 + m1 * X
             If X <= x03 And X >= x01 Then
                 mokhtasat1.txt53.Text = X
                 mokhtasat1.txt54.Text = y
@@ -85,9 +85,9 @@ Partial Module halat
             ' The fourth line shares the third line's point but uses the angle in txt38. Its
             ' results go into txt55, txt56 and txt55h.
             m2 = Math.Tan(Val(mokhtasat1.txt38.Text))
-            If m1_Renamed <> m2 Then
-            X = (y01 - y02 - m1_Renamed * x01 + m2 * x02) / (m2 - m1_Renamed)
-            y = y01 - m1_Renamed * x01 + m1_Renamed * X
+            If m1 <> m2 Then
+            X = (y01 - y02 - m1 * x01 + m2 * x02) / (m2 - m1)
+            y = y01 - m1 * x01 + m1 * X
             If X <= x03 And X >= x01 Then
                 mokhtasat1.txt55.Text = X
                 mokhtasat1.txt56.Text = y
@@ -103,13 +103,13 @@ Partial Module halat
             y03 = Val(hajm.tt4.Text)
             ' The slope is taken between the piece's two ends. Equal x values at both ends leave
             ' no finite slope, so a vertical piece cannot be handled by this formula.
-            m1_Renamed = (y03 - y01) / (x03 - x01)
+            m1 = (y03 - y01) / (x03 - x01)
             x02 = Val(mokhtasat1.txt13.Text)
             y02 = Val(mokhtasat1.txt14.Text)
             m2 = Math.Tan(Val(mokhtasat1.txt40.Text))
-            If m1_Renamed <> m2 Then
-            X = (y01 - y02 - m1_Renamed * x01 + m2 * x02) / (m2 - m1_Renamed)
-            y = y01 - m1_Renamed * x01 + m1_Renamed * X
+            If m1 <> m2 Then
+            X = (y01 - y02 - m1 * x01 + m2 * x02) / (m2 - m1)
+            y = y01 - m1 * x01 + m1 * X
             If X <= x03 And X >= x01 Then
                 mokhtasat1.txt49.Text = X
                 mokhtasat1.txt50.Text = y
@@ -123,9 +123,9 @@ Partial Module halat
             x02 = Val(mokhtasat1.txt13.Text)
             y02 = Val(mokhtasat1.txt14.Text)
             m2 = Math.Tan(Val(mokhtasat1.txt36.Text))
-            If m1_Renamed <> m2 Then
-            X = (y01 - y02 - m1_Renamed * x01 + m2 * x02) / (m2 - m1_Renamed)
-            y = y01 - m1_Renamed * x01 + m1_Renamed * X
+            If m1 <> m2 Then
+            X = (y01 - y02 - m1 * x01 + m2 * x02) / (m2 - m1)
+            y = y01 - m1 * x01 + m1 * X
             If X <= x03 And X >= x01 Then
                 mokhtasat1.txt51.Text = X
                 mokhtasat1.txt52.Text = y
@@ -135,9 +135,9 @@ Partial Module halat
             x02 = Val(mokhtasat1.txt17.Text)
             y02 = Val(mokhtasat1.txt18.Text)
             m2 = 0
-            If m1_Renamed <> m2 Then
-            X = (y01 - y02 - m1_Renamed * x01 + m2 * x02) / (m2 - m1_Renamed)
-            y = y01 - m1_Renamed * x01 + m1_Renamed * X
+            If m1 <> m2 Then
+            X = (y01 - y02 - m1 * x01 + m2 * x02) / (m2 - m1)
+            y = y01 - m1 * x01 + m1 * X
             If X <= x03 And X >= x01 Then
                 mokhtasat1.txt53.Text = X
                 mokhtasat1.txt54.Text = y
@@ -147,9 +147,9 @@ Partial Module halat
             x02 = Val(mokhtasat1.txt17.Text)
             y02 = Val(mokhtasat1.txt18.Text)
             m2 = Math.Tan(Val(mokhtasat1.txt38.Text))
-            If m1_Renamed <> m2 Then
-            X = (y01 - y02 - m1_Renamed * x01 + m2 * x02) / (m2 - m1_Renamed)
-            y = y01 - m1_Renamed * x01 + m1_Renamed * X
+            If m1 <> m2 Then
+            X = (y01 - y02 - m1 * x01 + m2 * x02) / (m2 - m1)
+            y = y01 - m1 * x01 + m1 * X
             If X <= x03 And X >= x01 Then
                 mokhtasat1.txt55.Text = X
                 mokhtasat1.txt56.Text = y
@@ -162,13 +162,13 @@ Partial Module halat
             y01 = Val(hajm.tt4.Text)
             x03 = Val(hajm.tt5.Text)
             y03 = Val(hajm.tt6.Text)
-            m1_Renamed = (y03 - y01) / (x03 - x01)
+            m1 = (y03 - y01) / (x03 - x01)
             x02 = Val(mokhtasat1.txt13.Text)
             y02 = Val(mokhtasat1.txt14.Text)
             m2 = Math.Tan(Val(mokhtasat1.txt40.Text))
-            If m1_Renamed <> m2 Then
-            X = (y01 - y02 - m1_Renamed * x01 + m2 * x02) / (m2 - m1_Renamed)
-            y = y01 - m1_Renamed * x01 + m1_Renamed * X
+            If m1 <> m2 Then
+            X = (y01 - y02 - m1 * x01 + m2 * x02) / (m2 - m1)
+            y = y01 - m1 * x01 + m1 * X
             If X <= x03 And X >= x01 Then
                 mokhtasat1.txt49.Text = X
                 mokhtasat1.txt50.Text = y
@@ -178,9 +178,9 @@ Partial Module halat
             x02 = Val(mokhtasat1.txt13.Text)
             y02 = Val(mokhtasat1.txt14.Text)
             m2 = Math.Tan(Val(mokhtasat1.txt36.Text))
-            If m1_Renamed <> m2 Then
-            X = (y01 - y02 - m1_Renamed * x01 + m2 * x02) / (m2 - m1_Renamed)
-            y = y01 - m1_Renamed * x01 + m1_Renamed * X
+            If m1 <> m2 Then
+            X = (y01 - y02 - m1 * x01 + m2 * x02) / (m2 - m1)
+            y = y01 - m1 * x01 + m1 * X
             If X <= x03 And X >= x01 Then
                 mokhtasat1.txt51.Text = X
                 mokhtasat1.txt52.Text = y
@@ -190,9 +190,9 @@ Partial Module halat
             x02 = Val(mokhtasat1.txt17.Text)
             y02 = Val(mokhtasat1.txt18.Text)
             m2 = 0
-            If m1_Renamed <> m2 Then
-            X = (y01 - y02 - m1_Renamed * x01 + m2 * x02) / (m2 - m1_Renamed)
-            y = y01 - m1_Renamed * x01 + m1_Renamed * X
+            If m1 <> m2 Then
+            X = (y01 - y02 - m1 * x01 + m2 * x02) / (m2 - m1)
+            y = y01 - m1 * x01 + m1 * X
             If X <= x03 And X >= x01 Then
                 mokhtasat1.txt53.Text = X
                 mokhtasat1.txt54.Text = y
@@ -202,9 +202,9 @@ Partial Module halat
             x02 = Val(mokhtasat1.txt17.Text)
             y02 = Val(mokhtasat1.txt18.Text)
             m2 = Math.Tan(Val(mokhtasat1.txt38.Text))
-            If m1_Renamed <> m2 Then
-            X = (y01 - y02 - m1_Renamed * x01 + m2 * x02) / (m2 - m1_Renamed)
-            y = y01 - m1_Renamed * x01 + m1_Renamed * X
+            If m1 <> m2 Then
+            X = (y01 - y02 - m1 * x01 + m2 * x02) / (m2 - m1)
+            y = y01 - m1 * x01 + m1 * X
             If X <= x03 And X >= x01 Then
                 mokhtasat1.txt55.Text = X
                 mokhtasat1.txt56.Text = y
@@ -218,13 +218,13 @@ Partial Module halat
             y01 = Val(hajm.tt6.Text)
             x03 = Val(hajm.tt7.Text)
             y03 = Val(hajm.tt8.Text)
-            m1_Renamed = (y03 - y01) / (x03 - x01)
+            m1 = (y03 - y01) / (x03 - x01)
             x02 = Val(mokhtasat1.txt13.Text)
             y02 = Val(mokhtasat1.txt14.Text)
             m2 = Math.Tan(Val(mokhtasat1.txt40.Text))
-            If m1_Renamed <> m2 Then
-            X = (y01 - y02 - m1_Renamed * x01 + m2 * x02) / (m2 - m1_Renamed)
-            y = y01 - m1_Renamed * x01 + m1_Renamed * X
+            If m1 <> m2 Then
+            X = (y01 - y02 - m1 * x01 + m2 * x02) / (m2 - m1)
+            y = y01 - m1 * x01 + m1 * X
             If X <= x03 And X >= x01 Then
                 mokhtasat1.txt49.Text = X
                 mokhtasat1.txt50.Text = y
@@ -234,9 +234,9 @@ Partial Module halat
             x02 = Val(mokhtasat1.txt13.Text)
             y02 = Val(mokhtasat1.txt14.Text)
             m2 = Math.Tan(Val(mokhtasat1.txt36.Text))
-            If m1_Renamed <> m2 Then
-            X = (y01 - y02 - m1_Renamed * x01 + m2 * x02) / (m2 - m1_Renamed)
-            y = y01 - m1_Renamed * x01 + m1_Renamed * X
+            If m1 <> m2 Then
+            X = (y01 - y02 - m1 * x01 + m2 * x02) / (m2 - m1)
+            y = y01 - m1 * x01 + m1 * X
             If X <= x03 And X >= x01 Then
                 mokhtasat1.txt51.Text = X
                 mokhtasat1.txt52.Text = y
@@ -246,9 +246,9 @@ Partial Module halat
             x02 = Val(mokhtasat1.txt17.Text)
             y02 = Val(mokhtasat1.txt18.Text)
             m2 = 0
-            If m1_Renamed <> m2 Then
-            X = (y01 - y02 - m1_Renamed * x01 + m2 * x02) / (m2 - m1_Renamed)
-            y = y01 - m1_Renamed * x01 + m1_Renamed * X
+            If m1 <> m2 Then
+            X = (y01 - y02 - m1 * x01 + m2 * x02) / (m2 - m1)
+            y = y01 - m1 * x01 + m1 * X
             If X <= x03 And X >= x01 Then
                 mokhtasat1.txt53.Text = X
                 mokhtasat1.txt54.Text = y
@@ -258,9 +258,9 @@ Partial Module halat
             x02 = Val(mokhtasat1.txt17.Text)
             y02 = Val(mokhtasat1.txt18.Text)
             m2 = Math.Tan(Val(mokhtasat1.txt38.Text))
-            If m1_Renamed <> m2 Then
-            X = (y01 - y02 - m1_Renamed * x01 + m2 * x02) / (m2 - m1_Renamed)
-            y = y01 - m1_Renamed * x01 + m1_Renamed * X
+            If m1 <> m2 Then
+            X = (y01 - y02 - m1 * x01 + m2 * x02) / (m2 - m1)
+            y = y01 - m1 * x01 + m1 * X
             If X <= x03 And X >= x01 Then
                 mokhtasat1.txt55.Text = X
                 mokhtasat1.txt56.Text = y
@@ -276,13 +276,13 @@ Partial Module halat
             y01 = Val(hajm.txt5.Text)
             x03 = Val(hajm.tt1.Text)
             y03 = Val(hajm.tt2.Text)
-            m1_Renamed = (Val(hajm.tt2.Text) - Val(hajm.txt5.Text)) / (Val(hajm.tt1.Text) - 0)
+            m1 = (Val(hajm.tt2.Text) - Val(hajm.txt5.Text)) / (Val(hajm.tt1.Text) - 0)
             x02 = Val(mokhtasat1.txt13.Text)
             y02 = Val(mokhtasat1.txt14.Text)
             m2 = Math.Tan(Val(mokhtasat1.txt40.Text))
-            If m1_Renamed <> m2 Then
-            X = (y01 - y02 - m1_Renamed * x01 + m2 * x02) / (m2 - m1_Renamed)
-            y = y01 - m1_Renamed * x01 + m1_Renamed * X
+            If m1 <> m2 Then
+            X = (y01 - y02 - m1 * x01 + m2 * x02) / (m2 - m1)
+            y = y01 - m1 * x01 + m1 * X
             If X <= x03 And X >= x01 Then
                 mokhtasat1.txt49.Text = X
                 mokhtasat1.txt50.Text = y
@@ -292,9 +292,9 @@ Partial Module halat
             x02 = Val(mokhtasat1.txt13.Text)
             y02 = Val(mokhtasat1.txt14.Text)
             m2 = Math.Tan(Val(mokhtasat1.txt36.Text))
-            If m1_Renamed <> m2 Then
-            X = (y01 - y02 - m1_Renamed * x01 + m2 * x02) / (m2 - m1_Renamed)
-            y = y01 - m1_Renamed * x01 + m1_Renamed * X
+            If m1 <> m2 Then
+            X = (y01 - y02 - m1 * x01 + m2 * x02) / (m2 - m1)
+            y = y01 - m1 * x01 + m1 * X
             If X <= x03 And X >= x01 Then
                 mokhtasat1.txt51.Text = X
                 mokhtasat1.txt52.Text = y
@@ -304,9 +304,9 @@ Partial Module halat
             x02 = Val(mokhtasat1.txt17.Text)
             y02 = Val(mokhtasat1.txt18.Text)
             m2 = 0
-            If m1_Renamed <> m2 Then
-            X = (y01 - y02 - m1_Renamed * x01 + m2 * x02) / (m2 - m1_Renamed)
-            y = y01 - m1_Renamed * x01 + m1_Renamed * X
+            If m1 <> m2 Then
+            X = (y01 - y02 - m1 * x01 + m2 * x02) / (m2 - m1)
+            y = y01 - m1 * x01 + m1 * X
             If X <= x03 And X >= x01 Then
                 mokhtasat1.txt53.Text = X
                 mokhtasat1.txt54.Text = y
@@ -316,9 +316,9 @@ Partial Module halat
             x02 = Val(mokhtasat1.txt17.Text)
             y02 = Val(mokhtasat1.txt18.Text)
             m2 = Math.Tan(Val(mokhtasat1.txt38.Text))
-            If m1_Renamed <> m2 Then
-            X = (y01 - y02 - m1_Renamed * x01 + m2 * x02) / (m2 - m1_Renamed)
-            y = y01 - m1_Renamed * x01 + m1_Renamed * X
+            If m1 <> m2 Then
+            X = (y01 - y02 - m1 * x01 + m2 * x02) / (m2 - m1)
+            y = y01 - m1 * x01 + m1 * X
             If X <= x03 And X >= x01 Then
                 mokhtasat1.txt55.Text = X
                 mokhtasat1.txt56.Text = y
@@ -330,13 +330,13 @@ Partial Module halat
             y01 = Val(hajm.tt2.Text)
             x03 = Val(hajm.tt3.Text)
             y03 = Val(hajm.tt4.Text)
-            m1_Renamed = (y03 - y01) / (x03 - x01)
+            m1 = (y03 - y01) / (x03 - x01)
             x02 = Val(mokhtasat1.txt13.Text)
             y02 = Val(mokhtasat1.txt14.Text)
             m2 = Math.Tan(Val(mokhtasat1.txt40.Text))
-            If m1_Renamed <> m2 Then
-            X = (y01 - y02 - m1_Renamed * x01 + m2 * x02) / (m2 - m1_Renamed)
-            y = y01 - m1_Renamed * x01 + m1_Renamed * X
+            If m1 <> m2 Then
+            X = (y01 - y02 - m1 * x01 + m2 * x02) / (m2 - m1)
+            y = y01 - m1 * x01 + m1 * X
             If X <= x03 And X >= x01 Then
                 mokhtasat1.txt49.Text = X
                 mokhtasat1.txt50.Text = y
@@ -346,9 +346,9 @@ Partial Module halat
             x02 = Val(mokhtasat1.txt13.Text)
             y02 = Val(mokhtasat1.txt14.Text)
             m2 = Math.Tan(Val(mokhtasat1.txt36.Text))
-            If m1_Renamed <> m2 Then
-            X = (y01 - y02 - m1_Renamed * x01 + m2 * x02) / (m2 - m1_Renamed)
-            y = y01 - m1_Renamed * x01 + m1_Renamed * X
+            If m1 <> m2 Then
+            X = (y01 - y02 - m1 * x01 + m2 * x02) / (m2 - m1)
+            y = y01 - m1 * x01 + m1 * X
             If X <= x03 And X >= x01 Then
                 mokhtasat1.txt51.Text = X
                 mokhtasat1.txt52.Text = y
@@ -358,9 +358,9 @@ Partial Module halat
             x02 = Val(mokhtasat1.txt17.Text)
             y02 = Val(mokhtasat1.txt18.Text)
             m2 = 0
-            If m1_Renamed <> m2 Then
-            X = (y01 - y02 - m1_Renamed * x01 + m2 * x02) / (m2 - m1_Renamed)
-            y = y01 - m1_Renamed * x01 + m1_Renamed * X
+            If m1 <> m2 Then
+            X = (y01 - y02 - m1 * x01 + m2 * x02) / (m2 - m1)
+            y = y01 - m1 * x01 + m1 * X
             If X <= x03 And X >= x01 Then
                 mokhtasat1.txt53.Text = X
                 mokhtasat1.txt54.Text = y
@@ -370,9 +370,9 @@ Partial Module halat
             x02 = Val(mokhtasat1.txt17.Text)
             y02 = Val(mokhtasat1.txt18.Text)
             m2 = Math.Tan(Val(mokhtasat1.txt38.Text))
-            If m1_Renamed <> m2 Then
-            X = (y01 - y02 - m1_Renamed * x01 + m2 * x02) / (m2 - m1_Renamed)
-            y = y01 - m1_Renamed * x01 + m1_Renamed * X
+            If m1 <> m2 Then
+            X = (y01 - y02 - m1 * x01 + m2 * x02) / (m2 - m1)
+            y = y01 - m1 * x01 + m1 * X
             If X <= x03 And X >= x01 Then
                 mokhtasat1.txt55.Text = X
                 mokhtasat1.txt56.Text = y
@@ -384,13 +384,13 @@ Partial Module halat
             y01 = Val(hajm.tt4.Text)
             x03 = Val(hajm.tt5.Text)
             y03 = Val(hajm.tt6.Text)
-            m1_Renamed = (y03 - y01) / (x03 - x01)
+            m1 = (y03 - y01) / (x03 - x01)
             x02 = Val(mokhtasat1.txt13.Text)
             y02 = Val(mokhtasat1.txt14.Text)
             m2 = Math.Tan(Val(mokhtasat1.txt40.Text))
-            If m1_Renamed <> m2 Then
-            X = (y01 - y02 - m1_Renamed * x01 + m2 * x02) / (m2 - m1_Renamed)
-            y = y01 - m1_Renamed * x01 + m1_Renamed * X
+            If m1 <> m2 Then
+            X = (y01 - y02 - m1 * x01 + m2 * x02) / (m2 - m1)
+            y = y01 - m1 * x01 + m1 * X
             If X <= x03 And X >= x01 Then
                 mokhtasat1.txt49.Text = X
                 mokhtasat1.txt50.Text = y
@@ -400,9 +400,9 @@ Partial Module halat
             x02 = Val(mokhtasat1.txt13.Text)
             y02 = Val(mokhtasat1.txt14.Text)
             m2 = Math.Tan(Val(mokhtasat1.txt36.Text))
-            If m1_Renamed <> m2 Then
-            X = (y01 - y02 - m1_Renamed * x01 + m2 * x02) / (m2 - m1_Renamed)
-            y = y01 - m1_Renamed * x01 + m1_Renamed * X
+            If m1 <> m2 Then
+            X = (y01 - y02 - m1 * x01 + m2 * x02) / (m2 - m1)
+            y = y01 - m1 * x01 + m1 * X
             If X <= x03 And X >= x01 Then
                 mokhtasat1.txt51.Text = X
                 mokhtasat1.txt52.Text = y
@@ -412,9 +412,9 @@ Partial Module halat
             x02 = Val(mokhtasat1.txt17.Text)
             y02 = Val(mokhtasat1.txt18.Text)
             m2 = 0
-            If m1_Renamed <> m2 Then
-            X = (y01 - y02 - m1_Renamed * x01 + m2 * x02) / (m2 - m1_Renamed)
-            y = y01 - m1_Renamed * x01 + m1_Renamed * X
+            If m1 <> m2 Then
+            X = (y01 - y02 - m1 * x01 + m2 * x02) / (m2 - m1)
+            y = y01 - m1 * x01 + m1 * X
             If X <= x03 And X >= x01 Then
                 mokhtasat1.txt53.Text = X
                 mokhtasat1.txt54.Text = y
@@ -424,9 +424,9 @@ Partial Module halat
             x02 = Val(mokhtasat1.txt17.Text)
             y02 = Val(mokhtasat1.txt18.Text)
             m2 = Math.Tan(Val(mokhtasat1.txt38.Text))
-            If m1_Renamed <> m2 Then
-            X = (y01 - y02 - m1_Renamed * x01 + m2 * x02) / (m2 - m1_Renamed)
-            y = y01 - m1_Renamed * x01 + m1_Renamed * X
+            If m1 <> m2 Then
+            X = (y01 - y02 - m1 * x01 + m2 * x02) / (m2 - m1)
+            y = y01 - m1 * x01 + m1 * X
             If X <= x03 And X >= x01 Then
                 mokhtasat1.txt55.Text = X
                 mokhtasat1.txt56.Text = y
@@ -441,13 +441,13 @@ Partial Module halat
             y01 = Val(hajm.txt5.Text)
             x03 = Val(hajm.tt1.Text)
             y03 = Val(hajm.tt2.Text)
-            m1_Renamed = (Val(hajm.tt2.Text) - Val(hajm.txt5.Text)) / (Val(hajm.tt1.Text) - 0)
+            m1 = (Val(hajm.tt2.Text) - Val(hajm.txt5.Text)) / (Val(hajm.tt1.Text) - 0)
             x02 = Val(mokhtasat1.txt13.Text)
             y02 = Val(mokhtasat1.txt14.Text)
             m2 = Math.Tan(Val(mokhtasat1.txt40.Text))
-            If m1_Renamed <> m2 Then
-            X = (y01 - y02 - m1_Renamed * x01 + m2 * x02) / (m2 - m1_Renamed)
-            y = y01 - m1_Renamed * x01 + m1_Renamed * X
+            If m1 <> m2 Then
+            X = (y01 - y02 - m1 * x01 + m2 * x02) / (m2 - m1)
+            y = y01 - m1 * x01 + m1 * X
             If X <= x03 And X >= x01 Then
                 mokhtasat1.txt49.Text = X
                 mokhtasat1.txt50.Text = y
@@ -457,9 +457,9 @@ Partial Module halat
             x02 = Val(mokhtasat1.txt13.Text)
             y02 = Val(mokhtasat1.txt14.Text)
             m2 = Math.Tan(Val(mokhtasat1.txt36.Text))
-            If m1_Renamed <> m2 Then
-            X = (y01 - y02 - m1_Renamed * x01 + m2 * x02) / (m2 - m1_Renamed)
-            y = y01 - m1_Renamed * x01 + m1_Renamed * X
+            If m1 <> m2 Then
+            X = (y01 - y02 - m1 * x01 + m2 * x02) / (m2 - m1)
+            y = y01 - m1 * x01 + m1 * X
             If X <= x03 And X >= x01 Then
                 mokhtasat1.txt51.Text = X
                 mokhtasat1.txt52.Text = y
@@ -469,9 +469,9 @@ Partial Module halat
             x02 = Val(mokhtasat1.txt17.Text)
             y02 = Val(mokhtasat1.txt18.Text)
             m2 = 0
-            If m1_Renamed <> m2 Then
-            X = (y01 - y02 - m1_Renamed * x01 + m2 * x02) / (m2 - m1_Renamed)
-            y = y01 - m1_Renamed * x01 + m1_Renamed * X
+            If m1 <> m2 Then
+            X = (y01 - y02 - m1 * x01 + m2 * x02) / (m2 - m1)
+            y = y01 - m1 * x01 + m1 * X
             If X <= x03 And X >= x01 Then
                 mokhtasat1.txt53.Text = X
                 mokhtasat1.txt54.Text = y
@@ -481,9 +481,9 @@ Partial Module halat
             x02 = Val(mokhtasat1.txt17.Text)
             y02 = Val(mokhtasat1.txt18.Text)
             m2 = Math.Tan(Val(mokhtasat1.txt38.Text))
-            If m1_Renamed <> m2 Then
-            X = (y01 - y02 - m1_Renamed * x01 + m2 * x02) / (m2 - m1_Renamed)
-            y = y01 - m1_Renamed * x01 + m1_Renamed * X
+            If m1 <> m2 Then
+            X = (y01 - y02 - m1 * x01 + m2 * x02) / (m2 - m1)
+            y = y01 - m1 * x01 + m1 * X
             If X <= x03 And X >= x01 Then
                 mokhtasat1.txt55.Text = X
                 mokhtasat1.txt56.Text = y
@@ -495,13 +495,13 @@ Partial Module halat
             y01 = Val(hajm.tt2.Text)
             x03 = Val(hajm.tt3.Text)
             y03 = Val(hajm.tt4.Text)
-            m1_Renamed = (y03 - y01) / (x03 - x01)
+            m1 = (y03 - y01) / (x03 - x01)
             x02 = Val(mokhtasat1.txt13.Text)
             y02 = Val(mokhtasat1.txt14.Text)
             m2 = Math.Tan(Val(mokhtasat1.txt40.Text))
-            If m1_Renamed <> m2 Then
-            X = (y01 - y02 - m1_Renamed * x01 + m2 * x02) / (m2 - m1_Renamed)
-            y = y01 - m1_Renamed * x01 + m1_Renamed * X
+            If m1 <> m2 Then
+            X = (y01 - y02 - m1 * x01 + m2 * x02) / (m2 - m1)
+            y = y01 - m1 * x01 + m1 * X
             If X <= x03 And X >= x01 Then
                 mokhtasat1.txt49.Text = X
                 mokhtasat1.txt50.Text = y
@@ -511,9 +511,9 @@ Partial Module halat
             x02 = Val(mokhtasat1.txt13.Text)
             y02 = Val(mokhtasat1.txt14.Text)
             m2 = Math.Tan(Val(mokhtasat1.txt36.Text))
-            If m1_Renamed <> m2 Then
-            X = (y01 - y02 - m1_Renamed * x01 + m2 * x02) / (m2 - m1_Renamed)
-            y = y01 - m1_Renamed * x01 + m1_Renamed * X
+            If m1 <> m2 Then
+            X = (y01 - y02 - m1 * x01 + m2 * x02) / (m2 - m1)
+            y = y01 - m1 * x01 + m1 * X
             If X <= x03 And X >= x01 Then
                 mokhtasat1.txt51.Text = X
                 mokhtasat1.txt52.Text = y
@@ -523,9 +523,9 @@ Partial Module halat
             x02 = Val(mokhtasat1.txt17.Text)
             y02 = Val(mokhtasat1.txt18.Text)
             m2 = 0
-            If m1_Renamed <> m2 Then
-            X = (y01 - y02 - m1_Renamed * x01 + m2 * x02) / (m2 - m1_Renamed)
-            y = y01 - m1_Renamed * x01 + m1_Renamed * X
+            If m1 <> m2 Then
+            X = (y01 - y02 - m1 * x01 + m2 * x02) / (m2 - m1)
+            y = y01 - m1 * x01 + m1 * X
             If X <= x03 And X >= x01 Then
                 mokhtasat1.txt53.Text = X
                 mokhtasat1.txt54.Text = y
@@ -535,9 +535,9 @@ Partial Module halat
             x02 = Val(mokhtasat1.txt17.Text)
             y02 = Val(mokhtasat1.txt18.Text)
             m2 = Math.Tan(Val(mokhtasat1.txt38.Text))
-            If m1_Renamed <> m2 Then
-            X = (y01 - y02 - m1_Renamed * x01 + m2 * x02) / (m2 - m1_Renamed)
-            y = y01 - m1_Renamed * x01 + m1_Renamed * X
+            If m1 <> m2 Then
+            X = (y01 - y02 - m1 * x01 + m2 * x02) / (m2 - m1)
+            y = y01 - m1 * x01 + m1 * X
             If X <= x03 And X >= x01 Then
                 mokhtasat1.txt55.Text = X
                 mokhtasat1.txt56.Text = y
@@ -555,13 +555,13 @@ Partial Module halat
             y01 = Val(hajm.txt5.Text)
             x03 = Val(hajm.tt1.Text)
             y03 = Val(hajm.tt2.Text)
-            m1_Renamed = (Val(hajm.tt2.Text) - Val(hajm.txt5.Text)) / (Val(hajm.tt1.Text) - 0)
+            m1 = (Val(hajm.tt2.Text) - Val(hajm.txt5.Text)) / (Val(hajm.tt1.Text) - 0)
             x02 = Val(mokhtasat1.txt13.Text)
             y02 = Val(mokhtasat1.txt14.Text)
             m2 = Math.Tan(Val(mokhtasat1.txt40.Text))
-            If m1_Renamed <> m2 Then
-            X = (y01 - y02 - m1_Renamed * x01 + m2 * x02) / (m2 - m1_Renamed)
-            y = y01 - m1_Renamed * x01 + m1_Renamed * X
+            If m1 <> m2 Then
+            X = (y01 - y02 - m1 * x01 + m2 * x02) / (m2 - m1)
+            y = y01 - m1 * x01 + m1 * X
             If X <= x03 And X >= x01 Then
                 mokhtasat1.txt49.Text = X
                 mokhtasat1.txt50.Text = y
@@ -571,9 +571,9 @@ Partial Module halat
             x02 = Val(mokhtasat1.txt13.Text)
             y02 = Val(mokhtasat1.txt14.Text)
             m2 = Math.Tan(Val(mokhtasat1.txt36.Text))
-            If m1_Renamed <> m2 Then
-            X = (y01 - y02 - m1_Renamed * x01 + m2 * x02) / (m2 - m1_Renamed)
-            y = y01 - m1_Renamed * x01 + m1_Renamed * X
+            If m1 <> m2 Then
+            X = (y01 - y02 - m1 * x01 + m2 * x02) / (m2 - m1)
+            y = y01 - m1 * x01 + m1 * X
             If X <= x03 And X >= x01 Then
                 mokhtasat1.txt51.Text = X
                 mokhtasat1.txt52.Text = y
@@ -583,9 +583,9 @@ Partial Module halat
             x02 = Val(mokhtasat1.txt17.Text)
             y02 = Val(mokhtasat1.txt18.Text)
             m2 = 0
-            If m1_Renamed <> m2 Then
-            X = (y01 - y02 - m1_Renamed * x01 + m2 * x02) / (m2 - m1_Renamed)
-            y = y01 - m1_Renamed * x01 + m1_Renamed * X
+            If m1 <> m2 Then
+            X = (y01 - y02 - m1 * x01 + m2 * x02) / (m2 - m1)
+            y = y01 - m1 * x01 + m1 * X
             If X <= x03 And X >= x01 Then
                 mokhtasat1.txt53.Text = X
                 mokhtasat1.txt54.Text = y
@@ -595,9 +595,9 @@ Partial Module halat
             x02 = Val(mokhtasat1.txt17.Text)
             y02 = Val(mokhtasat1.txt18.Text)
             m2 = Math.Tan(Val(mokhtasat1.txt38.Text))
-            If m1_Renamed <> m2 Then
-            X = (y01 - y02 - m1_Renamed * x01 + m2 * x02) / (m2 - m1_Renamed)
-            y = y01 - m1_Renamed * x01 + m1_Renamed * X
+            If m1 <> m2 Then
+            X = (y01 - y02 - m1 * x01 + m2 * x02) / (m2 - m1)
+            y = y01 - m1 * x01 + m1 * X
             If X <= x03 And X >= x01 Then
                 mokhtasat1.txt55.Text = X
                 mokhtasat1.txt56.Text = y

@@ -5,7 +5,6 @@ Imports System.Math
 #End Region
 
 Partial Module halat
-	Dim m1 As Object
 	Sub minc01()
 		x01 = 0
 		y01 = Val(hajm.txt5.Text)

@@ -1,11 +1,5 @@
 Partial Module halat
     ''' <summary>
-    ''' Untyped fields are Object and are shared by both Subs, so each Sub reloads every value it
-    ''' uses before each edge.
-    ''' </summary>
-    Dim m1_
-
-    ''' <summary>
     ''' Intersects the ground segment from (0, txt5) to (tt1, tt2) with each design edge and flags
     ''' hits with 0.
     ''' </summary>
@@ -15,18 +9,18 @@ Partial Module halat
         y01 = Val(hajm.txt5.Text)
         x03 = Val(hajm.tt1.Text)
         y03 = Val(hajm.tt2.Text)
-        m1_ = (Val(hajm.tt2.Text) - Val(hajm.txt5.Text)) / (Val(hajm.tt1.Text) - 0)
+        m1 = (Val(hajm.tt2.Text) - Val(hajm.txt5.Text)) / (Val(hajm.tt1.Text) - 0)
         'start option A
         x02 = Val(mokhtasat1.txt13.Text)
         y02 = Val(mokhtasat1.txt14.Text)
         ' Math.Tan takes radians, so txt40 is read as an angle in radians.
         m2 = Math.Tan(Val(mokhtasat1.txt40.Text))
         ' Parallel lines have no crossing, so this edge is skipped and the next one is tried.
-        If m1_ = m2 Then
+        If m1 = m2 Then
         Else
-            ' Crossing of y = y01 + m1_(X - x01) and y = y02 + m2(X - x02), solved for X.
-            X = ((y01 - y02) - (m1_ * x01) + (m2 * x02)) / (m2 - m1_)
-            Y = (y01 - (m1_ * x01)) + (m1_ * X)
+            ' Crossing of y = y01 + m1(X - x01) and y = y02 + m2(X - x02), solved for X.
+            X = ((y01 - y02) - (m1 * x01) + (m2 * x02)) / (m2 - m1)
+            Y = (y01 - (m1 * x01)) + (m1 * X)
             If (X > 0) And (X < x02) Then
                 Dim h1 As Boolean
                 ' Keeps only crossings that lie on the ground segment itself, not on its
@@ -47,10 +41,10 @@ Partial Module halat
         x02 = Val(mokhtasat1.txt13.Text)
         y02 = Val(mokhtasat1.txt14.Text)
         m2 = Math.Tan(Val(mokhtasat1.txt36.Text))
-        If m1_ = m2 Then
+        If m1 = m2 Then
         Else
-            X = ((y01 - y02) - (m1_ * x01) + (m2 * x02)) / (m2 - m1_)
-            Y = (y01 - (m1_ * x01)) + (m1_ * X)
+            X = ((y01 - y02) - (m1 * x01) + (m2 * x02)) / (m2 - m1)
+            Y = (y01 - (m1 * x01)) + (m1 * X)
             If X > Val(mokhtasat1.txt13.Text) Then
                 Dim h2 As Boolean
                 h2 = (X <= x03) And (X >= x01)
@@ -66,12 +60,12 @@ Partial Module halat
         x02 = Val(mokhtasat1.txt17.Text)
         y02 = Val(mokhtasat1.txt18.Text)
         m2 = 0
-        If m1_ = m2 Then
+        If m1 = m2 Then
         Else
-            ' With m2 = 0 this reduces to X = x01 + (y02 - y01)/m1_; e.g. ground from (0,10) to
-            ' (20,0), m1_ = -0.5, base y02 = 4 gives X = 12, Y = 4.
-            X = ((y01 - y02) - (m1_ * x01) + (m2 * x02)) / (m2 - m1_)
-            Y = (y01 - (m1_ * x01)) + (m1_ * X)
+            ' With m2 = 0 this reduces to X = x01 + (y02 - y01)/m1; e.g. ground from (0,10) to
+            ' (20,0), m1 = -0.5, base y02 = 4 gives X = 12, Y = 4.
+            X = ((y01 - y02) - (m1 * x01) + (m2 * x02)) / (m2 - m1)
+            Y = (y01 - (m1 * x01)) + (m1 * X)
             If (X > Val(mokhtasat1.txt15.Text)) And (X < Val(mokhtasat1.txt17.Text)) Then
                 Dim h3 As Boolean
                 h3 = (X <= x03) And (X >= x01)
@@ -87,11 +81,11 @@ Partial Module halat
         x02 = Val(mokhtasat1.txt17.Text)
         y02 = Val(mokhtasat1.txt18.Text)
         m2 = Math.Tan(Val(mokhtasat1.txt38.Text))
-        If m1_ = m2 Then
+        If m1 = m2 Then
             Exit Sub
         Else
-            X = ((y01 - y02) - (m1_ * x01) + (m2 * x02)) / (m2 - m1_)
-            Y = (y01 - (m1_ * x01)) + (m1_ * X)
+            X = ((y01 - y02) - (m1 * x01) + (m2 * x02)) / (m2 - m1)
+            Y = (y01 - (m1 * x01)) + (m1 * X)
             If X > Val(mokhtasat1.txt17.Text) Then
                 Dim h4 As Boolean
                 h4 = (X <= x03) And (X >= x01)
@@ -114,14 +108,14 @@ Partial Module halat
         y01 = Val(hajm.tt2.Text)
         x03 = Val(hajm.tt3.Text)
         y03 = Val(hajm.tt4.Text)
-        m1_ = (y03 - y01) / (x03 - x01)
+        m1 = (y03 - y01) / (x03 - x01)
         x02 = Val(mokhtasat1.txt13.Text)
         y02 = Val(mokhtasat1.txt14.Text)
         m2 = Math.Tan(Val(mokhtasat1.txt40.Text))
-        If m1_ = m2 Then
+        If m1 = m2 Then
         Else
-            X = ((y01 - y02) - (m1_ * x01) + (m2 * x02)) / (m2 - m1_)
-            Y = (y01 - (m1_ * x01)) + (m1_ * X)
+            X = ((y01 - y02) - (m1 * x01) + (m2 * x02)) / (m2 - m1)
+            Y = (y01 - (m1 * x01)) + (m1 * X)
             If (X > 0) And (X < x02) Then
                 Dim h1 As Boolean
                 h1 = (X <= x03) And (X >= x01)
@@ -135,10 +129,10 @@ Partial Module halat
         x02 = Val(mokhtasat1.txt13.Text)
         y02 = Val(mokhtasat1.txt14.Text)
         m2 = Math.Tan(Val(mokhtasat1.txt36.Text))
-        If m1_ = m2 Then
+        If m1 = m2 Then
         Else
-            X = ((y01 - y02) - (m1_ * x01) + (m2 * x02)) / (m2 - m1_)
-            Y = (y01 - (m1_ * x01)) + (m1_ * X)
+            X = ((y01 - y02) - (m1 * x01) + (m2 * x02)) / (m2 - m1)
+            Y = (y01 - (m1 * x01)) + (m1 * X)
             If X > Val(mokhtasat1.txt13.Text) Then
                 Dim h2 As Boolean
                 h2 = (X <= x03) And (X >= x01)
@@ -153,10 +147,10 @@ Partial Module halat
         x02 = Val(mokhtasat1.txt17.Text)
         y02 = Val(mokhtasat1.txt18.Text)
         m2 = 0
-        If m1_ = m2 Then
+        If m1 = m2 Then
         Else
-            X = ((y01 - y02) - (m1_ * x01) + (m2 * x02)) / (m2 - m1_)
-            Y = (y01 - (m1_ * x01)) + (m1_ * X)
+            X = ((y01 - y02) - (m1 * x01) + (m2 * x02)) / (m2 - m1)
+            Y = (y01 - (m1 * x01)) + (m1 * X)
             If (X > Val(mokhtasat1.txt15.Text)) And (X < Val(mokhtasat1.txt17.Text)) Then
                 Dim h3 As Boolean
                 h3 = (X <= x03) And (X >= x01)
@@ -171,11 +165,11 @@ Partial Module halat
         x02 = Val(mokhtasat1.txt17.Text)
         y02 = Val(mokhtasat1.txt18.Text)
         m2 = Math.Tan(Val(mokhtasat1.txt38.Text))
-        If m1_ = m2 Then
+        If m1 = m2 Then
             Exit Sub
         Else
-            X = ((y01 - y02) - (m1_ * x01) + (m2 * x02)) / (m2 - m1_)
-            Y = (y01 - (m1_ * x01)) + (m1_ * X)
+            X = ((y01 - y02) - (m1 * x01) + (m2 * x02)) / (m2 - m1)
+            Y = (y01 - (m1 * x01)) + (m1 * X)
             If X > Val(mokhtasat1.txt17.Text) Then
                 Dim h4 As Boolean
                 h4 = (X <= x03) And (X >= x01)

@@ -13,7 +13,7 @@ Partial Module halat
         x03 = Val(hajm.tt5.Text)
         y03 = Val(hajm.tt6.Text)
         ' This is the segment's slope, and it is finite only when x01 and x03 differ.
-        m1_Renamed = (y03 - y01) / (x03 - x01)
+        m1 = (y03 - y01) / (x03 - x01)
 
         '------------------------ Ok Finished Dat's ----------------------------------------
         x02 = Val(mokhtasat1.txt13.Text)
@@ -21,11 +21,11 @@ Partial Module halat
         ' Math.Tan takes radians, so txt40 is read as an angle in radians.
         m2 = Math.Tan(Val(mokhtasat1.txt40.Text))
         ' Parallel lines skip this reference line and go on to test the next one.
-        If m1_Renamed = m2 Then GoTo 100
+        If m1 = m2 Then GoTo 100
         ' This solves y01 + m1(X - x01) = y02 + m2(X - x02). For example, segment (0,0)-(4,4)
         ' gives m1 = 1; with x02 = 4, y02 = 0 and m2 = -1, X = -4 / -2 = 2 and Y = 2.
-        X = (y01 - y02 - (m1_Renamed * x01) + (m2 * x02)) / (m2 - m1_Renamed)
-        Y = y01 - (m1_Renamed * x01) + (m1_Renamed * X)
+        X = (y01 - y02 - (m1 * x01) + (m2 * x02)) / (m2 - m1)
+        Y = y01 - (m1 * x01) + (m1 * X)
         If (X > 0 And X < x02) Then
             ' This is true only when x01 <= x03, so a segment entered right to left never yields a
             ' point.
@@ -47,9 +47,9 @@ Partial Module halat
         x02 = Val(mokhtasat1.txt13.Text)
         y02 = Val(mokhtasat1.txt14.Text)
         m2 = Math.Tan(Val(mokhtasat1.txt36.Text))
-        If m1_Renamed = m2 Then GoTo 200
-        X = (y01 - y02 - (m1_Renamed * x01) + (m2 * x02)) / (m2 - m1_Renamed)
-        Y = y01 - (m1_Renamed * x01) + (m1_Renamed * X)
+        If m1 = m2 Then GoTo 200
+        X = (y01 - y02 - (m1 * x01) + (m2 * x02)) / (m2 - m1)
+        Y = y01 - (m1 * x01) + (m1 * X)
         If X > Val(mokhtasat1.txt13.Text) Then
             If X <= x03 And X >= x01 Then   'agar piolte ghabl az tons bashad ------------------    ?
                 mokhtasat1.txt51.Text = X
@@ -65,9 +65,9 @@ Partial Module halat
         ' This is a horizontal line through y02. A horizontal segment also has m1 = 0 and skips
         ' to the next line here.
         m2 = 0
-        If m1_Renamed = m2 Then GoTo 300
-        X = (y01 - y02 - (m1_Renamed * x01) + (m2 * x02)) / (m2 - m1_Renamed)
-        Y = y01 - (m1_Renamed * x01) + (m1_Renamed * X)
+        If m1 = m2 Then GoTo 300
+        X = (y01 - y02 - (m1 * x01) + (m2 * x02)) / (m2 - m1)
+        Y = y01 - (m1 * x01) + (m1 * X)
         If (X > Val(mokhtasat1.txt15.Text)) And _
         (X < Val(mokhtasat1.txt17.Text)) Then  'agar piolte bordohm bashad ------------------    ?
             If X <= x03 And X >= x01 Then   'agar piolte ghabl az tons bashad ------------------    ?
@@ -83,9 +83,9 @@ Partial Module halat
         x02 = Val(mokhtasat1.txt17.Text)
         y02 = Val(mokhtasat1.txt18.Text)
         m2 = Math.Tan(Val(mokhtasat1.txt38.Text))
-        If m1_Renamed = m2 Then GoTo 400
-        X = (y01 - y02 - (m1_Renamed * x01) + (m2 * x02)) / (m2 - m1_Renamed)
-        Y = y01 - (m1_Renamed * x01) + (m1_Renamed * X)
+        If m1 = m2 Then GoTo 400
+        X = (y01 - y02 - (m1 * x01) + (m2 * x02)) / (m2 - m1)
+        Y = y01 - (m1 * x01) + (m1 * X)
         If X > Val(mokhtasat1.txt17.Text) Then
             If X <= x03 And X >= x01 Then   'agar piolte ghabl az tons bashad ------------------    ?
                 mokhtasat1.txt55.Text = X
@@ -106,16 +106,16 @@ Partial Module halat
         y01 = Val(hajm.tt6.Text)
         x03 = Val(hajm.tt7.Text)
         y03 = Val(hajm.tt8.Text)
-        m1_Renamed = (y03 - y01) / (x03 - x01)
+        m1 = (y03 - y01) / (x03 - x01)
 
 
         '------------------------ Ok Finished Dat's ----------------------------------------
         x02 = Val(mokhtasat1.txt13.Text)
         y02 = Val(mokhtasat1.txt14.Text)
         m2 = Math.Tan(Val(mokhtasat1.txt40.Text))
-        If m1_Renamed = m2 Then GoTo 1000
-        X = (y01 - y02 - (m1_Renamed * x01) + (m2 * x02)) / (m2 - m1_Renamed)
-        Y = y01 - (m1_Renamed * x01) + (m1_Renamed * X)
+        If m1 = m2 Then GoTo 1000
+        X = (y01 - y02 - (m1 * x01) + (m2 * x02)) / (m2 - m1)
+        Y = y01 - (m1 * x01) + (m1 * X)
         If (X > 0 And X < x02) Then
             If X <= x03 And X >= x01 Then   'agar piolte ghabl az tons bashad ------------------    ?
                 mokhtasat1.txt49.Text = X
@@ -132,9 +132,9 @@ Partial Module halat
         y02 = Val(mokhtasat1.txt14.Text)
         m2 = Math.Tan(Val(mokhtasat1.txt36.Text))
 
-        If m1_Renamed = m2 Then GoTo 2000
-        X = (y01 - y02 - (m1_Renamed * x01) + (m2 * x02)) / (m2 - m1_Renamed)
-        Y = y01 - (m1_Renamed * x01) + (m1_Renamed * X)
+        If m1 = m2 Then GoTo 2000
+        X = (y01 - y02 - (m1 * x01) + (m2 * x02)) / (m2 - m1)
+        Y = y01 - (m1 * x01) + (m1 * X)
         If X > Val(mokhtasat1.txt13.Text) Then
             If X <= x03 And X >= x01 Then   'agar piolte ghabl az tons bashad ------------------    ?
                 mokhtasat1.txt51.Text = X
@@ -150,9 +150,9 @@ Partial Module halat
         x02 = Val(mokhtasat1.txt17.Text)
         y02 = Val(mokhtasat1.txt18.Text)
         m2 = 0
-        If m1_Renamed = m2 Then GoTo 3000
-        X = (y01 - y02 - (m1_Renamed * x01) + (m2 * x02)) / (m2 - m1_Renamed)
-        Y = y01 - (m1_Renamed * x01) + (m1_Renamed * X)
+        If m1 = m2 Then GoTo 3000
+        X = (y01 - y02 - (m1 * x01) + (m2 * x02)) / (m2 - m1)
+        Y = y01 - (m1 * x01) + (m1 * X)
         If (X > Val(mokhtasat1.txt15.Text)) And (X < Val(mokhtasat1.txt17.Text)) Then   'agar piolte bordohm bashad ------------------    ?
             If X <= x03 And X >= x01 Then   'agar piolte ghabl az tons bashad ------------------    ?
                 mokhtasat1.txt53.Text = X
@@ -170,9 +170,9 @@ Partial Module halat
         y02 = Val(mokhtasat1.txt18.Text)
         m2 = Math.Tan(Val(mokhtasat1.txt38.Text))
 
-        If m1_Renamed = m2 Then GoTo 4000
-        X = (y01 - y02 - (m1_Renamed * x01) + (m2 * x02)) / (m2 - m1_Renamed)
-        Y = y01 - (m1_Renamed * x01) + (m1_Renamed * X)
+        If m1 = m2 Then GoTo 4000
+        X = (y01 - y02 - (m1 * x01) + (m2 * x02)) / (m2 - m1)
+        Y = y01 - (m1 * x01) + (m1 * X)
 
         If X > Val(mokhtasat1.txt17.Text) Then
             If X <= x03 And X >= x01 Then   'agar piolte ghabl az tons bashad ------------------    ?

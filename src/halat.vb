@@ -21,7 +21,7 @@ Partial Module halat
 	Private xtagh As Object
 	Private ytagh As Single
 	Private x02, y02 As Object
-	Private m1_Renamed, X, Y As Object
+	Private m1, X, Y As Object
 	Private y01, x01 As Object
 	Private m2 As Object
 	Private x03 As Object

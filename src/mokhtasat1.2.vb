@@ -210,21 +210,21 @@ L0:
     ''' </summary>
     Private Sub ccmmd5()
         y01 = Val(txt22.Text)
-        m1_Renamed = Tan(Val(txt29.Text))
+        m1 = Tan(Val(txt29.Text))
         x01 = Val(txt21.Text)
         y02 = Val(txt6.Text)
         m2 = Tan(Val(txt35.Text))
         x02 = Val(txt5.Text)
         ' Only exact equality counts as parallel. Nearly parallel lines give very large
         ' coordinates.
-        If m1_Renamed = m2 Then
+        If m1 = m2 Then
             txt41a.Text = "x"
             txt42a.Text = "y"
         Else
             ' This solves y01 + m1(x - x01) = y02 + m2(x - x02). For example, ground y = 10 with
             ' m1 = 0, and the slope through (-5, 12) with m2 = 1, meet at (-7, 10).
-            x = (y01 - y02 - (m1_Renamed * x01) + (m2 * x02)) / (m2 - m1_Renamed)
-            y = y01 - (m1_Renamed * x01) + (m1_Renamed * x)
+            x = (y01 - y02 - (m1 * x01) + (m2 * x02)) / (m2 - m1)
+            y = y01 - (m1 * x01) + (m1 * x)
             txt41a.Text = x
             txt42a.Text = y
         End If

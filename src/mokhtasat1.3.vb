@@ -14,7 +14,7 @@ Partial Friend Class mokhtasat1
 		' All six inputs are reloaded on each call, so no routine depends on values left by an
 		' earlier one.
 		y01 = Val(txt22.Text)
-		m1_Renamed = Math.Tan(Val(txt29.Text))
+		m1 = Math.Tan(Val(txt29.Text))
 		x01 = Val(txt21.Text)
 		
 		y02 = Val(txt10.Text)
@@ -23,14 +23,14 @@ Partial Friend Class mokhtasat1
 		
 		' Only exactly equal slopes take this branch. Nearly parallel lines divide by a tiny
 		' difference and give very large coordinates.
-		If m1_Renamed = m2 Then
+		If m1 = m2 Then
 			' The "x" and "y" markers read back as 0 through Val, so jagozar1 and the region
 			' checks treat them like an empty result.
 			txt43a.Text = "x"
 			txt44a.Text = "y"
 		Else
-			x = (y01 - y02 - (m1_Renamed * x01) + (m2 * x02)) / (m2 - m1_Renamed)
-			y = ((y01) - (m1_Renamed * x01) + (m1_Renamed * x))
+			x = (y01 - y02 - (m1 * x01) + (m2 * x02)) / (m2 - m1)
+			y = ((y01) - (m1 * x01) + (m1 * x))
 			
 			' The Double is turned into text using the current culture, and Val reads only "." as
 			' the decimal point; hajm's c2 runs this under the invariant culture, which writes ".".
@@ -42,19 +42,19 @@ Partial Friend Class mokhtasat1
 	Private Sub ccmmd7()
 		
 		y01 = Val(txt22.Text)
-		m1_Renamed = Math.Tan(Val(txt29.Text))
+		m1 = Math.Tan(Val(txt29.Text))
 		x01 = Val(txt21.Text)
 		
 		y02 = Val(txt4.Text)
 		m2 = Math.Tan(Val(txt39.Text))
 		x02 = Val(txt3.Text)
 		
-		If m1_Renamed = m2 Then
+		If m1 = m2 Then
 			txt47a.Text = "x"
 			txt48a.Text = "y"
 		Else
-			x = (y01 - y02 - (m1_Renamed * x01) + (m2 * x02)) / (m2 - m1_Renamed)
-			y = ((y01) - (m1_Renamed * x01) + (m1_Renamed * x))
+			x = (y01 - y02 - (m1 * x01) + (m2 * x02)) / (m2 - m1)
+			y = ((y01) - (m1 * x01) + (m1 * x))
 			
 			txt47a.Text = x
 			txt48a.Text = y
@@ -64,7 +64,7 @@ Partial Friend Class mokhtasat1
 	Private Sub ccmmd8()
 		
 		y01 = Val(txt22.Text)
-		m1_Renamed = Math.Tan(Val(txt29.Text))
+		m1 = Math.Tan(Val(txt29.Text))
 		x01 = Val(txt21.Text)
 		
 		y02 = Val(txt8.Text)
@@ -73,12 +73,12 @@ Partial Friend Class mokhtasat1
 		m2 = 0
 		x02 = Val(txt7.Text)
 		
-		If m1_Renamed = m2 Then
+		If m1 = m2 Then
 			txt45a.Text = "x"
 			txt46a.Text = "y"
 		Else
-			x = (y01 - y02 - (m1_Renamed * x01) + (m2 * x02)) / (m2 - m1_Renamed)
-			y = ((y01) - (m1_Renamed * x01) + (m1_Renamed * x))
+			x = (y01 - y02 - (m1 * x01) + (m2 * x02)) / (m2 - m1)
+			y = ((y01) - (m1 * x01) + (m1 * x))
 			
 			txt45a.Text = x
 			txt46a.Text = y
@@ -88,19 +88,19 @@ Partial Friend Class mokhtasat1
 	Private Sub ccmmd9()
 		
 		y01 = Val(txt26.Text)
-		m1_Renamed = Math.Tan(Val(txt31.Text))
+		m1 = Math.Tan(Val(txt31.Text))
 		x01 = Val(txt25.Text)
 		
 		y02 = Val(txt12.Text)
 		m2 = Math.Tan(Val(txt40.Text))
 		x02 = Val(txt11.Text)
 		
-		If m1_Renamed = m2 Then
+		If m1 = m2 Then
 			txt49a.Text = "x"
 			txt50a.Text = "y"
 		Else
-			x = (y01 - y02 - (m1_Renamed * x01) + (m2 * x02)) / (m2 - m1_Renamed)
-			y = ((y01) - (m1_Renamed * x01) + (m1_Renamed * x))
+			x = (y01 - y02 - (m1 * x01) + (m2 * x02)) / (m2 - m1)
+			y = ((y01) - (m1 * x01) + (m1 * x))
 			
 			txt49a.Text = x
 			txt50a.Text = y
@@ -110,19 +110,19 @@ Partial Friend Class mokhtasat1
 	Private Sub ccmmd10()
 		
 		y01 = Val(txt26.Text)
-		m1_Renamed = Math.Tan(Val(txt31.Text))
+		m1 = Math.Tan(Val(txt31.Text))
 		x01 = Val(txt25.Text)
 		
 		y02 = Val(txt14.Text)
 		m2 = Math.Tan(Val(txt36.Text))
 		x02 = Val(txt13.Text)
 		
-		If m1_Renamed = m2 Then
+		If m1 = m2 Then
 			txt51a.Text = "x"
 			txt52a.Text = "y"
 		Else
-			x = (y01 - y02 - (m1_Renamed * x01) + (m2 * x02)) / (m2 - m1_Renamed)
-			y = ((y01) - (m1_Renamed * x01) + (m1_Renamed * x))
+			x = (y01 - y02 - (m1 * x01) + (m2 * x02)) / (m2 - m1)
+			y = ((y01) - (m1 * x01) + (m1 * x))
 			
 			txt51a.Text = x
 			txt52a.Text = y
@@ -132,19 +132,19 @@ Partial Friend Class mokhtasat1
 	Private Sub ccmmd11()
 		
 		y01 = Val(txt26.Text)
-		m1_Renamed = Math.Tan(Val(txt31.Text))
+		m1 = Math.Tan(Val(txt31.Text))
 		x01 = Val(txt25.Text)
 		
 		y02 = Val(txt18.Text)
 		m2 = Math.Tan(Val(txt38.Text))
 		x02 = Val(txt17.Text)
 		
-		If m1_Renamed = m2 Then
+		If m1 = m2 Then
 			txt55a.Text = "x"
 			txt56a.Text = "y"
 		Else
-			x = (y01 - y02 - (m1_Renamed * x01) + (m2 * x02)) / (m2 - m1_Renamed)
-			y = ((y01) - (m1_Renamed * x01) + (m1_Renamed * x))
+			x = (y01 - y02 - (m1 * x01) + (m2 * x02)) / (m2 - m1)
+			y = ((y01) - (m1 * x01) + (m1 * x))
 			
 			txt55a.Text = x
 			txt56a.Text = y
@@ -154,7 +154,7 @@ Partial Friend Class mokhtasat1
 	Private Sub ccmmd12()
 		
 		y01 = Val(txt26.Text)
-		m1_Renamed = Math.Tan(Val(txt31.Text))
+		m1 = Math.Tan(Val(txt31.Text))
 		x01 = Val(txt25.Text)
 		
 		y02 = Val(txt16.Text)
@@ -162,12 +162,12 @@ Partial Friend Class mokhtasat1
 		m2 = 0
 		x02 = Val(txt15.Text)
 		
-		If m1_Renamed = m2 Then
+		If m1 = m2 Then
 			txt53a.Text = "x"
 			txt54a.Text = "y"
 		Else
-			x = (y01 - y02 - (m1_Renamed * x01) + (m2 * x02)) / (m2 - m1_Renamed)
-			y = ((y01) - (m1_Renamed * x01) + (m1_Renamed * x))
+			x = (y01 - y02 - (m1 * x01) + (m2 * x02)) / (m2 - m1)
+			y = ((y01) - (m1 * x01) + (m1 * x))
 			
 			txt53a.Text = x
 			txt54a.Text = y

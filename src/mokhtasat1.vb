@@ -99,7 +99,7 @@ Partial Friend Class mokhtasat1
     ''' <summary>
     ''' In a Dim list, the As clause applies to every name before it, so all of these are Object.
     ''' </summary>
-    Dim x02, y02, m1_Renamed, x, y, y01, x01, m2, x03 As Object
+    Dim x02, y02, m1, x, y, y01, x01, m2, x03 As Object
     ''' <summary>
     ''' Single, unlike x03 and the other Object fields on the line before, so values kept here lose
     ''' precision beyond about seven digits.
