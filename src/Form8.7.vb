@@ -8,9 +8,9 @@ Partial Friend Class Form8
         ' cm0_Click runs first, and Ls, DR, t1, T, a and tou are read from the form fields after
         ' it returns.
         Call cm0_Click(cm0, New System.EventArgs())
-        ' From here on, any error jumps to err_Renamed, which shows the error and leaves. List entries and
+        ' From here on, any error jumps to er, which shows the error and leaves. List entries and
         ' drawing entities already added stay in place.
-        On Error GoTo err_Renamed
+        On Error GoTo er
         List1.Items.Add("Name=  " & Text1.Text)
         List1.Items.Add("R=Rmin=  " & txt1.Text)
         List1.Items.Add("Delta=  " & txt2.Text)
@@ -120,13 +120,13 @@ Partial Friend Class Form8
         Call CadApi.CadAddArcCSE(My.Forms.draw2.hDwg, x0 - T, y0, 0.0#, x4 - T, y44, z, s, -1)
         Call CadApi2.CadUpdate(My.Forms.draw2.hDwg)
         Exit Sub
-err_Renamed:
+er:
         MsgBox(Err.Description)
 
     End Sub
     Private Sub cm5_Click(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles cm5.Click
         Call cm0_Click(cm0, New System.EventArgs())
-        On Error GoTo err_Renamed
+        On Error GoTo er
         List1.Items.Add("Name=  " & Text1.Text)
         List1.Items.Add("R=Rmin=  " & txt1.Text)
         List1.Items.Add("Delta=  " & txt2.Text)
@@ -239,7 +239,7 @@ err_Renamed:
         Call CadApi.CadAddArcCSE(My.Forms.draw2.hDwg, x0 - T, y0, 0.0#, x5 - T, y55, z, s, -1)
         Call CadApi2.CadUpdate(My.Forms.draw2.hDwg)
         Exit Sub
-err_Renamed:
+er:
         MsgBox(Err.Description)
 
     End Sub
@@ -247,7 +247,7 @@ err_Renamed:
 
     Private Sub cm6_Click(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles cm6.Click
         Call cm0_Click(cm0, New System.EventArgs())
-        On Error GoTo err_Renamed
+        On Error GoTo er
         List1.Items.Add("Name=  " & Text1.Text)
         List1.Items.Add("R=Rmin=  " & txt1.Text)
         List1.Items.Add("Delta=  " & txt2.Text)
@@ -373,7 +373,7 @@ err_Renamed:
         Call CadApi.CadAddArcCSE(My.Forms.draw2.hDwg, x0 - T, y0, 0.0#, x6 - T, y66, z, s, -1)
         Call CadApi2.CadUpdate(My.Forms.draw2.hDwg)
         Exit Sub
-err_Renamed:
+er:
         MsgBox(Err.Description)
 
     End Sub

@@ -52,17 +52,17 @@ Module Moduleevent
     Public Sub EventLoadSave( _
    ByVal hDwg As Integer, _
    ByVal Mode As Integer, _
-   ByVal Step_Renamed As Integer, _
+   ByVal [Step] As Integer, _
    ByVal Percent As Integer _
    )
 
         If Mode = 0 Then
-            If Step_Renamed = 0 Then
-            ElseIf Step_Renamed = 1 Then
+            If [Step] = 0 Then
+            ElseIf [Step] = 1 Then
             End If
         Else
-            If Step_Renamed = 0 Then
-            ElseIf Step_Renamed = 1 Then
+            If [Step] = 0 Then
+            ElseIf [Step] = 1 Then
             End If
         End If
     End Sub
@@ -72,13 +72,13 @@ Module Moduleevent
     ''' </summary>
     Public Sub EventRegen( _
    ByVal hDwg As Integer, _
-   ByVal Step_Renamed As Integer, _
+   ByVal [Step] As Integer, _
    ByVal Percent As Integer, _
    ByVal NumEnts As Integer _
    )
 
-        If Step_Renamed = 0 Then
-        ElseIf Step_Renamed = 1 Then
+        If [Step] = 0 Then
+        ElseIf [Step] = 1 Then
         Else
         End If
     End Sub
