@@ -23,10 +23,9 @@ Partial Friend Class Form8
         List1.Items.Add("A=  " & CStr(a))
         List1.Items.Add("tou =  " & CStr(tou))
         '---------------------- محاسبه مختصات- x1,y1--------------------------
-        N = Val(Text2.Text)
-        ' N comes from Text2, but exactly 11 points are computed, so the step is Ls / 11
-        ' whatever Text2 holds.
-        dx = Ls / 11
+        ' Exactly 11 points are computed, so the step is Ls / 11 whatever Text2 holds.
+        N = 11
+        dx = Ls / N
         x1 = dx
         ' y comes from the unrounded x on the cubic y = x^3/(6A^2). For example, A=100 and x=60
         ' give 216000/60000 = 3.6.
@@ -216,9 +215,9 @@ L0:
         List1.Items.Add("A=  " & CStr(a))
         List1.Items.Add("tou =  " & CStr(tou))
         '---------------------- محاسبه مختصات- x1,y1--------------------------
-        N = Val(Text2.Text)
         ' Exactly 12 points are computed, so the step is Ls / 12 whatever Text2 holds.
-        dx = Ls / 12
+        N = 12
+        dx = Ls / N
         x1 = dx
         y1 = (x1 ^ 3) / (6 * a ^ 2)
         ' The rounded x1 is the step from x3 on, so the error builds up. With Ls=50 and N=12,

@@ -25,11 +25,11 @@ Partial Friend Class Form8
         List1.Items.Add("T=  " & CStr(T))
         List1.Items.Add("A=  " & CStr(a))
         List1.Items.Add("tou =  " & CStr(tou))
-        ' Val gives 0 for text that is not a number. Only fourteen points are ever produced, so
-        ' the step is Ls/14 and x14 reaches Ls whatever N is.
-        N = Val(Text2.Text)
+        ' Only fourteen points are ever produced, so the step is Ls/14 and x14 reaches Ls
+        ' whatever Text2 holds.
+        N = 14
 
-        dx = Ls / 14
+        dx = Ls / N
         x1 = dx
         ' Cubic spiral offset y = x³/(6A²). For example, x=5 and A=50 give 125/15000 ≈ 0.008.
         y1 = (x1 ^ 3) / (6 * a ^ 2)
