@@ -11,7 +11,7 @@ Partial Friend Class Form4
         ' it disabled.
         Command11.Enabled = False
         Dim temp As String
-        Dim ch, d1r As Single
+        Dim t1Trial As Single
         Dim myListBox As ListBox
 
         ' The second tangent may equal the first but must not be shorter.
@@ -29,8 +29,7 @@ Partial Friend Class Form4
 
             t1 = Val(txt33.Text)
             t2 = Val(txt34.Text)
-            ch = Val(txt31.Text)
-            R1 = ch
+            R1 = Val(txt31.Text)
             N = 0
             del1r = 0
             ' del1 is searched in 0.01 rad steps (about 0.57 degrees), so its resolution is that
@@ -45,11 +44,11 @@ Partial Friend Class Form4
                 ' Trial tangent for the current del1r. The bracketed quotient is R2 from the t2
                 ' relation, the same expression as the R2 line after the loop, so both must change
                 ' together.
-                d1r = (R1 * (1 - Math.Cos(delr)) + ((t2 * Math.Sin(delr) - R1 * (1 - Math.Cos(del1r))) / (1 - Math.Cos(delr) + (Math.Cos(del1r) - 1)) - R1) * (1 - Math.Cos(delr - del1r))) / Math.Sin(delr)
+                t1Trial = (R1 * (1 - Math.Cos(delr)) + ((t2 * Math.Sin(delr) - R1 * (1 - Math.Cos(del1r))) / (1 - Math.Cos(delr) + (Math.Cos(del1r) - 1)) - R1) * (1 - Math.Cos(delr - del1r))) / Math.Sin(delr)
 
                 ' A trial is accepted within 1 length unit of t1. The listing shows this trial
                 ' value as T1, not the entered t1.
-                If Val(d1r) >= Val(t1) - 1 And Val(d1r) <= Val(t1) + 1 Then Exit Do
+                If Val(t1Trial) >= Val(t1) - 1 And Val(t1Trial) <= Val(t1) + 1 Then Exit Do
                 ' 500 steps cover 5 rad of del1r, so the delr test ends the search first unless
                 ' delta exceeds about 286 degrees.
                 If N >= 500 Then Exit Do
@@ -70,11 +69,11 @@ Partial Friend Class Form4
                 Exit Sub
             End If
 
-            t1 = Math.Round(d1r, 3)
+            t1 = Math.Round(t1Trial, 3)
             t2 = Math.Round(t2, 3)
             del1 = Math.Round(del1, 3)
             del2 = Math.Round(del2, 3)
-            d1r = Math.Round(d1r, 3)
+            t1Trial = Math.Round(t1Trial, 3)
 
             myListBox = List2
 
@@ -87,7 +86,7 @@ Partial Friend Class Form4
             myListBox.Items.Add("Delta(degree)= " & del)
             myListBox.Items.Add("Delta1(degree)= " & del1)
             myListBox.Items.Add("Delta2(degree)= " & del2)
-            myListBox.Items.Add("T1= " & d1r)
+            myListBox.Items.Add("T1= " & t1Trial)
             myListBox.Items.Add("T2= " & t2)
 
             myListBox = Nothing
