@@ -73,9 +73,9 @@ Public Class CompoundCurveTests
 
     ''' <summary>
     ''' The new drawing: tangents from the PI (0, 0) to tp1 and tp2, two radii per arc, and the arcs
-    ''' with these radii, the first ending at tp1 and, when the search left no gap, the last starting at tp2.
+    ''' with these radii, the first ending at tp1 and the last starting at tp2.
     ''' </summary>
-    Private Shared Sub CheckDrawing(ByVal tp1() As Double, ByVal tp2() As Double, ByVal closes As Boolean, ByVal ParamArray radii() As Double)
+    Private Shared Sub CheckDrawing(ByVal tp1() As Double, ByVal tp2() As Double, ByVal ParamArray radii() As Double)
         Dim es = Drawn()
         Dim arcs = es.Where(Function(e) e.Kind = "ARC").ToList()
         Assert.Equal({3 * radii.Length + 2, radii.Length}, {es.Count, arcs.Count})
@@ -85,7 +85,7 @@ Public Class CompoundCurveTests
             Near(radii(k), arcs(k).Radius, 0.01)
         Next
         At(tp1, EndOf(arcs(0), 1))
-        If closes Then At(tp2, EndOf(arcs.Last, 0))
+        At(tp2, EndOf(arcs.Last, 0))
     End Sub
 
     ''' <summary>Picking the saved curve enables Draw, which recomputes and adds the curve again.</summary>
@@ -137,7 +137,7 @@ Public Class CompoundCurveTests
         Near(t(0), Item(f.List1, "T1="))
         Near(t(1), Item(f.List1, "T2="))
         Dim tp2 = {t(1) * Cos(40 * Rad), -t(1) * Sin(40 * Rad)}
-        CheckDrawing({-t(0) * Cos(20 * Rad), -t(0) * Sin(20 * Rad)}, tp2, True, 100, 200)
+        CheckDrawing({-t(0) * Cos(20 * Rad), -t(0) * Sin(20 * Rad)}, tp2, 100, 200)
         f.Command10.PerformClick()
         Near(40, Result("Delta2"))
         Near(t(0), Result("T1"))
@@ -159,7 +159,7 @@ Public Class CompoundCurveTests
         Near(t1, Item(f.List2, "T1="), 0.01)
         ' The drawing takes the listed T1 and the typed T2, so the arcs meet both tangent points.
         Dim tp2 = {108.5 * Cos(d - d1), -108.5 * Sin(d - d1)}
-        CheckDrawing({-t1 * Cos(d1), -t1 * Sin(d1)}, tp2, True, 100, r2)
+        CheckDrawing({-t1 * Cos(d1), -t1 * Sin(d1)}, tp2, 100, r2)
         f.Command11.PerformClick()
         Near(60 - d1 / Rad, Result("Delta2"))
         Near(108.5, Result("T2"))
@@ -176,7 +176,7 @@ Public Class CompoundCurveTests
         Near(t(0), Item(f.List3, "T1="))
         Near(t(1), Item(f.List3, "T2="))
         Dim tp2 = {t(1) * Cos(40 * Rad), -t(1) * Sin(40 * Rad)}
-        CheckDrawing({-t(0) * Cos(20 * Rad), -t(0) * Sin(20 * Rad)}, tp2, True, 100, 200)
+        CheckDrawing({-t(0) * Cos(20 * Rad), -t(0) * Sin(20 * Rad)}, tp2, 100, 200)
         f.Command12.PerformClick()
         Near(40, Result("Delta2"))
         Near(t(0), Result("T1"))
@@ -192,9 +192,9 @@ Public Class CompoundCurveTests
     ''' <summary>
     ''' Checks the radii, angles and tangents listed for a three-centred curve with R2 = 100 and
     ''' Delta = 60, and its drawing: the first tangent on the x axis, the second turned by Delta, of
-    ''' the listed lengths or the typed ones.
+    ''' the listed lengths.
     ''' </summary>
-    Private Shared Sub Check3(ByVal list As ListBox, ByVal r1 As Double, ByVal r3 As Double, ByVal d1 As Double, ByVal d3 As Double, Optional ByVal angleTolerance As Double = 0.002, Optional ByVal typed() As Double = Nothing)
+    Private Shared Sub Check3(ByVal list As ListBox, ByVal r1 As Double, ByVal r3 As Double, ByVal d1 As Double, ByVal d3 As Double, Optional ByVal angleTolerance As Double = 0.002)
         Dim d As Double = 60 * Rad, d2 As Double = d - d1 - d3
         Near(r1, Item(list, "R1="), 0.01)
         Near(r3, Item(list, "R3="), 0.01)
@@ -203,8 +203,8 @@ Public Class CompoundCurveTests
         Near(d3 / Rad, Item(list, "Delta3(degree)="), angleTolerance)
         Near((r3 - r1 * Cos(d) - (r3 - 100) * Cos(d3) - (100 - r1) * Cos(d2 + d3)) / Sin(d), Item(list, "T1="), 0.01)
         Near((r1 - r3 * Cos(d) + (100 - r1) * Cos(d1) + (r3 - 100) * Cos(d1 + d2)) / Sin(d), Item(list, "T2="), 0.01)
-        Dim t = If(typed, {Item(list, "T1="), Item(list, "T2=")})
-        CheckDrawing({-t(0), 0}, {t(1) * Cos(d), -t(1) * Sin(d)}, typed Is Nothing, r1, 100, r3)
+        Dim t = {Item(list, "T1="), Item(list, "T2=")}
+        CheckDrawing({-t(0), 0}, {t(1) * Cos(d), -t(1) * Sin(d)}, r1, 100, r3)
     End Sub
 
     Public Shared Sub Form5Tab1()
