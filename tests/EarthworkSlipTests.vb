@@ -1,5 +1,5 @@
 ''' <summary>
-''' Slips on the station, section and volume jobs (issue 9). Each body runs in a child process,
+''' Slips on the station, section and volume jobs. Each body runs in a child process,
 ''' because the forms show main, on a small project in one temp folder, emptied each time.
 ''' </summary>
 Public Class EarthworkSlipTests

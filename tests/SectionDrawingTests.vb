@@ -1,5 +1,5 @@
 ''' <summary>
-''' Cross sections and their drawings (issue 13), on a project of five stations made as a new user
+''' Cross sections and their drawings, on a project of five stations made as a new user
 ''' makes it. Each body runs in a child process, because the forms show main.
 ''' </summary>
 Public Class SectionDrawingTests
