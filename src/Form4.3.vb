@@ -119,7 +119,7 @@ Partial Friend Class Form4
 		On Error GoTo L1
 		' Val gives 0 for blank or non-numeric text, so such fields are rejected along with
 		' negative values.
-		If CDbl(Val(txt31.Text)) <= 0 Or CDbl(Val(txt32.Text)) <= 0 Or CDbl(Val(txt33.Text)) <= 0 Or CDbl(Val(txt34.Text)) <= 0 Then GoTo L1
+		If Val(txt31.Text) <= 0 Or Val(txt32.Text) <= 0 Or Val(txt33.Text) <= 0 Or Val(txt34.Text) <= 0 Then GoTo L1
 		Dim t2 As Single
 		Dim t3 As Single
 		Dim t4 As Single
@@ -252,7 +252,7 @@ L1:
 		' Otherwise nothing is computed or shown.
 		If CDec(Val(txt23.Text)) + CDec(Val(txt24.Text)) <> CDec(Val(txt22.Text)) Then Exit Sub
 		''اگرانحراف زاویه ای درنظرمنفی بود آنگاه  
-		If CDbl(Val(txt21.Text)) <= 0 Or CDbl(Val(txt22.Text)) <= 0 Or CDbl(Val(txt23.Text)) < 0 Or CDbl(Val(txt24.Text)) < 0 Then GoTo L1
+		If Val(txt21.Text) <= 0 Or Val(txt22.Text) <= 0 Or Val(txt23.Text) < 0 Or Val(txt24.Text) < 0 Then GoTo L1
 		On Error GoTo L1
 ''''''        تعریف متغیر های   فازر        '''''''''''''''
 		'    تعریف رادیوس  فازر

@@ -74,7 +74,7 @@ Friend Class hajm3
 		With msf1
 			.Row = i - 1
 			.Col = 4
-			If msf1.Text = "" Then .Text = CStr(Math.Round(CDbl(Val(hajm2.txt7.Text)), 3))
+			If msf1.Text = "" Then .Text = CStr(Math.Round(Val(hajm2.txt7.Text), 3))
 			.Row = i - 1
 			.Col = 5
 			If msf1.Text = "" Then .Text = CStr(Math.Round(CDbl(hajm2.txtc.Text), 3))

@@ -262,12 +262,12 @@ ReadFailed:
             ' Numbers pass through Val, so text that is not numeric saves as 0 and a partly
             ' numeric entry keeps its leading number, e.g. "12+500" becomes 12.
             WriteLine(k, _
-            CDbl(Val(DG1.Rows(i).Cells(0).Value)), _
+            Val(DG1.Rows(i).Cells(0).Value), _
             Val(CDbl(Val(DG1.Rows(i).Cells(1).Value))), _
             CStr(DG1.Rows(i).Cells(2).Value), _
-            CDbl(Val(DG1.Rows(i).Cells(4).Value)), _
-            CDbl(Val(DG1.Rows(i).Cells(5).Value)), _
-            CDbl(Val(DG1.Rows(i).Cells(6).Value)), _
+            Val(DG1.Rows(i).Cells(4).Value), _
+            Val(DG1.Rows(i).Cells(5).Value), _
+            Val(DG1.Rows(i).Cells(6).Value), _
             CStr(DG1.Rows(i).Cells(7).Value) _
             )
         Next i
