@@ -65,7 +65,7 @@ Public Class projectelev
     ''' Writes the project level at each station's chainage into field 4 of _vol1.dat, from the
     ''' points of _Proje.dat: on the grade line between two points (continued past the first and
     ''' the last) and, within L/2 of an interior point, on the parabola of Vertical_Curve_drawing
-    ''' (Mvolume.6.vb). It reads the files itself, so it works without the form loaded
+    ''' (Mvolume.VerticalCurveDrawing.vb). It reads the files itself, so it works without the form loaded
     ''' (station.button_cc22). With fewer than two points _vol1.dat stays as it is.
     ''' </summary>
     Public Sub ErtEfaeProjE()
