@@ -327,7 +327,6 @@ Public Class elevimport
         objRead.Close()
         Exit Sub
 ImportError:
-        coding.i = 0
         MsgBox(Err.Description)
         If objRead IsNot Nothing Then objRead.Close()
     End Sub
