@@ -147,9 +147,10 @@ Public Class sectionkomaki
                 Input(i, B(tt))
             Next
             ' Row T1 is taken as the same record as the T1-th record of the second file, so both
-            ' files must list sections in the same order. Only the three grid values are replaced;
-            ' the other fields and the 200 figures are copied unchanged.
-            WriteLine(3, x1, x2, CStr(DG2.Rows(T1).Cells(4).Value), CStr(DG2.Rows(T1).Cells(5).Value), CStr(DG2.Rows(T1).Cells(6).Value), x6)
+            ' files must list sections in the same order. Only the three grid values are replaced,
+            ' and only where the row holds them: a section never selected keeps its stored ones.
+            ' The other fields and the 200 figures are copied unchanged.
+            WriteLine(3, x1, x2, CStr(If(DG2.Rows(T1).Cells(4).Value, x3)), CStr(If(DG2.Rows(T1).Cells(5).Value, x4)), CStr(If(DG2.Rows(T1).Cells(6).Value, x5)), x6)
             T1 = T1 + 1
             For j = 1 To 200
                 WriteLine(3, B(j))

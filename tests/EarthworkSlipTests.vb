@@ -256,4 +256,22 @@ Public Class EarthworkSlipTests
         Ui.Forms.totalvolume.Show()
         Assert.Equal({"23.73", "154.9"}, {g.Rows(3).Cells(7).Value, g.Rows(3).Cells(8).Value})
     End Sub
+
+    ' 11. Saving in sectionkomaki after selecting one station keeps the fill, cut and kind stored
+    ' for a station that was never selected.
+    <Fact>
+    Public Sub VolumeSaveKeepsUnselectedStations()
+        Child.Run("EarthworkSlipTests.VolumeSaveUnselected")
+    End Sub
+
+    Public Shared Sub VolumeSaveUnselected()
+        Dim s2 = Vol2("S2", "T", Flat).Replace(""""","""","""",0,", """7"",""8"",""B"",0,")
+        Dim p = NewProject("_vol1.dat", TwoStations, "_vol2.dat", Vol2("S1", "T", Flat) & s2)
+        Dim k = Ui.Forms.sectionkomaki
+        k.Show()
+        k.comboname.SelectedIndex = 0
+        k.Button2.PerformClick()
+        Dim v = Ui.Fields(p & "_vol2.dat")
+        Assert.Equal({"S2", "7", "8", "B"}, {v(206), v(208), v(209), v(210)})
+    End Sub
 End Class
