@@ -55,6 +55,7 @@ Module FarsiDateTimeMdu
         NumbersNames(18) = "هیجده"
         NumbersNames(19) = "نوزده"
         NumbersNames(20) = "بیست"
+        NumberOfDaha(2) = "بیست"
         NumberOfDaha(3) = "سى"
         NumberOfDaha(4) = "چهل"
         NumberOfDaha(5) = "پنجاه"
@@ -86,7 +87,7 @@ Module FarsiDateTimeMdu
             "07", "08", "09", "10", "11", "12", "13", _
             "14", "15", "16", "17", "18", "19", "20"
                 ' Shamsi years spell endings 01 to 20 as one word. Other endings take a tens word
-                ' from NumberOfDaha, which is filled only for 3 to 9, plus a unit word when the
+                ' from NumberOfDaha, which is filled only for 2 to 9, plus a unit word when the
                 ' last digit is not 0.
                 If YearAppearance = DateAppearance.Shamsi Then
                     SpellYear = SpellYear & " و " & _
@@ -228,10 +229,10 @@ Module FarsiDateTimeMdu
         If Hour(TimeOfDay) < 10 Then
             FarsiHour = "0" & ConvertToStr(Hour(TimeOfDay))
             FarsiDayTime = "صبح"
-        ElseIf Hour(TimeOfDay) > 10 And Hour(TimeOfDay) < 12 Then
+        ElseIf Hour(TimeOfDay) >= 10 And Hour(TimeOfDay) < 12 Then
             FarsiHour = ConvertToStr(Hour(TimeOfDay))
             FarsiDayTime = "صبح"
-        ElseIf Hour(TimeOfDay) > 12 Then
+        ElseIf Hour(TimeOfDay) >= 12 Then
             ' Afternoon hours move to a 12-hour clock: 15 becomes 3, is padded to "03", and gets
             ' the عصر marker.
             NewHour = CByte(Hour(TimeOfDay) - 12)
@@ -258,9 +259,9 @@ Module FarsiDateTimeMdu
         Dim FarsDay As String
         FarsDay = GetFarsiDay()
         If TimeAppearance = ReturnAppearance.Alphabetical Then
-            ' The word form carries only minutes and seconds, each padded to two digits. The
-            ' numeric form is the system TimeString.
-            FarsiTime = ":" & FarsiMinute & ":" & FarsiSecond
+            ' The word form carries hour, minutes and seconds, each padded to two digits, then the
+            ' day-part word. The numeric form is the system TimeString.
+            FarsiTime = FarsiHour & ":" & FarsiMinute & ":" & FarsiSecond & " " & FarsiDayTime
         Else
             FarsiTime = TimeString
         End If

@@ -92,4 +92,16 @@ Public Class MainStartTests
             d = d.AddDays(1)
         Loop
     End Sub
+
+    ''' <summary>
+    ''' The word forms: a year ending in 21 to 29 keeps its twenty, and the time keeps its hour and
+    ''' day-part word.
+    ''' </summary>
+    <Fact>
+    Public Sub WordFormsSpellYearAndTime()
+        Dim m = FendeBex.FarsiDateTimeMdu.DateAppearance.Milady
+        Dim words = FendeBex.FarsiDateTimeMdu.ReturnAppearance.Alphabetical
+        Assert.EndsWith("دو هزار و بیست و پنج", FendeBex.FarsiDateTimeMdu.FarsiDate(m, words, #5/1/2025#))
+        Assert.Matches("^\d\d:\d\d:\d\d (صبح|عصر)$", FendeBex.FarsiDateTimeMdu.FarsiTime(words))
+    End Sub
 End Class
