@@ -2058,11 +2058,11 @@ Module Module1
         Form1.t12h.Text = Long8(L6_16, L6_1)
         Form1.t13h.Text = Long8(L6_16, L6_3)
 
-        ' These three stay Object and hold the Double that Val returns. Mform5 holds t7's value at
-        ' Single precision. Their only use is the equality test below, which decides between
-        ' copying into the t9 fields and calling fun3.
+        ' These three stay Object and hold the Double that Val returns. Mform5 holds t7's value as
+        ' a Double too, so a fractional grid value such as 0.1 matches t4. Their only use is the
+        ' equality test below, which decides between copying into the t9 fields and calling fun3.
         Dim XB8, XC8, Y8 As Object
-        Dim Mform5 As Single
+        Dim Mform5 As Double
         ' t17, t18, t4 and t7 are compared only with each other. They never act as table indices,
         ' so values outside the table ranges are accepted here without error.
         XB8 = Val(Form1.t17.Text)
