@@ -257,7 +257,7 @@ Public Class EarthworkSlipTests
         Assert.Equal({"23.73", "154.9"}, {g.Rows(3).Cells(7).Value, g.Rows(3).Cells(8).Value})
     End Sub
 
-    ' 11. Saving in sectionkomaki after selecting one station keeps the fill, cut and kind stored
+    ' Saving in sectionkomaki after selecting one station keeps the fill, cut and kind stored
     ' for a station that was never selected.
     <Fact>
     Public Sub VolumeSaveKeepsUnselectedStations()
