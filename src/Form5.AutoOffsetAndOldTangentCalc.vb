@@ -144,6 +144,7 @@ Partial Friend Class Form5
         Else
             Ms1 = MsgBox(" لطفا مقادير خواسته شده را درست وارد کنيد", MsgBoxStyle.Critical, "خطا")
         End If
+        Exit Sub
 3:      If chdraw.Checked Then draw_curve4()
     End Sub
     Private Sub Command11_Click(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles Command11.Click

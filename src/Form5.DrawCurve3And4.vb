@@ -82,6 +82,7 @@ Partial Class Form5
     Private Sub Button5_Click(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles Button5.Click
         ' Command10's Click handlers run before any field is read below.
         Command10.PerformClick()
+        If Not Command15.Enabled Then Exit Sub
         Dim n1 As String
         Dim P1x, P1y, P2x, P2y, P3x, P3y, G1x, G1y, G2x, G2y, G3x, G3y, G4x, G4y, G5x, G5y As Single
         'شروع ترسیم

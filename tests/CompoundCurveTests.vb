@@ -272,5 +272,12 @@ Public Class CompoundCurveTests
         Near(60, Result("Delta"))
         Near(r1, Result("R1"), 0.01)
         SaveListReopenDelete(Ui.Forms.masirs.masir1.Text & "_3CCCurves4.js", f.Command2t, f.Command66t, f.Command99t, f.txt46, f.Text2, Nothing, f.txt41, f.txt42, f.txt43, f.txt44, f.txt45)
+        ' A zero radius is refused with its message, and neither Calculate nor Draw draws anything.
+        f.txt41.Text = "0"
+        Drawn().Clear()
+        f.Command10.PerformClick()
+        f.Button5.PerformClick()
+        Assert.Equal(2, Ui.Messages.Count)
+        Assert.Empty(Drawn())
     End Sub
 End Class
