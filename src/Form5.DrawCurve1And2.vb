@@ -233,6 +233,7 @@ Partial Friend Class Form5
         ' Command7's click handlers run first, so any fields they set are in place before the
         ' computation below.
         Command7.PerformClick()
+        If Not Command14.Enabled Then Exit Sub
 
         Dim x1, y1, x2, y2 As Single
         Dim ID As String

@@ -449,6 +449,7 @@ Partial Friend Class Form5
 		' Command1's click runs first, so the fields t1, t2, R1 to R3 and del to del2 below hold
 		' whatever that handler leaves in them.
 		Command1.PerformClick()
+		If Not Command12.Enabled Then Exit Sub
 		
 		
 		p12 = -t1

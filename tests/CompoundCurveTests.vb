@@ -221,6 +221,10 @@ Public Class CompoundCurveTests
         f.Command1.PerformClick()
         Assert.False(f.Command12.Enabled)
         Assert.Single(Ui.Messages)
+        ' Draw recomputes, is refused the same way and adds nothing.
+        Dim n As Integer = Drawn().Count
+        f.Button1.PerformClick()
+        Assert.Equal(n, Drawn().Count)
     End Sub
 
     Public Shared Sub Form5Tab2()
@@ -255,6 +259,12 @@ Public Class CompoundCurveTests
         f.Command7.PerformClick()
         Near(10.1, Item(f.List3, "Delta3(degree)="))
         Assert.Empty(Ui.Messages)
+        ' Draw with a zero radius is refused and adds nothing.
+        Dim n As Integer = Drawn().Count
+        f.txt31.Text = "0"
+        f.Button4.PerformClick()
+        Assert.Equal(n, Drawn().Count)
+        Assert.Single(Ui.Messages)
     End Sub
 
     Public Shared Sub Form5Tab4()
