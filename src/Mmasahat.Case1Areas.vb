@@ -893,9 +893,9 @@ Partial Module Mmasahat
         End If
 
 
-        ' When txt41h holds a count, it takes the place of hajm.txt6 for the left side. Each
-        ' branch builds the same vertex list as the txt6 branch of that count; "7" starts with
-        ' t13/t14. The test is a plain string comparison, so only the exact texts "1" through "7"
+        ' When txt41h holds a count, it takes the place of hajm.txt6 for the left side. Each branch
+        ' from "1" up builds the same vertex list as the txt6 branch of that count; "7" starts with
+        ' t13/t14. The test is a plain string comparison, so only the exact texts "0" through "7"
         ' are matched. Because the earlier group needs txt41h empty, at most one left-side branch
         ' runs per call.
         If mokhtasat1.txt41h.Text = "7" Then 'pase az mokhtasat1 hajm in halat ra dark mikonad
@@ -961,7 +961,7 @@ Partial Module Mmasahat
             SFillchap = masahat.Text1.Text
         End If
         ' When txt51h holds a count, it takes the place of hajm.txt7 for the right side. Only the
-        ' exact texts "1" through "7" are matched, and at most one right-side branch runs per
+        ' exact texts "0" through "7" are matched, and at most one right-side branch runs per
         ' call.
         If mokhtasat1.txt51h.Text = "7" Then  'pase az mokhtasat1 hajm in halat ra dark mikonad
             nrast1 = 13
@@ -1595,6 +1595,73 @@ Partial Module Mmasahat
             masahat.ty6.Text = y6
             masahat.tx7.Text = x7
             masahat.ty7.Text = y7
+            masahat.pakk2()
+            masahat.draw1_masahat()
+            SFillrast = masahat.Text1.Text
+        End If
+        ' Count "0": the crossing lies before t1, so the outline has no ground point.
+        If mokhtasat1.txt41h.Text = "0" Then
+            nchap1 = 6
+            x1 = mokhtasat1.txt1.Text
+            y1 = mokhtasat1.txt2.Text
+            x2 = mokhtasat1.txt3.Text
+            y2 = mokhtasat1.txt4.Text
+            X3 = mokhtasat1.txt5.Text
+            Y3 = mokhtasat1.txt6.Text
+            x4 = mokhtasat1.txt7.Text
+            y4 = mokhtasat1.txt8.Text
+            x5 = mokhtasat1.txt41.Text
+            y5 = mokhtasat1.txt42.Text
+            x6 = mokhtasat1.txt19.Text
+            y6 = mokhtasat1.txt20.Text
+            masahat.pakk1()
+            masahat.Text2.Text = nchap1
+            masahat.tx1.Text = x1
+            masahat.ty1.Text = y1
+            masahat.tx2.Text = x2
+            masahat.ty2.Text = y2
+            masahat.tx3.Text = X3
+            masahat.ty3.Text = Y3
+            masahat.tx4.Text = x4
+            masahat.ty4.Text = y4
+            masahat.tx5.Text = x5
+            masahat.ty5.Text = y5
+            masahat.tx6.Text = x6
+            masahat.ty6.Text = y6
+            masahat.pakk2()
+            masahat.draw1_masahat()
+            kadr()
+            SFillchap = masahat.Text1.Text
+        End If
+        ' Count "0": the crossing lies before tt1, so the outline has no ground point.
+        If mokhtasat1.txt51h.Text = "0" Then
+            nrast1 = 6
+            x1 = mokhtasat1.txt1.Text
+            y1 = mokhtasat1.txt2.Text
+            x2 = mokhtasat1.txt11.Text
+            y2 = mokhtasat1.txt12.Text
+            X3 = mokhtasat1.txt13.Text
+            Y3 = mokhtasat1.txt14.Text
+            x4 = mokhtasat1.txt15.Text
+            y4 = mokhtasat1.txt16.Text
+            x5 = mokhtasat1.txt51.Text
+            y5 = mokhtasat1.txt52.Text
+            x6 = mokhtasat1.txt19.Text
+            y6 = mokhtasat1.txt20.Text
+            masahat.pakk1()
+            masahat.Text2.Text = nrast1
+            masahat.tx1.Text = x1
+            masahat.ty1.Text = y1
+            masahat.tx2.Text = x2
+            masahat.ty2.Text = y2
+            masahat.tx3.Text = X3
+            masahat.ty3.Text = Y3
+            masahat.tx4.Text = x4
+            masahat.ty4.Text = y4
+            masahat.tx5.Text = x5
+            masahat.ty5.Text = y5
+            masahat.tx6.Text = x6
+            masahat.ty6.Text = y6
             masahat.pakk2()
             masahat.draw1_masahat()
             SFillrast = masahat.Text1.Text

@@ -835,9 +835,9 @@ Partial Module Mmasahat
             End If
         End If
 
-        ' Here txt41h is compared as a string, not as a number, so only the exact texts "1" to "7"
-        ' select a block. "7.0", " 7" or "8" match nothing and leave SFillchap as it was. Each
-        ' block builds the same polygon as the txt6 block with the same count.
+        ' Here txt41h is compared as a string, not as a number, so only the exact texts "0" to "7"
+        ' select a block. "7.0", " 7" or "8" match nothing and leave SFillchap as it was.
+        ' Each block from "1" up builds the same polygon as the txt6 block with the same count.
         If mokhtasat1.txt41h.Text = "7" Then
 
             ' Seven slope points: 4 + 7 + 1 = 12 vertices, identical to the txt6 = 7 block.
@@ -1485,6 +1485,66 @@ Partial Module Mmasahat
             masahat.ty5.Text = y5
             masahat.tx6.Text = x6
             masahat.ty6.Text = y6
+            masahat.pakk2()
+            masahat.draw1_masahat()
+            SFillrast = masahat.Text1.Text
+        End If
+        ' Count "0": the crossing lies before t1, so the outline has no ground point.
+        If mokhtasat1.txt41h.Text = "0" Then
+            nchap1 = 5
+
+            x1 = mokhtasat1.txt1.Text
+            y1 = mokhtasat1.txt2.Text
+            x2 = mokhtasat1.txt3.Text
+            y2 = mokhtasat1.txt4.Text
+            X3 = mokhtasat1.txt5.Text
+            Y3 = mokhtasat1.txt6.Text
+            x4 = mokhtasat1.txt41.Text
+            y4 = mokhtasat1.txt42.Text
+            x5 = mokhtasat1.txt19.Text
+            y5 = mokhtasat1.txt20.Text
+            masahat.pakk1()
+            masahat.Text2.Text = nchap1
+            masahat.tx1.Text = x1
+            masahat.ty1.Text = y1
+            masahat.tx2.Text = x2
+            masahat.ty2.Text = y2
+            masahat.tx3.Text = X3
+            masahat.ty3.Text = Y3
+            masahat.tx4.Text = x4
+            masahat.ty4.Text = y4
+            masahat.tx5.Text = x5
+            masahat.ty5.Text = y5
+            masahat.pakk2()
+            masahat.draw1_masahat()
+            kadr()
+            SFillchap = masahat.Text1.Text
+        End If
+        ' Count "0": the crossing lies before tt1, so the outline has no ground point.
+        If mokhtasat1.txt51h.Text = "0" Then
+            nrast1 = 5
+            x1 = mokhtasat1.txt1.Text
+            y1 = mokhtasat1.txt2.Text
+            x2 = mokhtasat1.txt11.Text
+            y2 = mokhtasat1.txt12.Text
+            X3 = mokhtasat1.txt13.Text
+            Y3 = mokhtasat1.txt14.Text
+            x4 = mokhtasat1.txt51.Text
+            y4 = mokhtasat1.txt52.Text
+            x5 = mokhtasat1.txt19.Text
+            y5 = mokhtasat1.txt20.Text
+            masahat.pakk1()
+            masahat.Text2.Text = nrast1
+            masahat.tx1.Text = x1
+            masahat.ty1.Text = y1
+            masahat.tx2.Text = x2
+            masahat.ty2.Text = y2
+            masahat.tx3.Text = X3
+            masahat.ty3.Text = Y3
+            masahat.tx4.Text = x4
+            masahat.ty4.Text = y4
+            masahat.tx5.Text = x5
+            masahat.ty5.Text = y5
             masahat.pakk2()
             masahat.draw1_masahat()
             SFillrast = masahat.Text1.Text

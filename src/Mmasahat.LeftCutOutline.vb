@@ -10,7 +10,7 @@ Partial Module Mmasahat
         ' Reset on every call, even when no branch below matches.
         SFillchap = 0
         ' The two groups of blocks cannot both run. This group needs txt43h to be empty, and each
-        ' block in the later group needs txt43h to hold a digit from "1" to "7".
+        ' block in the later group needs txt43h to hold a digit from "0" to "7".
         If mokhtasat1.txt43h.Text = "" Then '##################################################################################################################################################################
             ' Each hajm.txt6 test is its own If. The box holds one value, so at most one block
             ' runs. A value outside 1 to 8 runs no block, and SCutchap keeps whatever it held
@@ -952,6 +952,44 @@ Partial Module Mmasahat
             masahat.draw1_masahat()
             kadr()
             SCutchap = masahat.Text1.Text           '--------------------------End of hajm1 end axsomodi
+        End If
+        ' Count "0": the crossing lies before t1, so the outline has no ground point.
+        If mokhtasat1.txt43h.Text = "0" Then
+            nchap1 = 7
+            x1 = mokhtasat1.txt1.Text
+            y1 = mokhtasat1.txt2.Text
+            x2 = mokhtasat1.txt3.Text
+            y2 = mokhtasat1.txt4.Text
+            X3 = mokhtasat1.txt5.Text
+            Y3 = mokhtasat1.txt6.Text
+            x4 = mokhtasat1.txt7.Text
+            y4 = mokhtasat1.txt8.Text
+            x5 = mokhtasat1.txt9.Text
+            y5 = mokhtasat1.txt10.Text
+            x6 = mokhtasat1.txt43.Text
+            y6 = mokhtasat1.txt44.Text
+            x7 = mokhtasat1.txt19.Text
+            y7 = mokhtasat1.txt20.Text
+            masahat.pakk1()
+            masahat.Text2.Text = nchap1
+            masahat.tx1.Text = x1
+            masahat.ty1.Text = y1
+            masahat.tx2.Text = x2
+            masahat.ty2.Text = y2
+            masahat.tx3.Text = X3
+            masahat.ty3.Text = Y3
+            masahat.tx4.Text = x4
+            masahat.ty4.Text = y4
+            masahat.tx5.Text = x5
+            masahat.ty5.Text = y5
+            masahat.tx6.Text = x6
+            masahat.ty6.Text = y6
+            masahat.tx7.Text = x7
+            masahat.ty7.Text = y7
+            masahat.pakk2()
+            masahat.draw1_masahat()
+            kadr()
+            SCutchap = masahat.Text1.Text
         End If
     End Sub '00000000000000000000000000000000000000000000000000000000000000000000000000000000000000000000000000000000000000000000000000000000000000000000
 

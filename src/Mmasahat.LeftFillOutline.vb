@@ -10,7 +10,7 @@ Partial Module Mmasahat
         ' SCutchap is cleared on every call, even when no count matches and nothing is drawn.
         SCutchap = 0
         ' An empty txt41h selects the hajm.txt6 count (1 to 8). Any text in txt41h skips this
-        ' whole branch, and the branch below handles only "1" to "7", so "8" or any other value
+        ' whole branch, and the branch below handles only "0" to "7", so "8" or any other value
         ' there leaves SFillchap as it was.
         If mokhtasat1.txt41h.Text = "" Then
             ' Val reads the text as a number, so "1" and "1.0" both match, while blank or
@@ -416,10 +416,10 @@ Partial Module Mmasahat
                 SFillchap = masahat.Text1.Text
             End If
         End If
-        ' This branch compares txt41h as text, so it matches exactly "7"; " 7" or "07" match
-        ' nothing and no polygon is sent. Each block here builds the same points as the hajm.txt6
-        ' block with the same count. A change to one layout has to be made in both places, or the
-        ' two ways of choosing the count will draw different polygons.
+        ' This branch compares txt41h as text, so it matches exactly "7"; " 7" or "07" match nothing
+        ' and no polygon is sent. Each block here from "1" up builds the same points as the
+        ' hajm.txt6 block with the same count. A change to one layout has to be made in both places,
+        ' or the two ways of choosing the count will draw different polygons.
         If mokhtasat1.txt41h.Text = "7" Then
             nchap1 = 12
             x1 = mokhtasat1.txt1.Text
@@ -734,6 +734,36 @@ Partial Module Mmasahat
             masahat.ty5.Text = y5
             masahat.tx6.Text = x6
             masahat.ty6.Text = y6
+            masahat.pakk2()
+            masahat.draw1_masahat()
+            kadr()
+            SFillchap = masahat.Text1.Text
+        End If
+        ' Count "0": the crossing lies before t1, so the outline has no ground point.
+        If mokhtasat1.txt41h.Text = "0" Then
+            nchap1 = 5
+            x1 = mokhtasat1.txt1.Text
+            y1 = mokhtasat1.txt2.Text
+            x2 = mokhtasat1.txt3.Text
+            y2 = mokhtasat1.txt4.Text
+            X3 = mokhtasat1.txt5.Text
+            Y3 = mokhtasat1.txt6.Text
+            x4 = mokhtasat1.txt41.Text
+            y4 = mokhtasat1.txt42.Text
+            x5 = mokhtasat1.txt19.Text
+            y5 = mokhtasat1.txt20.Text
+            masahat.pakk1()
+            masahat.Text2.Text = nchap1
+            masahat.tx1.Text = x1
+            masahat.ty1.Text = y1
+            masahat.tx2.Text = x2
+            masahat.ty2.Text = y2
+            masahat.tx3.Text = X3
+            masahat.ty3.Text = Y3
+            masahat.tx4.Text = x4
+            masahat.ty4.Text = y4
+            masahat.tx5.Text = x5
+            masahat.ty5.Text = y5
             masahat.pakk2()
             masahat.draw1_masahat()
             kadr()

@@ -475,11 +475,11 @@ Partial Module Mmasahat
 				SCutrast = masahat.Text1.Text
 			End If
 		End If
-		' This half runs only when txt55h holds exactly one of the texts "1" to "7". The test is a
+		' This half runs only when txt55h holds exactly one of the texts "0" to "7". The test is a
 		' string match, so " 7" or "07" match nothing. Any other non-empty text, "8" included,
 		' runs no branch: SFillrast is still zeroed, but SCutrast keeps its value from an earlier
-		' call. Each branch here repeats the txt7 branch with the same count point for point, so a
-		' change to one mapping has to be made in both halves.
+		' call. Each branch from "1" up repeats the txt7 branch with the same count point for point,
+		' so a change to one mapping has to be made in both halves.
 		If mokhtasat1.txt55h.Text = "7" Then
 			nrast1 = 14
 			x1 = mokhtasat1.txt1.Text
@@ -840,6 +840,43 @@ Partial Module Mmasahat
 			masahat.ty7.Text = y7
 			masahat.tx8.Text = x8
 			masahat.ty8.Text = y8
+			masahat.pakk2()
+			masahat.draw1_masahat()
+			SCutrast = masahat.Text1.Text
+		End If
+		' Count "0": the crossing lies before tt1, so the outline has no ground point.
+		If mokhtasat1.txt55h.Text = "0" Then
+			nrast1 = 7
+			x1 = mokhtasat1.txt1.Text
+			y1 = mokhtasat1.txt2.Text
+			x2 = mokhtasat1.txt11.Text
+			y2 = mokhtasat1.txt12.Text
+			X3 = mokhtasat1.txt13.Text
+			Y3 = mokhtasat1.txt14.Text
+			x4 = mokhtasat1.txt15.Text
+			y4 = mokhtasat1.txt16.Text
+			x5 = mokhtasat1.txt17.Text
+			y5 = mokhtasat1.txt18.Text
+			x6 = mokhtasat1.txt55.Text
+			y6 = mokhtasat1.txt56.Text
+			x7 = mokhtasat1.txt19.Text
+			y7 = mokhtasat1.txt20.Text
+			masahat.pakk1()
+			masahat.Text2.Text = nrast1
+			masahat.tx1.Text = x1
+			masahat.ty1.Text = y1
+			masahat.tx2.Text = x2
+			masahat.ty2.Text = y2
+			masahat.tx3.Text = X3
+			masahat.ty3.Text = Y3
+			masahat.tx4.Text = x4
+			masahat.ty4.Text = y4
+			masahat.tx5.Text = x5
+			masahat.ty5.Text = y5
+			masahat.tx6.Text = x6
+			masahat.ty6.Text = y6
+			masahat.tx7.Text = x7
+			masahat.ty7.Text = y7
 			masahat.pakk2()
 			masahat.draw1_masahat()
 			SCutrast = masahat.Text1.Text

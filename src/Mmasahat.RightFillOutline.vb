@@ -18,7 +18,7 @@ Partial Module Mmasahat
         SCutrast = 0
         ' txt51h takes priority. When it holds any text, hajm.txt7 is never read and this whole
         ' section is skipped. Only the string blocks below can then set SFillrast, and they match
-        ' only "1" to "7". Any other text, including "8", leaves SFillrast unchanged from before
+        ' only "0" to "7". Any other text, including "8", leaves SFillrast unchanged from before
         ' this call.
         If mokhtasat1.txt51h.Text = "" Then
             ' Val reads the text as a number, so text such as "1.0" also matches, and empty or
@@ -1126,6 +1126,48 @@ Partial Module Mmasahat
 
             masahat.tx6.Text = x6
             masahat.ty6.Text = y6
+
+            masahat.pakk2()
+            masahat.draw1_masahat()
+            SFillrast = masahat.Text1.Text
+
+        End If
+        ' Count "0": the crossing lies before tt1, so the outline has no ground point.
+        If mokhtasat1.txt51h.Text = "0" Then
+            nrast1 = 5
+
+            x1 = mokhtasat1.txt1.Text
+            y1 = mokhtasat1.txt2.Text
+
+            x2 = mokhtasat1.txt11.Text
+            y2 = mokhtasat1.txt12.Text
+
+            X3 = mokhtasat1.txt13.Text
+            Y3 = mokhtasat1.txt14.Text
+
+            x4 = mokhtasat1.txt51.Text
+            y4 = mokhtasat1.txt52.Text
+
+            x5 = mokhtasat1.txt19.Text
+            y5 = mokhtasat1.txt20.Text
+
+            masahat.pakk1()
+
+            masahat.Text2.Text = nrast1
+            masahat.tx1.Text = x1
+            masahat.ty1.Text = y1
+
+            masahat.tx2.Text = x2
+            masahat.ty2.Text = y2
+
+            masahat.tx3.Text = X3
+            masahat.ty3.Text = Y3
+
+            masahat.tx4.Text = x4
+            masahat.ty4.Text = y4
+
+            masahat.tx5.Text = x5
+            masahat.ty5.Text = y5
 
             masahat.pakk2()
             masahat.draw1_masahat()

@@ -256,4 +256,28 @@ Public Class HiddenMenuTests
         Threading.Thread.CurrentThread.CurrentCulture = New CultureInfo("de-DE")
         ComputeFillSection()
     End Sub
+
+    <Fact>
+    Public Sub HajmC2TakesACatchPointBeforeTheFirstGroundPoint()
+        Child.Run("HiddenMenuTests.ComputeSectionsWithFarFirstPoint")
+    End Sub
+
+    ''' <summary>
+    ''' Level ground whose first point lies beyond the catch point on each side, so no ground point
+    ''' is inside the outline; the areas are those of ground points at 5 m. A fill (case 1, type A),
+    ''' a cut (case 2, type B), and a fill lower than the ditch (case 9, type A) of 1.29 m² a side.
+    ''' </summary>
+    Public Shared Sub ComputeSectionsWithFarFirstPoint()
+        Template()
+        Dim h = Ui.Forms.hajm
+        h.txt1.Text = "1" : h.txt6.Text = "2" : h.txt7.Text = "2"
+        For Each s In {({"100", "97", "15", "46.314", "0"}), ({"95", "100", "15", "0", "103.75"}), ({"100", "99.7", "10", "2.58", "0"})}
+            h.txt4.Text = s(0) : h.txt5.Text = s(1)
+            Ground("t", s(2), s(1), "30", s(1))
+            Ground("tt", s(2), s(1), "30", s(1))
+            Ui.Forms.main.FghToolStripMenuItem.PerformClick()
+            Assert.Equal(Val(s(3)), Val(h.txtfill.Text), 2)
+            Assert.Equal(Val(s(4)), Val(h.txtcut.Text), 2)
+        Next
+    End Sub
 End Class
