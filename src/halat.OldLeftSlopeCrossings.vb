@@ -27,11 +27,9 @@ Partial Module halat
             ' Math.Tan takes radians, so txt39 is read as an angle in radians. A non-numeric box
             ' reads as 0 through Val, which gives a horizontal line.
             m2 = Math.Tan(Val(mokhtasat1.txt39.Text))
-            ' Exactly equal slopes mean the lines are parallel and have no single crossing. The
-            ' whole routine then ends, so every later reference line and segment is skipped, while
-            ' results already written stay as they are.
+            ' Exactly equal slopes mean the lines are parallel and have no single crossing. Only
+            ' this line is then skipped on this segment, and its results keep what they held.
             If m1 = m2 Then
-                Exit Sub
             Else
                 ' Solves y01 + m1 * (X - x01) = y02 + m2 * (X - x02) for X. Continuing the example
                 ' with a horizontal line (m2 = 0) through y02 = 1: X = ((2 - 1) - 0 + 0) / (0 -
@@ -62,7 +60,6 @@ Partial Module halat
             ' Its crossing goes to txt41, txt42 and txt41h.
             m2 = Math.Tan(Val(mokhtasat1.txt35.Text))
             If m1 = m2 Then
-                Exit Sub
             Else
                 X = ((y01 - y02) - (m1 * x01) + (m2 * x02)) / (m2 - m1)
                 Y = (y01 - m1 * x01) + (m1 * X)
@@ -78,10 +75,9 @@ Partial Module halat
             ' goes to txt45, txt46 and txt45h.
             y02 = Val(mokhtasat1.txt10.Text)
             ' This line is horizontal, so a level segment (both ends at the same height) matches
-            ' it in the parallel test below and ends the routine.
+            ' it in the parallel test below and skips only this line.
             m2 = 0
             If m1 = m2 Then
-                Exit Sub
             Else
                 X = ((y01 - y02) - (m1 * x01) + (m2 * x02)) / (m2 - m1)
                 Y = (y01 - m1 * x01) + (m1 * X)
@@ -98,7 +94,6 @@ Partial Module halat
             ' Its crossing goes to txt43, txt44 and txt43h.
             m2 = Math.Tan(Val(mokhtasat1.txt37.Text))
             If m1 = m2 Then
-                Exit Sub
             Else
                 X = ((y01 - y02) - (m1 * x01) + (m2 * x02)) / (m2 - m1)
                 Y = (y01 - m1 * x01) + (m1 * X)
@@ -118,7 +113,6 @@ Partial Module halat
             y02 = Val(mokhtasat1.txt6.Text)
             m2 = Math.Tan(Val(mokhtasat1.txt39.Text))
             If m1 = m2 Then
-                Exit Sub
             Else
                 X = ((y01 - y02) - (m1 * x01) + (m2 * x02)) / (m2 - m1)
                 Y = (y01 - m1 * x01) + (m1 * X)
@@ -133,7 +127,6 @@ Partial Module halat
             y02 = Val(mokhtasat1.txt6.Text)
             m2 = Math.Tan(Val(mokhtasat1.txt35.Text))
             If m1 = m2 Then
-                Exit Sub
             Else
                 X = ((y01 - y02) - (m1 * x01) + (m2 * x02)) / (m2 - m1)
                 Y = (y01 - m1 * x01) + (m1 * X)
@@ -148,7 +141,6 @@ Partial Module halat
             y02 = Val(mokhtasat1.txt10.Text)
             m2 = 0
             If m1 = m2 Then
-                Exit Sub
             Else
                 X = ((y01 - y02) - (m1 * x01) + (m2 * x02)) / (m2 - m1)
                 Y = (y01 - m1 * x01) + (m1 * X)
@@ -163,7 +155,6 @@ Partial Module halat
             y02 = Val(mokhtasat1.txt10.Text)
             m2 = Math.Tan(Val(mokhtasat1.txt37.Text))
             If m1 = m2 Then
-                Exit Sub
             Else
                 X = ((y01 - y02) - (m1 * x01) + (m2 * x02)) / (m2 - m1)
                 Y = (y01 - m1 * x01) + (m1 * X)
@@ -183,7 +174,6 @@ Partial Module halat
             y02 = Val(mokhtasat1.txt6.Text)
             m2 = Math.Tan(Val(mokhtasat1.txt39.Text))
             If m1 = m2 Then
-                Exit Sub
             Else
                 X = ((y01 - y02) - (m1 * x01) + (m2 * x02)) / (m2 - m1)
                 Y = (y01 - m1 * x01) + (m1 * X)
@@ -198,7 +188,6 @@ Partial Module halat
             y02 = Val(mokhtasat1.txt6.Text)
             m2 = Math.Tan(Val(mokhtasat1.txt35.Text))
             If m1 = m2 Then
-                Exit Sub
             Else
                 X = ((y01 - y02) - (m1 * x01) + (m2 * x02)) / (m2 - m1)
                 Y = (y01 - m1 * x01) + (m1 * X)
@@ -213,7 +202,6 @@ Partial Module halat
             y02 = Val(mokhtasat1.txt10.Text)
             m2 = 0
             If m1 = m2 Then
-                Exit Sub
             Else
                 X = ((y01 - y02) - (m1 * x01) + (m2 * x02)) / (m2 - m1)
                 Y = (y01 - m1 * x01) + (m1 * X)
@@ -228,7 +216,6 @@ Partial Module halat
             y02 = Val(mokhtasat1.txt10.Text)
             m2 = Math.Tan(Val(mokhtasat1.txt37.Text))
             If m1 = m2 Then
-                Exit Sub
             Else
                 X = ((y01 - y02) - (m1 * x01) + (m2 * x02)) / (m2 - m1)
                 Y = (y01 - m1 * x01) + (m1 * X)
@@ -248,7 +235,6 @@ Partial Module halat
             y02 = Val(mokhtasat1.txt6.Text)
             m2 = Math.Tan(Val(mokhtasat1.txt39.Text))
             If m1 = m2 Then
-                Exit Sub
             Else
                 X = ((y01 - y02) - (m1 * x01) + (m2 * x02)) / (m2 - m1)
                 Y = (y01 - m1 * x01) + (m1 * X)
@@ -263,7 +249,6 @@ Partial Module halat
             y02 = Val(mokhtasat1.txt6.Text)
             m2 = Math.Tan(Val(mokhtasat1.txt35.Text))
             If m1 = m2 Then
-                Exit Sub
             Else
                 X = ((y01 - y02) - (m1 * x01) + (m2 * x02)) / (m2 - m1)
                 Y = (y01 - m1 * x01) + (m1 * X)
@@ -278,7 +263,6 @@ Partial Module halat
             y02 = Val(mokhtasat1.txt10.Text)
             m2 = 0
             If m1 = m2 Then
-                Exit Sub
             Else
                 X = ((y01 - y02) - (m1 * x01) + (m2 * x02)) / (m2 - m1)
                 Y = (y01 - m1 * x01) + (m1 * X)
@@ -293,7 +277,6 @@ Partial Module halat
             y02 = Val(mokhtasat1.txt10.Text)
             m2 = Math.Tan(Val(mokhtasat1.txt37.Text))
             If m1 = m2 Then
-                Exit Sub
             Else
                 X = ((y01 - y02) - (m1 * x01) + (m2 * x02)) / (m2 - m1)
                 Y = (y01 - m1 * x01) + (m1 * X)
@@ -316,7 +299,6 @@ Partial Module halat
             y02 = Val(mokhtasat1.txt6.Text)
             m2 = Math.Tan(Val(mokhtasat1.txt39.Text))
             If m1 = m2 Then
-                Exit Sub
             Else
                 X = ((y01 - y02) - (m1 * x01) + (m2 * x02)) / (m2 - m1)
                 Y = (y01 - m1 * x01) + (m1 * X)
@@ -331,7 +313,6 @@ Partial Module halat
             y02 = Val(mokhtasat1.txt6.Text)
             m2 = Math.Tan(Val(mokhtasat1.txt35.Text))
             If m1 = m2 Then
-                Exit Sub
             Else
                 X = ((y01 - y02) - (m1 * x01) + (m2 * x02)) / (m2 - m1)
                 Y = (y01 - m1 * x01) + (m1 * X)
@@ -346,7 +327,6 @@ Partial Module halat
             y02 = Val(mokhtasat1.txt10.Text)
             m2 = 0
             If m1 = m2 Then
-                Exit Sub
             Else
                 X = ((y01 - y02) - (m1 * x01) + (m2 * x02)) / (m2 - m1)
                 Y = (y01 - m1 * x01) + (m1 * X)
@@ -361,7 +341,6 @@ Partial Module halat
             y02 = Val(mokhtasat1.txt10.Text)
             m2 = Math.Tan(Val(mokhtasat1.txt37.Text))
             If m1 = m2 Then
-                Exit Sub
             Else
                 X = ((y01 - y02) - (m1 * x01) + (m2 * x02)) / (m2 - m1)
                 Y = (y01 - m1 * x01) + (m1 * X)
@@ -381,7 +360,6 @@ Partial Module halat
             y02 = Val(mokhtasat1.txt6.Text)
             m2 = Math.Tan(Val(mokhtasat1.txt39.Text))
             If m1 = m2 Then
-                Exit Sub
             Else
                 X = ((y01 - y02) - (m1 * x01) + (m2 * x02)) / (m2 - m1)
                 Y = (y01 - m1 * x01) + (m1 * X)
@@ -396,7 +374,6 @@ Partial Module halat
             y02 = Val(mokhtasat1.txt6.Text)
             m2 = Math.Tan(Val(mokhtasat1.txt35.Text))
             If m1 = m2 Then
-                Exit Sub
             Else
                 X = ((y01 - y02) - (m1 * x01) + (m2 * x02)) / (m2 - m1)
                 Y = (y01 - m1 * x01) + (m1 * X)
@@ -411,7 +388,6 @@ Partial Module halat
             y02 = Val(mokhtasat1.txt10.Text)
             m2 = 0
             If m1 = m2 Then
-                Exit Sub
             Else
                 X = ((y01 - y02) - (m1 * x01) + (m2 * x02)) / (m2 - m1)
                 Y = (y01 - m1 * x01) + (m1 * X)
@@ -426,7 +402,6 @@ Partial Module halat
             y02 = Val(mokhtasat1.txt10.Text)
             m2 = Math.Tan(Val(mokhtasat1.txt37.Text))
             If m1 = m2 Then
-                Exit Sub
             Else
                 X = ((y01 - y02) - (m1 * x01) + (m2 * x02)) / (m2 - m1)
                 Y = (y01 - m1 * x01) + (m1 * X)
@@ -446,7 +421,6 @@ Partial Module halat
             y02 = Val(mokhtasat1.txt6.Text)
             m2 = Math.Tan(Val(mokhtasat1.txt39.Text))
             If m1 = m2 Then
-                Exit Sub
             Else
                 X = ((y01 - y02) - (m1 * x01) + (m2 * x02)) / (m2 - m1)
                 Y = (y01 - m1 * x01) + (m1 * X)
@@ -461,7 +435,6 @@ Partial Module halat
             y02 = Val(mokhtasat1.txt6.Text)
             m2 = Math.Tan(Val(mokhtasat1.txt35.Text))
             If m1 = m2 Then
-                Exit Sub
             Else
                 X = ((y01 - y02) - (m1 * x01) + (m2 * x02)) / (m2 - m1)
                 Y = (y01 - m1 * x01) + (m1 * X)
@@ -476,7 +449,6 @@ Partial Module halat
             y02 = Val(mokhtasat1.txt10.Text)
             m2 = 0
             If m1 = m2 Then
-                Exit Sub
             Else
                 X = ((y01 - y02) - (m1 * x01) + (m2 * x02)) / (m2 - m1)
                 Y = (y01 - m1 * x01) + (m1 * X)
@@ -491,7 +463,6 @@ Partial Module halat
             y02 = Val(mokhtasat1.txt10.Text)
             m2 = Math.Tan(Val(mokhtasat1.txt37.Text))
             If m1 = m2 Then
-                Exit Sub
             Else
                 X = ((y01 - y02) - (m1 * x01) + (m2 * x02)) / (m2 - m1)
                 Y = (y01 - m1 * x01) + (m1 * X)
@@ -515,7 +486,6 @@ Partial Module halat
             y02 = Val(mokhtasat1.txt6.Text)
             m2 = Math.Tan(Val(mokhtasat1.txt39.Text))
             If m1 = m2 Then
-                Exit Sub
             Else
                 X = ((y01 - y02) - (m1 * x01) + (m2 * x02)) / (m2 - m1)
                 Y = (y01 - m1 * x01) + (m1 * X)
@@ -534,7 +504,6 @@ Partial Module halat
             y02 = Val(mokhtasat1.txt6.Text)
             m2 = Math.Tan(Val(mokhtasat1.txt35.Text))
             If m1 = m2 Then
-                Exit Sub
             Else
                 X = ((y01 - y02) - (m1 * x01) + (m2 * x02)) / (m2 - m1)
                 Y = (y01 - m1 * x01) + (m1 * X)
@@ -552,7 +521,6 @@ Partial Module halat
             y02 = Val(mokhtasat1.txt10.Text)
             m2 = 0
             If m1 = m2 Then
-                Exit Sub
             Else
                 X = ((y01 - y02) - (m1 * x01) + (m2 * x02)) / (m2 - m1)
                 Y = (y01 - m1 * x01) + (m1 * X)
@@ -570,7 +538,6 @@ Partial Module halat
             y02 = Val(mokhtasat1.txt10.Text)
             m2 = Math.Tan(Val(mokhtasat1.txt37.Text))
             If m1 = m2 Then
-                Exit Sub
             Else
                 X = ((y01 - y02) - (m1 * x01) + (m2 * x02)) / (m2 - m1)
                 Y = (y01 - m1 * x01) + (m1 * X)
@@ -594,7 +561,6 @@ Partial Module halat
             y02 = Val(mokhtasat1.txt6.Text)
             m2 = Math.Tan(Val(mokhtasat1.txt39.Text))
             If m1 = m2 Then
-                Exit Sub
             Else
                 X = ((y01 - y02) - (m1 * x01) + (m2 * x02)) / (m2 - m1)
                 Y = (y01 - m1 * x01) + (m1 * X)
@@ -611,7 +577,6 @@ Partial Module halat
             y02 = Val(mokhtasat1.txt6.Text)
             m2 = Math.Tan(Val(mokhtasat1.txt35.Text))
             If m1 = m2 Then
-                Exit Sub
             Else
                 X = ((y01 - y02) - (m1 * x01) + (m2 * x02)) / (m2 - m1)
                 Y = (y01 - m1 * x01) + (m1 * X)
@@ -628,7 +593,6 @@ Partial Module halat
             y02 = Val(mokhtasat1.txt10.Text)
             m2 = 0
             If m1 = m2 Then
-                Exit Sub
             Else
                 X = ((y01 - y02) - (m1 * x01) + (m2 * x02)) / (m2 - m1)
                 Y = (y01 - m1 * x01) + (m1 * X)
@@ -645,7 +609,6 @@ Partial Module halat
             y02 = Val(mokhtasat1.txt10.Text)
             m2 = Math.Tan(Val(mokhtasat1.txt37.Text))
             If m1 = m2 Then
-                Exit Sub
             Else
                 X = ((y01 - y02) - (m1 * x01) + (m2 * x02)) / (m2 - m1)
                 Y = (y01 - m1 * x01) + (m1 * X)
@@ -673,7 +636,6 @@ Partial Module halat
             y02 = Val(mokhtasat1.txt6.Text)
             m2 = Math.Tan(Val(mokhtasat1.txt39.Text))
             If m1 = m2 Then
-                Exit Sub
             Else
                 X = ((y01 - y02) - (m1 * x01) + (m2 * x02)) / (m2 - m1)
                 Y = (y01 - m1 * x01) + (m1 * X)
@@ -690,7 +652,6 @@ Partial Module halat
             y02 = Val(mokhtasat1.txt6.Text)
             m2 = Math.Tan(Val(mokhtasat1.txt35.Text))
             If m1 = m2 Then
-                Exit Sub
             Else
                 X = ((y01 - y02) - (m1 * x01) + (m2 * x02)) / (m2 - m1)
                 Y = (y01 - m1 * x01) + (m1 * X)
@@ -707,7 +668,6 @@ Partial Module halat
             y02 = Val(mokhtasat1.txt10.Text)
             m2 = 0
             If m1 = m2 Then
-                Exit Sub
             Else
                 X = ((y01 - y02) - (m1 * x01) + (m2 * x02)) / (m2 - m1)
                 Y = (y01 - m1 * x01) + (m1 * X)
@@ -724,7 +684,6 @@ Partial Module halat
             y02 = Val(mokhtasat1.txt10.Text)
             m2 = Math.Tan(Val(mokhtasat1.txt37.Text))
             If m1 = m2 Then
-                Exit Sub
             Else
                 X = ((y01 - y02) - (m1 * x01) + (m2 * x02)) / (m2 - m1)
                 Y = (y01 - m1 * x01) + (m1 * X)

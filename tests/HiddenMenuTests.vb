@@ -280,4 +280,29 @@ Public Class HiddenMenuTests
             Assert.Equal(Val(s(4)), Val(h.txtcut.Text), 2)
         Next
     End Sub
+
+    <Fact>
+    Public Sub OldLeftCrossingsGoOnPastALevelGroundPiece()
+        Child.Run("HiddenMenuTests.OldLeftCrossingsOnLevelGround")
+    End Sub
+
+    ''' <summary>
+    ''' halat.moon11, the older left crossing search, on the cut section of level ground at 100
+    ''' with ground points at 5 and 30 m. Each level piece is parallel to the ditch bottom alone,
+    ''' so the back-slope is still found on the second piece, where the newer search finds it.
+    ''' </summary>
+    Public Shared Sub OldLeftCrossingsOnLevelGround()
+        Template()
+        Dim h = Ui.Forms.hajm
+        h.txt1.Text = "1" : h.txt4.Text = "95" : h.txt5.Text = "100"
+        Ground("t", "5", "100", "30", "100") : h.txt6.Text = "2"
+        Ground("tt", "5", "100", "30", "100") : h.txt7.Text = "2"
+        Ui.Forms.main.FghToolStripMenuItem.PerformClick()
+        Dim m = Ui.Forms.mokhtasat1
+        Dim x As String = m.txt43.Text
+        m.txt43.Text = "" : m.txt43h.Text = ""
+        FendeBex.halat.moon11()
+        Assert.Equal(x, m.txt43.Text)
+        Assert.Equal("1", m.txt43h.Text)
+    End Sub
 End Class
