@@ -88,16 +88,10 @@ Module mdavaran
         Dim RY As Single = Math.Sin(A) * R
         Dim FX, FY As Single
 
-        ' Positive slope decreases both coordinates, negative slope increases X; zero slope
-        ' matches neither, leaving FX and FY at 0.
-        If (y2 - y1) / (x2 - x1) > 0 Then
-            FX = x1 - RX
-            FY = y1 - RY
-        ElseIf (y2 - y1) / (x2 - x1) < 0 Then
-            FX = x1 + RX
-            FY = y1 - RY
-
-        End If
+        ' The point moves R along the line, away from (x2, y2): with (x2, y2) up and to the right
+        ' both coordinates decrease, on a level line only X changes.
+        FX = x1 - Math.Sign(x2 - x1) * RX
+        FY = y1 - Math.Sign(y2 - y1) * RY
         rasmeghos1.tx.Text = Math.Round(FX, 3)
         rasmeghos1.ty.Text = Math.Round(FY, 3)
     End Sub

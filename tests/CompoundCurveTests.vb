@@ -290,4 +290,22 @@ Public Class CompoundCurveTests
         Assert.Equal(2, Ui.Messages.Count)
         Assert.Empty(Drawn())
     End Sub
+
+    <Fact>
+    Public Sub Form5CurveWhoseFirstArcTurnsAQuarter()
+        Child.Run("CompoundCurveTests.Form5QuarterFirstArc")
+    End Sub
+
+    ''' <summary>
+    ''' Delta 120 with Delta1 90 and Delta2 10: the first arc ends on a level radius, and the middle
+    ''' arc's centre lies R2 - R1 along it, so the arcs still join the two tangent points.
+    ''' </summary>
+    Public Shared Sub Form5QuarterFirstArc()
+        Dim f = Open(Ui.Forms.Form5, 2)
+        f.txt31.Text = "100" : f.txt32.Text = "120" : f.txt33.Text = "90" : f.txt34.Text = "10" : f.txt36.Text = "1" : f.txt37.Text = "1.5" : f.txt38.Text = "c3"
+        f.Command7.PerformClick()
+        Dim d As Double = 120 * Rad
+        Dim t2 As Double = Item(f.List3, "T2=")
+        CheckDrawing({-Item(f.List3, "T1="), 0}, {t2 * Cos(d), -t2 * Sin(d)}, Item(f.List3, "R1="), 100, Item(f.List3, "R3="))
+    End Sub
 End Class
