@@ -182,6 +182,7 @@ Partial Friend Class Form8
         CadApi.CadFileNew(draw2.hDwg, draw2.hVecWnd)
         CadApi.CadLayerPutLock(CadApi.CadGetLayerByName(draw2.hDwg, "0"), -1)
         CadApi2.CadRegen(draw2.hDwg)
+        If refused Then Exit Sub
         r = CadApi.CadAddLine(draw2.hDwg, x1, y1, 0, x2, y2, 0)
         CadApi.CadEntityPutColor(r, 5)
         r = CadApi.CadAddLine(draw2.hDwg, x1, y1, 0, x3, y3, 0)

@@ -7,6 +7,7 @@ Partial Friend Class Form8
         ' cm0's handler runs before On Error is set, so an error raised inside it is not caught by
         ' L0 and propagates to the caller.
         cm0_Click(cm0, New System.EventArgs())
+        If refused Then Exit Sub
         ' From here any error jumps to L0, which shows the error message. The list keeps the lines already
         ' added, and entities drawn so far stay in the drawing.
         On Error GoTo L0
@@ -201,6 +202,7 @@ L0:
     ''' </summary>
     Private Sub cm12_Click(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles cm12.Click
         cm0_Click(cm0, New System.EventArgs())
+        If refused Then Exit Sub
         On Error GoTo L0
         Dim dx, x2, y2, x3, y3, x4, y4, x5, y5, x6, y6, x7, y7, x8, y8, x9, y9, x10, y10, x11, y11, x12, y12, tx1, ty1 As Single
         Dim AcadEnt As String

@@ -6,6 +6,7 @@ Partial Friend Class Form8
         ' Runs the cm0 handler before anything else. Ls, DR, t1, T, a and tou are read only after
         ' it returns.
         cm0_Click(cm0, New System.EventArgs())
+        If refused Then Exit Sub
         ' Errors raised here jump to the end, which shows their message. List rows and vertices
         ' added before the error stay in place. Errors inside the cm0 handler called above are not
         ' covered by this handler.

@@ -11,6 +11,7 @@ Partial Friend Class Form8
         ' Runs first so the values listed and used below (Ls, DR, t1, T, a, tou, r) come from the
         ' current inputs. It sits before On Error, so a failure inside it is not routed to er.
         cm0_Click(cm0, New System.EventArgs())
+        If refused Then Exit Sub
         ' Any runtime error from here jumps to er, which shows its message; the list and the
         ' drawing may be left half built.
         On Error GoTo er

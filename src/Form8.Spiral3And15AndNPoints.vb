@@ -9,6 +9,7 @@ Partial Friend Class Form8
 	''' </summary>
 	Private Sub cm15_Click(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles cm15.Click
 		Call cm0_Click(cm0, New System.EventArgs())
+		If refused Then Exit Sub
 		' Any error from here on ends the handler with its message, and entities already added stay
 		' in the drawing.
 		On Error GoTo L0
@@ -342,6 +343,7 @@ L2:
 		Dim p, Pk As String
 		Dim x, y As Single
 		Call cm0_Click(cm0, New System.EventArgs())
+		If refused Then Exit Sub
 		On Error GoTo L0
 
 		List1.Items.Add("Name=  " & Text1.Text)

@@ -8,6 +8,7 @@ Partial Friend Class Form8
         ' cm0_Click runs first, and Ls, DR, t1, T, a and tou are read from the form fields after
         ' it returns.
         Call cm0_Click(cm0, New System.EventArgs())
+        If refused Then Exit Sub
         ' From here on, any error jumps to er, which shows the error and leaves. List entries and
         ' drawing entities already added stay in place.
         On Error GoTo er
@@ -126,6 +127,7 @@ er:
     End Sub
     Private Sub cm5_Click(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles cm5.Click
         Call cm0_Click(cm0, New System.EventArgs())
+        If refused Then Exit Sub
         On Error GoTo er
         List1.Items.Add("Name=  " & Text1.Text)
         List1.Items.Add("R=Rmin=  " & txt1.Text)
@@ -247,6 +249,7 @@ er:
 
     Private Sub cm6_Click(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles cm6.Click
         Call cm0_Click(cm0, New System.EventArgs())
+        If refused Then Exit Sub
         On Error GoTo er
         List1.Items.Add("Name=  " & Text1.Text)
         List1.Items.Add("R=Rmin=  " & txt1.Text)

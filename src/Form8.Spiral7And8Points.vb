@@ -8,6 +8,7 @@ Partial Friend Class Form8
         ' cm0_Click runs before the On Error line, so an error raised inside it is not routed to
         ' finish.
         cm0_Click(cm0, New System.EventArgs())
+        If refused Then Exit Sub
         'حلقه قرينه در راست
         Dim cmd As String
         Dim x2, y2, x3, y3, x4, y4, x5, y5, x6, y6, x7, y7, xcc, ycc As Single
@@ -172,6 +173,7 @@ finish:
     ''' </summary>
     Private Sub cm8_Click(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles cm8.Click
         cm0_Click(cm0, New System.EventArgs())
+        If refused Then Exit Sub
         'حلقه قرينه در چپ
         Dim cmd As String
         Dim x2, y2, x3, y3, x4, y4, x5, y5, x6, y6, x7, y7, x8, y8, xcc, ycc As Single

@@ -11,6 +11,7 @@ Partial Friend Class Form8
 	''' </summary>
 	Private Sub cm9_Click(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles cm9.Click
 		cm0_Click(cm0, New System.EventArgs())
+		If refused Then Exit Sub
 		' From here on, any error jumps to er, which shows it. The list and the drawing can be
 		' left half built.
 		On Error GoTo er
@@ -264,6 +265,7 @@ k:
 	End Sub
 	
 	Private Sub Command1_Click(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles Command1.Click
+		refused = True
 		
 		' Equal e and f pass this check.
 		If Val(txt4.Text) > Val(Text3.Text) Then

@@ -9,6 +9,7 @@ Partial Friend Class Form8
         List1.Visible = True
 
         List1.Items.Clear()
+        refused = True
         If Val(txt1.Text) <= 0 Then GoTo 1
         If Val(txt2.Text) <= 0 Then GoTo 1
         If Val(txt3.Text) <= 0 Then GoTo 1
@@ -48,6 +49,7 @@ Partial Friend Class Form8
         a = Math.Round(a, 3)
         tou = Math.Round(tou, 3)
 
+        refused = False
         Exit Sub
 1:
 2:      If main.ttt1.Text = "English" Then MsgBox(" Please Enter Correct Data", MsgBoxStyle.Critical, "Error") Else MsgBox(" لطفا مقادير خواسته شده را درست وارد کنيد", MsgBoxStyle.Critical, "خطا")
@@ -58,6 +60,7 @@ Partial Friend Class Form8
     Private Sub cm10_Click(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles cm10.Click
         ' Recomputes the fields first, so the listing and drawing match the current inputs.
         cm0_Click(cm0, New System.EventArgs())
+        If refused Then Exit Sub
 
         ' Any runtime error here ends the handler with its message.
         On Error GoTo 3

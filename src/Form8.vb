@@ -103,6 +103,10 @@ Partial Friend Class Form8
     ''' </summary>
     Dim m1, m2, m3, m4, m5, m6, m7, m8 As String
     Dim m9 As Single
+    ''' <summary>
+    ''' True when the last calculation refused its inputs; nothing is then listed or drawn.
+    ''' </summary>
+    Dim refused As Boolean
 
     <System.Diagnostics.DebuggerNonUserCode()> _
     Public Sub New()

@@ -530,4 +530,26 @@ Public Class CurveTests
             Assert.Contains(Ui.Entities(Ui.Forms.draw1.hDwg), Function(e) e.Kind = "ARC" AndAlso Math.Abs(e.X(0) - 200) + Math.Abs(e.Y(0) - s * 253.518) < 0.05)
         Next
     End Sub
+
+    <Fact>
+    Public Sub Form8RefusedInputsAreNeitherListedNorDrawn()
+        Child.Run("CurveTests.Form8RefusedBody")
+    End Sub
+
+    Public Shared Sub Form8RefusedBody()
+        Ui.NewProject()
+        Dim f = Form8With("s1")
+        f.chdraw.Checked = True
+        f.Button2.PerformClick()
+        Assert.NotEmpty(Ui.Entities(Ui.Forms.draw2.hDwg))
+        ' An empty Delta is refused by the core calculation, a point count of 0 by the range check;
+        ' either way the new drawing stays empty.
+        For Each bad In {({"", "5"}), ({"40", "0"})}
+            f.txt2.Text = bad(0)
+            f.Text2.Text = bad(1)
+            f.Button2.PerformClick()
+            Assert.Empty(f.List1.Items)
+            Assert.Empty(Ui.Entities(Ui.Forms.draw2.hDwg))
+        Next
+    End Sub
 End Class
