@@ -253,7 +253,7 @@ L0:
 		If Val(txt2.Text) <= 0 Then GoTo L1
 		If Val(txt3.Text) <= 0 Then GoTo L1
 		If Val(Text2.Text) <= 0 Then GoTo L1
-		' From here a failed conversion, such as CSng("12abc") below, ends at the same error
+		' From here a failed conversion, such as CShort("12abc") below, ends at the same error
 		' message.
 		On Error GoTo L1
 		r = Val(txt1.Text)
@@ -298,7 +298,7 @@ L0:
 		List1.Items.Add("A=  " & a)
 		List1.Items.Add("tou =  " & tou)
 
-		N = CSng(Text2.Text)
+		N = CShort(Text2.Text)
 		li = Ls / N
 		x1 = li
 		y1 = (x1 ^ 3) / (6 * (a ^ 2))

@@ -552,4 +552,19 @@ Public Class CurveTests
             Assert.Empty(Ui.Entities(Ui.Forms.draw2.hDwg))
         Next
     End Sub
+
+    <Fact>
+    Public Sub Form8ListOfAFractionalPointCountEndsAtLs()
+        Child.Run("CurveTests.Form8ListFractionBody")
+    End Sub
+
+    Public Shared Sub Form8ListFractionBody()
+        Ui.NewProject()
+        Dim f = Form8With("s1")
+        f.Text2.Text = "9.6"
+        ' The list-only routine for any n (hidden button cm16) rounds n as the calculation does.
+        GetType(FendeBex.Form8).GetMethod("cm16_Click", BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(f, {f.cm16, EventArgs.Empty})
+        Dim ls As Double = Math.Max(80 ^ 3 / (28 * 250), 13.65 * 80 * 0.08)
+        Assert.InRange(Val(Values(f.List1.Items)("x10")), ls - 0.01, ls + 0.01)
+    End Sub
 End Class
