@@ -537,6 +537,8 @@ Friend Class Form3
 		Loop
 		FileClose()
 		FileClose(2)
+		' An opened project leaves the file hidden, and Kill skips hidden files.
+		SetAttr(tmasir1.Text, FileAttribute.Normal)
 		Kill(tmasir1.Text)
 		Rename(tmasir1.Text & "sytalin1.jpg", tmasir1.Text)
 		Command22.PerformClick()
@@ -566,6 +568,8 @@ Friend Class Form3
 		Loop
 		FileClose()
 		FileClose(2)
+		' An opened project leaves the file hidden, and Kill skips hidden files.
+		SetAttr(tmasir1.Text, FileAttribute.Normal)
 		Kill(tmasir1.Text)
 		Rename(tmasir1.Text & "sytalin1.jpg", tmasir1.Text)
 		FileClose()

@@ -429,6 +429,8 @@ er:
 		Loop 
 		FileClose()
 		FileClose(2)
+		' An opened project leaves the file hidden, and Kill skips hidden files.
+		SetAttr(tmasir1.Text, FileAttribute.Normal)
 		' The original is deleted first because Rename fails when the target name already exists.
 		Kill(tmasir1.Text)
 		Rename(tmasir1.Text & "sytalin1.jpg", tmasir1.Text)
@@ -537,6 +539,8 @@ er:
         Loop
         FileClose()
         FileClose(2)
+        ' An opened project leaves the file hidden, and Kill skips hidden files.
+        SetAttr(tmasir1.Text, FileAttribute.Normal)
         Kill(tmasir1.Text)
         Rename(tmasir1.Text & "sytalin1.jpg", tmasir1.Text)
         FileClose()
