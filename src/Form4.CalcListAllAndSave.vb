@@ -50,6 +50,8 @@ Partial Friend Class Form4
 		FileClose()
 		FileClose(2)
 		' The original must be deleted first, because Rename fails when the target already exists.
+		' An opened project leaves the file hidden, and Kill skips hidden files.
+		SetAttr(tmasir3.Text, FileAttribute.Normal)
 		Kill(tmasir3.Text)
 		Rename(tmasir3.Text & "sytalin1.jpg", tmasir3.Text)
 		Command2222_Click(Command2222, New System.EventArgs())

@@ -67,6 +67,8 @@ Partial Friend Class Form4
 		' Both files are closed before Kill and Rename, because an open file cannot be deleted or
 		' renamed.
 		FileClose(2)
+        ' An opened project leaves the file hidden, and Kill skips hidden files.
+        SetAttr(tmasir1.Text, FileAttribute.Normal)
         Kill(tmasir1.Text)
 		Rename(tmasir1.Text & "sytalin1.jpg", tmasir1.Text)
 		FileClose()
@@ -103,6 +105,8 @@ Partial Friend Class Form4
 		FileClose()
 		
 		FileClose(2)
+        ' An opened project leaves the file hidden, and Kill skips hidden files.
+        SetAttr(tmasir2.Text, FileAttribute.Normal)
         Kill(tmasir2.Text)
 		Rename(tmasir2.Text & "sytalin1.jpg", tmasir2.Text)
 		FileClose()
@@ -138,6 +142,8 @@ Partial Friend Class Form4
 		FileClose()
         
 		FileClose(2)
+        ' An opened project leaves the file hidden, and Kill skips hidden files.
+        SetAttr(tmasir3.Text, FileAttribute.Normal)
         Kill(tmasir3.Text)
 		Rename(tmasir3.Text & "sytalin1.jpg", tmasir3.Text)
 		FileClose()

@@ -461,6 +461,8 @@ L1:
 		FileClose(2)
 
 
+		' An opened project leaves the file hidden, and Kill skips hidden files.
+		SetAttr(tmasir1.Text, FileAttribute.Normal)
 		Kill(tmasir1.Text)
 
 		Rename(tmasir1.Text & "sytalin1.jpg", tmasir1.Text)
@@ -518,6 +520,8 @@ L1:
 		FileClose(2)
 
 
+		' An opened project leaves the file hidden, and Kill skips hidden files.
+		SetAttr(tmasir2.Text, FileAttribute.Normal)
 		Kill(tmasir2.Text)
 
 		Rename(tmasir2.Text & "sytalin1.jpg", tmasir2.Text)

@@ -250,6 +250,8 @@ L1: If main.ttt1.Text = "English" Then
         End While
         FileClose()
         FileClose(2)
+        ' An opened project leaves the file hidden, and Kill skips hidden files.
+        SetAttr(tmasir1.Text, FileAttribute.Normal)
         Kill(tmasir1.Text)
         Rename(tmasir1.Text & "sytalin1.jpg", tmasir1.Text)
         FileClose()
@@ -287,6 +289,8 @@ L1: If main.ttt1.Text = "English" Then
         End While
         FileClose()
         FileClose(2)
+        ' An opened project leaves the file hidden, and Kill skips hidden files.
+        SetAttr(tmasir2.Text, FileAttribute.Normal)
         Kill(tmasir2.Text)
         Rename(tmasir2.Text + "sytalin1.jpg", tmasir2.Text)
         FileClose()
@@ -326,6 +330,8 @@ L1: If main.ttt1.Text = "English" Then
         End While
         FileClose()
         FileClose(2)
+        ' An opened project leaves the file hidden, and Kill skips hidden files.
+        SetAttr(tmasir3.Text, FileAttribute.Normal)
         Kill(tmasir3.Text)
         Rename(tmasir3.Text + "sytalin1.jpg", tmasir3.Text)
         FileClose()
@@ -362,6 +368,8 @@ L1: If main.ttt1.Text = "English" Then
         End While
         FileClose()
         FileClose(2)
+        ' An opened project leaves the file hidden, and Kill skips hidden files.
+        SetAttr(tmasir4.Text, FileAttribute.Normal)
         Kill(tmasir4.Text)
         Rename(tmasir4.Text + "sytalin1.jpg", tmasir4.Text)
         FileClose()

@@ -160,6 +160,8 @@ Partial Class Form5
         FileClose()
         FileClose(2)
         ' Kill comes after the closes, since Kill raises an error on a file that is still open.
+        ' An opened project leaves the file hidden, and Kill skips hidden files.
+        SetAttr(Me.tmasir1.Text, FileAttribute.Normal)
         Kill(Me.tmasir1.Text)
         Rename(Me.tmasir1.Text & "backup1.jpg", Me.tmasir1.Text)
         Call Command22_Click(Command22, New System.EventArgs())
@@ -203,6 +205,8 @@ Partial Class Form5
         End While
         FileClose()
         FileClose(2)
+        ' An opened project leaves the file hidden, and Kill skips hidden files.
+        SetAttr(Me.tmasir2.Text, FileAttribute.Normal)
         Kill(Me.tmasir2.Text)
         Rename(Me.tmasir2.Text & "backup1.jpg", Me.tmasir2.Text)
         Call Command222_Click(Command222, New System.EventArgs())
@@ -250,6 +254,8 @@ Partial Class Form5
         End While
         FileClose()
         FileClose(2)
+        ' An opened project leaves the file hidden, and Kill skips hidden files.
+        SetAttr(Me.tmasir3.Text, FileAttribute.Normal)
         Kill(Me.tmasir3.Text)
         Rename(Me.tmasir3.Text & "backup1.jpg", Me.tmasir3.Text)
         Call Command2222_Click(Command2222, New System.EventArgs())
@@ -295,6 +301,8 @@ Partial Class Form5
         End While
         FileClose()
         FileClose(2)
+        ' An opened project leaves the file hidden, and Kill skips hidden files.
+        SetAttr(Me.tmasir4.Text, FileAttribute.Normal)
         Kill(Me.tmasir4.Text)
         Rename(Me.tmasir4.Text & "backup1.jpg", Me.tmasir4.Text)
         Call Command22t_Click(Command22t, New System.EventArgs())

@@ -62,6 +62,8 @@ Friend Class khatepro
 		' and Rename touch the path.
 		FileClose()
 		FileClose(2)
+		' An opened project leaves the file hidden, and Kill skips hidden files.
+		SetAttr(tmasir1.Text, FileAttribute.Normal)
 		Kill(tmasir1.Text)
 		Rename(tmasir1.Text & "sytalin1.jpg", tmasir1.Text)
 		
@@ -269,6 +271,8 @@ Friend Class khatepro
 		If k = CStr(7) Then
             Exit Sub
         ElseIf k = CStr(6) Then
+            ' An opened project leaves the file hidden, and Kill skips hidden files.
+            SetAttr(tmasir1.Text, FileAttribute.Normal)
             Kill(tmasir1.Text)
             tel = FreeFile
             ' Opening for Append recreates an empty file, so later Input opens find it.
