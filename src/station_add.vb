@@ -5,16 +5,15 @@ Public Class station_add
     End Sub
 
     Private Sub Button1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button1.Click
-        ' Any failing step is skipped and the next one runs, so a missing file or bad input does
-        ' not stop the remaining steps or the final Close.
-        On Error Resume Next
+        ' A failing step jumps to err1, which shows its message and leaves the form open.
+        On Error GoTo err1
         Dim ns As Single
         Dim i As Single
         Dim ssn, ssc, sss, ssg, sst As String
         ns = Val(section.DG2.RowCount - 2)
         ssn = txtname.Text
         Dim tch As Single
-        ' Text that cannot convert leaves tch at 0, and a chainage of 0 is never checked for
+        ' Text that cannot convert goes to err1, and a chainage of 0 is never checked for
         ' duplicates.
         tch = txtch.Text
 
@@ -35,11 +34,15 @@ Public Class station_add
                 Exit Sub
             End If
         Next
+        ' Changing the selection makes section save its open grid. Errors here are skipped,
+        ' because with fewer than two stations the index set is out of range.
+        On Error Resume Next
         If section.listname.SelectedIndex = 0 Then
             section.listname.SelectedIndex = 1
         Else
             section.listname.SelectedIndex = 0
         End If
+        On Error GoTo err1
 
         'DG2
         SetAttr(section.tmasir2.Text, vbArchive)
@@ -104,11 +107,9 @@ Public Class station_add
         'Rename section file
         Dim fr(200) As String
         x = FreeFile()
-        Err.Clear()
         FileOpen(x, section.tmasir2.Text, OpenMode.Input)
-        Dim opened As Boolean = (Err.Number = 0)
         FileOpen(2, section.tmasir2.Text & "sytalin.jpg", OpenMode.Append)
-        Do While opened AndAlso Not EOF(x)
+        Do While Not EOF(x)
             Dim ff, ff1, ff2, ff3, ff4, ff5 As String
             ' Each record has six leading fields followed by 200 values, and it is copied
             ' unchanged into the suffixed file.
@@ -150,6 +151,10 @@ Public Class station_add
         End If
 
         Me.Close()
+        Exit Sub
+err1:
+        FileClose()
+        MsgBox(Err.Description)
     End Sub
 
     Private Sub station_add_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load

@@ -212,4 +212,41 @@ Public Class EarthworkFormTests
         Assert.Equal({0.0, 58, 116}, names.Select(Function(x) Math.Round(x.X(0) - names(0).X(0), 3)))
         Assert.Single(names.Select(Function(x) Math.Round(x.Y(0), 3)).Distinct())
     End Sub
+
+    <Fact>
+    Public Sub StationAddReportsABadChainageAndAddsToOneStation()
+        Child.Run("EarthworkFormTests.StationAddBody")
+    End Sub
+
+    Public Shared Sub StationAddBody()
+        Dim p As String = NewProject()
+        Dim before() As String = File.ReadAllLines(p & "_vol1.dat")
+        Ui.Forms.section.Show()
+        Dim a = Ui.Forms.station_add
+        a.Show()
+        a.txtname.Text = "S4" : a.txtch.Text = "0+030" : a.txtge.Text = "101" : a.txtpe.Text = "98"
+        ' A chainage that is no number is reported, and nothing is written.
+        a.Button1.PerformClick()
+        Assert.Single(Ui.Messages)
+        Ui.Messages.Clear()
+        Assert.True(a.Visible)
+        Assert.Equal(before, File.ReadAllLines(p & "_vol1.dat"))
+        a.txtch.Text = "30"
+        a.Button1.PerformClick()
+        Assert.Equal("""S4"",30,101,98", File.ReadAllLines(p & "_vol1.dat")(2))
+        Assert.False(a.Visible)
+        ' A section with one station takes a second one.
+        Ui.Forms.section.Close()
+        p = NewProject()
+        File.WriteAllLines(p & "_vol1.dat", {before(0)})
+        File.WriteAllLines(p & "_vol2.dat", {File.ReadAllLines(p & "_vol2.dat")(0)})
+        Ui.Forms.section.Show()
+        a = Ui.Forms.station_add
+        a.Show()
+        a.txtname.Text = "S4" : a.txtch.Text = "30" : a.txtge.Text = "101" : a.txtpe.Text = "98"
+        a.Button1.PerformClick()
+        Assert.Empty(Ui.Messages)
+        Assert.Equal({before(0), """S4"",30,101,98"}, File.ReadAllLines(p & "_vol1.dat"))
+        Assert.Equal("2", Ui.Forms.section.LblN.Text)
+    End Sub
 End Class
