@@ -517,9 +517,9 @@ fuck:
         Dim s As String = ""
         Dim onef As Integer
         onef = FreeFile()
-        ' Unlike the other save routines, the target is not deleted first. Append writes after any
-        ' content the chosen file already holds.
-        FileOpen(5, masirs.masir1.Text, OpenMode.Append)
+        ' Output replaces any content the chosen file already holds, as the other save routines
+        ' do by deleting it first.
+        FileOpen(5, masirs.masir1.Text, OpenMode.Output)
         WriteLine(5, "svol1")
         FileOpen(onef, eski + "_vol1.dat", OpenMode.Input)
         Do While Not EOF(onef)

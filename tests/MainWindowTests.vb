@@ -274,4 +274,23 @@ Public Class MainWindowTests
         ' Print previews the table on the default printer's pages.
         Assert.True(Ui.PreviewPages(AddressOf Ui.Forms.print1.Button1.PerformClick) > 0)
     End Sub
+
+    <Fact>
+    Public Sub SaveAsOverThePackedFileKeepsTheEdits()
+        Fresh("saveas")
+        Child.Run("MainWindowTests.SaveAsOverItself")
+    End Sub
+
+    Public Shared Sub SaveAsOverItself()
+        Dim p As String = Spot("saveas")
+        Dim main = NewProject(p)
+        AddStation(p, "S1", 1250, 100.5, 98.25)
+        main.SaveToolStripMenuItem.PerformClick()
+        AddStation(p, "S2", 1270, 101, 98.5)
+        ' The dialog's replace question can't be answered from inside its own answer.
+        Ui.Forms.masirs.cm1Save.OverwritePrompt = False
+        Ui.Answer(p)
+        main.SaveAsToolStripMenuItem.PerformClick()
+        Assert.Equal({"S1", "1250", "100.5", "98.25", "S2", "1270", "101", "98.5"}, Ui.Fields(p & "_vol1.dat"))
+    End Sub
 End Class
