@@ -14,8 +14,9 @@ Module justonefile
     ''' this moves the data. many_to_one_save copies it and leaves the parts in place.
     ''' </summary>
     Public Sub many_to_one()
-        ' Any error jumps to the label at the end and the sub returns without a message. Steps
-        ' already done, including deletions, are not undone.
+        ' Any error jumps to the label at the end, which closes the files and shows the error. A
+        ' part is deleted only after its section is written, so its data is still in the packed
+        ' file or on disk.
         On Error GoTo fuck
         ' Setting the attributes to Archive alone clears the Hidden flag that extract_one_file
         ' sets, and any ReadOnly flag, so Kill is not blocked by them.
@@ -268,9 +269,12 @@ Module justonefile
 
         SetAttr(masirs.masir1.Text + "_Lock.dat", vbArchive)
         Kill(masirs.masir1.Text + "_Lock.dat")
-        ' Handle 5 is closed only on this path. An error earlier jumps past this line.
+        ' Handle 5 is closed here, or at the label after an error.
         FileClose(5)
+        Exit Sub
 fuck:
+        FileClose()
+        MsgBox(Err.Description)
     End Sub
     ''' <summary>
     ''' Same layout as many_to_one, but every part file is kept after packing. Only the old packed
@@ -487,7 +491,10 @@ fuck:
         FileClose(onef)
         WriteLine(5, "eLock")
         FileClose(5)
+        Exit Sub
 fuck:
+        FileClose()
+        MsgBox(Err.Description)
     End Sub
     ''' <summary>
     ''' Asks for a new packed path, packs the parts that belong to the old path into it, and deletes

@@ -293,4 +293,36 @@ Public Class MainWindowTests
         main.SaveAsToolStripMenuItem.PerformClick()
         Assert.Equal({"S1", "1250", "100.5", "98.25", "S2", "1270", "101", "98.5"}, Ui.Fields(p & "_vol1.dat"))
     End Sub
+
+    <Fact>
+    Public Sub PackingWithAPartMissingIsReportedAndLosesNothing()
+        Dim p As String = Fresh("missing")
+        Child.Run("MainWindowTests.PackWithPartMissing")
+        Child.Run("MainWindowTests.ReopenAfterPartMissing", p)
+    End Sub
+
+    Public Shared Sub PackWithPartMissing()
+        Dim p As String = Spot("missing")
+        Dim main = NewProject(p)
+        AddStation(p, "S1", 1250, 100.5, 98.25)
+        Dim f As Integer = FreeFile()
+        FileOpen(f, p & "_Lock.dat", OpenMode.Append)
+        WriteLine(f, "S1", 1250, 98.25)
+        FileClose(f)
+        File.Delete(p & "_RLCurves.js")
+        main.SaveToolStripMenuItem.PerformClick()
+        Assert.Contains("_RLCurves.js", Ui.Messages.Single())
+        ' Yes to saving before a new project; the error is shown and the new project cancelled.
+        Ui.Answer("Yes")
+        main.NewToolStripMenuItem.PerformClick()
+        Assert.Contains("_RLCurves.js", Ui.Messages.Last())
+    End Sub
+
+    Public Shared Sub ReopenAfterPartMissing()
+        Dim p As String = Spot("missing")
+        Ui.Forms.main.Show()
+        Assert.Equal(p, Ui.Forms.masirs.masir1.Text)
+        Assert.Equal({"S1", "1250", "100.5", "98.25"}, Ui.Fields(p & "_vol1.dat"))
+        Assert.Equal({"S1", "1250", "98.25"}, Ui.Fields(p & "_Lock.dat"))
+    End Sub
 End Class
