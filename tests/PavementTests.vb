@@ -33,9 +33,17 @@ Public Class PavementTests
         Assert.Equal(0.25524, Val(f.t9.Text), 0.00001)
         Assert.Equal(0.0452, Val(f.t9b.Text), 0.00001)
         Assert.Equal(0.06922, Val(f.t9c.Text), 0.00001)
-        Assert.Equal(-0.02577, Val(f.t9f.Text), 0.00001)
+        Assert.Equal(0.015135, Val(f.t9f.Text), 0.00001)
         Assert.Equal(0.92177, Val(f.t9h.Text), 0.00001)
         Assert.Empty(Ui.Messages)
+        ' Table cells that held slips, against the one-layer solution: grid points are copied,
+        ' and z/a 9.5 interpolates down to row 22 (z/a 10).
+        Calculate(f, "0.2", "8") : Assert.Equal(0.0002, Val(f.t9.Text), 0.00001)
+        Calculate(f, "0.5", "8") : Assert.Equal(0.00049, Val(f.t9.Text), 0.00001)
+        Calculate(f, "0.5", "10") : Assert.Equal(-0.00025, Val(f.t9b.Text), 0.00001)
+        Calculate(f, "0.4", "1.2") : Assert.Equal(-0.0182, Val(f.t9f.Text), 0.00001)
+        Calculate(f, "2", "0.8") : Assert.Equal(0.0413, Val(f.t9f.Text), 0.00001)
+        Calculate(f, "9.5", "6") : Assert.Equal(-0.00047, Val(f.t9c.Text), 0.00001)
         f.t9.Text = ""
         Calculate(f, "", "1.1")
         Rejected(f.t9)
