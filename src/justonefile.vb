@@ -789,9 +789,13 @@ fuck:
         ' file just written.
         extract_one_file()
 
-        ' The loading form is closed only when every step above succeeded.
         loding.Close()
+        Exit Sub
 fuck:
+        ' An error closes the files and the loading form, and shows the error.
+        FileClose()
+        loding.Close()
+        MsgBox(Err.Description)
     End Sub
     ''' <summary>
     ''' Deletes every part file of the current path. A missing or locked part raises an error that

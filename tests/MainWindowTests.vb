@@ -292,6 +292,14 @@ Public Class MainWindowTests
         Ui.Answer(p)
         main.SaveAsToolStripMenuItem.PerformClick()
         Assert.Equal({"S1", "1250", "100.5", "98.25", "S2", "1270", "101", "98.5"}, Ui.Fields(p & "_vol1.dat"))
+        ' With a part missing the error is shown, and the loading form and handle 5 are closed.
+        File.Delete(p & "_RLCurves.js")
+        Ui.Answer(p & "2")
+        main.SaveAsToolStripMenuItem.PerformClick()
+        Assert.Contains("_RLCurves.js", Ui.Messages.Last())
+        Assert.Empty(Application.OpenForms.OfType(Of FendeBex.loding)())
+        FileOpen(5, p & "3", OpenMode.Output)
+        FileClose(5)
     End Sub
 
     <Fact>
